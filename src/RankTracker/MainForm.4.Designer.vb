@@ -1,0 +1,85 @@
+Namespace RankTracker
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MainPanel As System.Windows.Forms.Panel
+    Friend WithEvents SecondaryPanel As System.Windows.Forms.Panel
+    Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents SubTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents FirstCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SecondCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ThirdCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FirstLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FifthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SixthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SeventhCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents EighthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents NinthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents TenthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents EleventhCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents TwelfthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ThirteenthCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents BrowserView As System.Windows.Forms.WebBrowser
+    Friend WithEvents FirstButton As System.Windows.Forms.Button
+    Friend WithEvents SecondButton As System.Windows.Forms.Button
+    Friend WithEvents SecondLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdPanel As System.Windows.Forms.Panel
+    Friend WithEvents TextColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CheckColumn1 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents TextColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FirstRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents SecondRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents TextColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CheckColumn2 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents TextColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ThirdButton As System.Windows.Forms.Button
+    Friend WithEvents FourthButton As System.Windows.Forms.Button
+    Friend WithEvents DetailsTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents FourthPanel As System.Windows.Forms.Panel
+    Friend WithEvents FirstGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents MainGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents TextColumn33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn34 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SecondGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents SelectionGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents TextColumn36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumn37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FifthPanel As System.Windows.Forms.Panel
+    Friend WithEvents FifthButton As System.Windows.Forms.Button
+    Friend WithEvents FifthLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdRadioButton As System.Windows.Forms.RadioButton
+
+End Class
+End Namespace
