@@ -192,13 +192,13 @@ Partial Public Class MainForm
         End Try
     End Function
 
-    Private Sub OnBrowseClick(ByVal sender As Object, ByVal e As EventArgs) Handles SelectFileButton.Click
+    Private Sub OnBrowseClick(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteButton.Click
         If OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             CommentTextBox.Text = OpenDialog.FileName
         End If
     End Sub
 
-    Private Sub OnMoveTabToLeft(ByVal sender As Object, ByVal e As EventArgs) Handles MoveTabLeftButton.Click
+    Private Sub OnMoveTabToLeft(ByVal sender As Object, ByVal e As EventArgs) Handles SaveButton.Click
         ' Adding a TabPage to another control's Controls removes it from its current parent, so
         ' the tab is moved, not copied.
         If SubTabControl.SelectedIndex > -1 Then
@@ -207,14 +207,14 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OnMoveTabToRight(ByVal sender As Object, ByVal e As EventArgs) Handles MoveTabRightButton.Click
+    Private Sub OnMoveTabToRight(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
         If MainTabControl.SelectedIndex > -1 Then
             'TabPage を追加.
             SubTabControl.Controls.Add(MainTabControl.SelectedTab)
         End If
     End Sub
 
-    Private Sub OnCheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles CheckAllButton.Click
+    Private Sub OnCheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles SecondButton.Click
         FourthCheckBox.Checked = True
         ThirdCheckBox.Checked = True
         SecondCheckBox.Checked = True
@@ -230,7 +230,7 @@ Partial Public Class MainForm
         FifthCheckBox.Checked = True
     End Sub
 
-    Private Sub OnUncheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles UncheckAllButton.Click
+    Private Sub OnUncheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles FirstButton.Click
         FourthCheckBox.Checked = False
         ThirdCheckBox.Checked = False
         SecondCheckBox.Checked = False
@@ -272,7 +272,7 @@ Partial Public Class MainForm
             ' Words are split on spaces, URL-encoded and joined with "+", so "a b" becomes "a+b".
             ' The trailing "+" is removed below.
             datasp = Split(_currentQuery.Detail3)
-            For Each data In datasp
+            For Each data As String In datasp
                 keywordstr = keywordstr & System.Web.HttpUtility.UrlEncode(data) & "+"
             Next
             keywordstr = Mid(keywordstr, 1, keywordstr.Length - 1)
@@ -412,7 +412,7 @@ Partial Public Class MainForm
 
     End Function
 
-    Private Sub OnPrintChart1Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintChart1Button.Click
+    Private Sub OnPrintChart1Click(ByVal sender As Object, ByVal e As EventArgs) Handles ThirdButton.Click
 
         If _chartPrimary Is Nothing Then
             MessageBox.Show("グラフが表示されていません。")
@@ -432,7 +432,7 @@ Partial Public Class MainForm
         canvasGraph.DrawImage(bmpImage, 0, 0, bmpImage.Width, bmpImage.Height)
     End Sub
 
-    Private Sub OnPrintChart2Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintChart2Button.Click
+    Private Sub OnPrintChart2Click(ByVal sender As Object, ByVal e As EventArgs) Handles FourthButton.Click
 
         If _chartSecondary Is Nothing Then
             MessageBox.Show("グラフが表示されていません。")

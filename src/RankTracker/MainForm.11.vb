@@ -177,7 +177,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Runs on every SearchTimer tick and skips the tick while _isBusy2 is set.
     ''' </summary>
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchTimer.Tick
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoSearchTimer.Tick
         Try
             If Not _isBusy2 Then
                 _closeRequested = False

@@ -226,7 +226,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OnAddSiteClick(ByVal sender As Object, ByVal e As EventArgs) Handles AddSiteButton.Click
+    Private Sub OnAddSiteClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExportButton.Click
         '新規
         Try
             If PathTextBox.Text.Trim = "" Then
@@ -280,7 +280,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OnUpdateSiteClick(ByVal sender As Object, ByVal e As EventArgs) Handles UpdateSiteButton.Click
+    Private Sub OnUpdateSiteClick(ByVal sender As Object, ByVal e As EventArgs) Handles SearchButton2.Click
         '修正
         Try
             If ResultsGrid2.SelectedRows.Count < 1 Or ResultsGrid2.Rows.Count < 1 Then

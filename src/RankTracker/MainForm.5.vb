@@ -12,7 +12,7 @@ Namespace RankTracker
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub DeleteSiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSiteButton.Click
+    Private Sub DeleteSiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton2.Click
         If ResultsGrid2.RowCount = 0 Then
             Exit Sub
         End If
@@ -484,7 +484,7 @@ Partial Public Class MainForm
         r.Attributes("sword").Value = dgr.Cells(2).Value.ToString
         _wordDocument.Save(My.Application.Info.DirectoryPath & "\word.xml")
     End Sub
-    Private Sub DeleteWordClick(ByVal s As Object, ByVal e As EventArgs) Handles DeleteWordButton.Click
+    Private Sub DeleteWordClick(ByVal s As Object, ByVal e As EventArgs) Handles SaveButton2.Click
         If DetailGrid.RowCount = 0 Then
             Exit Sub
         End If

@@ -609,7 +609,7 @@ Partial Public Class MainForm
         Return strResult
     End Function
 
-    Private Sub OnShowChartClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowChartButton.Click
+    Private Sub OnShowChartClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click
         Dim searchKey As New Hashtable
         Dim keyStr As String
         Dim siteName As String

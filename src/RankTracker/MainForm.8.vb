@@ -264,7 +264,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SearchKeyword(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click
+    Private Sub SearchKeyword(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         Dim _row As DataGridViewRow
         Dim _keyword As String = ""
         Dim _keyword_t As String
@@ -515,7 +515,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub ExportResultsCsv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportResultsButton.Click
+    Private Sub ExportResultsCsv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplyButton2.Click
 
         Dim _file_name As String
         Try
@@ -576,7 +576,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub ExportHistoryCsv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportHistoryButton.Click
+    Private Sub ExportHistoryCsv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         Try
             If Me.SummaryGrid2.SelectedRows.Count < 1 Then
                 MsgBox("出力するキーワードを選択してください。")

@@ -66,20 +66,13 @@ Partial Public Class MainForm
     Friend WithEvents _splitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents _groupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents _dgvSiteGraf As System.Windows.Forms.DataGridView
-    Friend WithEvents _textColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _groupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents _dgvWordGraf As System.Windows.Forms.DataGridView
-    Friend WithEvents _textColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _splitContainer As System.Windows.Forms.SplitContainer
     Friend WithEvents _groupBox8 As System.Windows.Forms.GroupBox
     Friend WithEvents _dgvGraf2 As System.Windows.Forms.DataGridView
     Friend WithEvents _groupBox7 As System.Windows.Forms.GroupBox
     Friend WithEvents _dgvURL As System.Windows.Forms.DataGridView
     Friend WithEvents _siteNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _pageRank As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _googleLink As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _yahooLink As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -88,7 +81,6 @@ Partial Public Class MainForm
     Friend WithEvents _btnGraf As System.Windows.Forms.Button
     Friend WithEvents _gbGraf As System.Windows.Forms.GroupBox
     Friend WithEvents _tbPR As System.Windows.Forms.TabPage
-    Friend WithEvents _textColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _id2 As System.Windows.Forms.DataGridViewTextBoxColumn
     ''' <summary>
     ''' A check box cell that was never ticked holds Nothing rather than False. A click reaches
@@ -96,7 +88,6 @@ Partial Public Class MainForm
     ''' click can still see the old state.
     ''' </summary>
     Friend WithEvents _chkSelect As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents _textColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _keywordColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _panel3 As System.Windows.Forms.Panel
     Friend WithEvents _label1 As System.Windows.Forms.Label
@@ -122,9 +113,7 @@ Partial Public Class MainForm
     Friend WithEvents _txtKeyWord As System.Windows.Forms.TextBox
     Friend WithEvents _dgvKanrenWord As System.Windows.Forms.DataGridView
     Friend WithEvents _webKeyWord As System.Windows.Forms.WebBrowser
-    Friend WithEvents _textColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _noColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _timerWait As System.Windows.Forms.Timer
     Friend WithEvents _groupBox11 As System.Windows.Forms.GroupBox
     Friend WithEvents _webPR As System.Windows.Forms.WebBrowser
@@ -140,10 +129,6 @@ Partial Public Class MainForm
     Friend WithEvents _groupBox14 As System.Windows.Forms.GroupBox
     Friend WithEvents _groupBox13 As System.Windows.Forms.GroupBox
     Friend WithEvents _dgvCSV As System.Windows.Forms.DataGridView
-    Friend WithEvents _textColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _btnRirekiCSV As System.Windows.Forms.Button
     Friend WithEvents _monthCalendar2 As System.Windows.Forms.MonthCalendar
     Friend WithEvents _monthCalendar1 As System.Windows.Forms.MonthCalendar
@@ -203,7 +188,6 @@ Partial Public Class MainForm
     Friend WithEvents _label17 As System.Windows.Forms.Label
     Friend WithEvents _label19 As System.Windows.Forms.Label
     Friend WithEvents _panel11 As System.Windows.Forms.Panel
-    Friend WithEvents _idColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _chkSite As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents _siteNameColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _urlColumn As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -245,22 +229,13 @@ Partial Public Class MainForm
     Friend WithEvents _panel12 As System.Windows.Forms.Panel
     Friend WithEvents _groupBox16 As System.Windows.Forms.GroupBox
     Friend WithEvents _dgvHikakuword As System.Windows.Forms.DataGridView
-    Friend WithEvents _textColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _textColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _groupBox15 As System.Windows.Forms.GroupBox
     Friend WithEvents _dgvHikakusite As System.Windows.Forms.DataGridView
-    Friend WithEvents _textColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _keywordColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents _panel13 As System.Windows.Forms.Panel
     Friend WithEvents _btnHikaku As System.Windows.Forms.Button
     Friend WithEvents _label20 As System.Windows.Forms.Label
     Friend WithEvents _rbHikakuY As System.Windows.Forms.RadioButton
-    Friend WithEvents _googleCompareRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents _compareGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _compareTabs As System.Windows.Forms.TabControl
-    Friend WithEvents _compareWebBrowser As System.Windows.Forms.WebBrowser
-    Friend WithEvents _autoSearchTimer As System.Windows.Forms.Timer
     Friend WithEvents _btnKclear As System.Windows.Forms.Button
 
     ''' <summary>

@@ -4,6 +4,10 @@ Imports System.Net.NetworkInformation
 Namespace RankTracker
 Module Startup
 
+    Public Sub Main()
+        RunWhenNetworkReady()
+    End Sub
+
     Public Sub RunWhenNetworkReady()
 
         Dim count As Integer = 0

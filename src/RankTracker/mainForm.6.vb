@@ -8,7 +8,7 @@ Partial Public Class MainForm
 
 
 
-  Private Sub AddKeyword(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddKeywordButton.Click
+  Private Sub AddKeyword(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrowseButton2.Click
     Try
       Dim checkRow As DataGridViewRow
       If ResultsGrid2.SelectedRows.Count < 1 Then
@@ -81,7 +81,7 @@ Partial Public Class MainForm
     End Try
   End Sub
 
-  Private Sub EditKeyword(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditKeywordButton.Click
+  Private Sub EditKeyword(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton2.Click
     Try
       '未選択、サイトなしはマスター読込エラー
       If DetailGrid.SelectedRows.Count < 1 Or ResultsGrid2.Rows.Count < 1 Then
@@ -243,7 +243,7 @@ Partial Public Class MainForm
     End Try
   End Sub
 
-  Private Sub MarkAllVisible(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowAllButton.Click
+  Private Sub MarkAllVisible(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetButton.Click
     Try
       Dim wkrow As DataGridViewRow
 
@@ -262,7 +262,7 @@ Partial Public Class MainForm
     End Try
   End Sub
 
-  Private Sub MarkAllHidden(ByVal sender As Object, ByVal e As System.EventArgs) Handles HideAllButton.Click
+  Private Sub MarkAllHidden(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
     Try
       Dim wkrow As DataGridViewRow
 
@@ -363,7 +363,7 @@ Partial Public Class MainForm
     End Try
   End Sub
 
-  Private Sub StartRankCheck(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartCheckButton.Click
+  Private Sub StartRankCheck(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpButton.Click
     Try
       _isBusy2 = False
       Call SetControlsEnabled(True)
@@ -373,14 +373,14 @@ Partial Public Class MainForm
       MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString + ":" + ex.Message)
     End Try
   End Sub
-  Private Sub OpenSiteDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles SiteButton.Click
+  Private Sub OpenSiteDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
 
     ' Hands this form to the dialog before it opens modally.
     My.Forms.OptionsForm.CurrentSettings = Me
     My.Forms.OptionsForm.ShowDialog()
   End Sub
 
-  Private Sub OpenOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionsButton.Click
+  Private Sub OpenOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click
     My.Forms.SiteForm.ShowDialog()
   End Sub
 
@@ -490,7 +490,7 @@ Partial Public Class MainForm
     sw.Close()
   End Sub
 
-  Private Sub ShowRankChart(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChartButton.Click
+  Private Sub ShowRankChart(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopButton.Click
 
     If SummaryGrid.SelectedRows.Count = 0 Then
       MsgBox("検索キーワードを選択してください。")
