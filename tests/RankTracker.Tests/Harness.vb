@@ -1,0 +1,117 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' Drives the program's own MainForm as the program joins it: its controls, handlers and timers.
+''' </summary>
+Public Module Harness
+
+    ''' <summary>The program's folder (site.xml, word.xml, Data\ sit here), where the runner also sits.</summary>
+    Public ReadOnly AppFolder As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ''' <summary>Texts of the message boxes the program showed, each closed as soon as it opened.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    Private WithEvents _closer As Timer
+
+    Public Const EmptySite As String = "<SiteConfig><MaxId>1</MaxId><SearchCnt>100</SearchCnt><Site /></SiteConfig>"
+    Public Const EmptyWord As String = "<WordConfig><Word /></WordConfig>"
+
+    Public Function SiteXml(ByVal settings As String, ByVal ParamArray sites() As String) As String
+        Dim items As String = ""
+        For i As Integer = 0 To sites.Length - 1 Step 2
+            items &= String.Format("<Item id=""{0}"" name=""{1}"" url=""{2}"" />", i \ 2 + 1, sites(i), sites(i + 1))
+        Next
+        Return "<SiteConfig><MaxId>1</MaxId><SearchCnt>100</SearchCnt>" & settings & "<Site>" & items & "</Site></SiteConfig>"
+    End Function
+
+    ''' <summary>Keywords as pid, word pairs; ids run from 1.</summary>
+    Public Function WordXml(ByVal ParamArray words() As String) As String
+        Dim items As String = ""
+        For i As Integer = 0 To words.Length - 1 Step 2
+            items &= String.Format("<Item id=""{0}"" pid=""{1}"" sword=""{2}"" lastdate="""" lastGoogleRank="""" lastYahooRank="""" />", i \ 2 + 1, words(i), words(i + 1))
+        Next
+        Return "<WordConfig><Word>" & items & "</Word></WordConfig>"
+    End Function
+
+    ''' <summary>Writes site.xml and word.xml beside the program, clears its Data folder and opens MainForm.</summary>
+    Public Function OpenMainForm(ByVal site As String, ByVal word As String) As RankTracker.MainForm
+        File.WriteAllText(Path.Combine(AppFolder, "site.xml"), site)
+        File.WriteAllText(Path.Combine(AppFolder, "word.xml"), word)
+        If Directory.Exists(Path.Combine(AppFolder, "Data")) Then Directory.Delete(Path.Combine(AppFolder, "Data"), True)
+        Messages.Clear()
+        If _closer Is Nothing Then
+            _closer = New Timer With {.Interval = 50}
+            _closer.Start()
+        End If
+        Dim form As New RankTracker.MainForm()
+        form.Show()
+        Pump(200)
+        Return form
+    End Function
+
+    Public Sub CloseMainForm(ByVal form As Form)
+        If form IsNot Nothing AndAlso Not form.IsDisposed Then
+            form.Close()
+            form.Dispose()
+        End If
+        Pump(50)
+    End Sub
+
+    ''' <summary>A control or other member of the form by its name.</summary>
+    Public Function Ctl(Of T)(ByVal owner As Object, ByVal name As String) As T
+        Const flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+        Dim prop As PropertyInfo = owner.GetType().GetProperty(name, flags)
+        If prop IsNot Nothing Then Return CType(prop.GetValue(owner, Nothing), T)
+        Return CType(owner.GetType().GetField(name, flags).GetValue(owner), T)
+    End Function
+
+    ''' <summary>Raises the control's Click as a user's click does, whichever tab it is on.</summary>
+    Public Sub Click(ByVal control As Object)
+        control.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(control, {EventArgs.Empty})
+        Pump(50)
+    End Sub
+
+    Public Sub Pump(ByVal milliseconds As Integer)
+        Dim until As DateTime = DateTime.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop While DateTime.Now < until
+    End Sub
+
+    ''' <summary>Pumps the message loop until the condition holds; False when the time runs out.</summary>
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), ByVal seconds As Integer) As Boolean
+        Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
+        Do Until condition()
+            If DateTime.Now > until Then Return False
+            Pump(20)
+        Loop
+        Return True
+    End Function
+
+    Public Function Column(ByVal grid As DataGridView, ByVal index As Integer) As List(Of String)
+        Dim values As New List(Of String)
+        For Each row As DataGridViewRow In grid.Rows
+            If Not row.IsNewRow Then values.Add(If(row.Cells(index).Value Is Nothing, "", row.Cells(index).Value.ToString()))
+        Next
+        Return values
+    End Function
+
+    Public Function LoadXml(ByVal name As String) As XmlDocument
+        Dim doc As New XmlDocument
+        doc.Load(Path.Combine(AppFolder, name))
+        Return doc
+    End Function
+
+    Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs) Handles _closer.Tick
+        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If open.GetType().Name = "MessageBoxForm" Then
+                Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Messages.Add(If(text Is Nothing, open.Text, CStr(text.GetValue(open))))
+                open.Close()
+            End If
+        Next
+    End Sub
+
+End Module

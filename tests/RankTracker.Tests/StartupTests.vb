@@ -1,0 +1,23 @@
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class StartupTests
+
+    Private _form As RankTracker.MainForm
+
+    <TearDown>
+    Public Sub CloseForm()
+        CloseMainForm(_form)
+    End Sub
+
+    <Test>
+    Public Sub StartShowsTheSitesAndKeywordsOfSiteXmlAndWordXml()
+        _form = OpenMainForm(SiteXml("", "Alpha", "http://alpha.example.jp/", "Beta", "http://beta.example.jp/"),
+                             WordXml("1", "alpha word", "2", "beta word"))
+
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "ResultsGrid2"), 2), [Is].EqualTo({"Alpha", "Beta"}))
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "DetailGrid"), 2), [Is].EqualTo({"alpha word", "beta word"}))
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "FilterGrid"), 4), [Is].EqualTo({"alpha word", "beta word"}))
+        Assert.That(Ctl(Of Label)(_form, "PathLabel").Text, Does.StartWith("100"))
+        Assert.That(Messages, [Is].Empty)
+    End Sub
+
+End Class
