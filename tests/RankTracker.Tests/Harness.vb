@@ -104,6 +104,33 @@ Public Module Harness
         Return doc
     End Function
 
+    Public SearchPort As Integer
+
+    ''' <summary>
+    ''' Starts the search stand-in (stubs/SearchServer) on a free local port and makes it the default
+    ''' proxy, as http_proxy does; it ends when its standard input closes (StopSearchServer).
+    ''' </summary>
+    Public Function StartSearchServer(Optional ByVal whois As Boolean = False) As Process
+        Dim info As New ProcessStartInfo("mono", "SearchServer.exe 0" & If(whois, "", " --no-whois")) With {
+            .WorkingDirectory = AppFolder, .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}
+        Dim server As Process = Process.Start(info)
+        SearchPort = CInt(server.StandardOutput.ReadLine().Split(" "c)(1))
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", SearchPort)
+        Return server
+    End Function
+
+    Public Sub StopSearchServer(ByVal server As Process)
+        If server Is Nothing Then Return
+        server.StandardInput.Close()
+        If Not server.WaitForExit(5000) Then server.Kill()
+    End Sub
+
+    ''' <summary>site.xml settings that send the program's requests through the stand-in (manual proxy) and name the MeCab stand-in.</summary>
+    Public Function ProxySettings() As String
+        Return "<MecabFolder>" & Path.GetFullPath(Path.Combine(AppFolder, "../../../../../stubs/mecab")) & "</MecabFolder><MecabMojiCode>utf-8</MecabMojiCode>" &
+            "<Proxyflg>3</Proxyflg><ProxyAddress>127.0.0.1</ProxyAddress><ProxyPort>" & SearchPort & "</ProxyPort>"
+    End Function
+
     Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs) Handles _closer.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If open.GetType().Name = "MessageBoxForm" Then
