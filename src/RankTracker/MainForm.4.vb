@@ -177,7 +177,8 @@ Partial Public Class MainForm
         Try
             If _isBusy = False Then
                 If e.ColumnIndex = 1 Then
-                    Dim tmp As Integer = CInt(ResultsGrid2.Rows(e.RowIndex).Cells(1).Value)
+                    ' A tick commits "1"/"0" (TrueValue/FalseValue) on .NET but True/False under Mono, where CInt(True) is -1.
+                    Dim tmp As Integer = If(CBool(ResultsGrid2.Rows(e.RowIndex).Cells(1).Value), 1, 0)
                     For Each i As DataGridViewRow In FilterGrid.Rows
                         If i.Cells(1).Value = ResultsGrid2.Rows(e.RowIndex).Cells(0).Value Then
                             i.Cells(2).Value = tmp '同一番号の設定
@@ -261,7 +262,7 @@ Partial Public Class MainForm
             _lastIndex = _lastIndex + 1
             dv.Cells(0).Value = _lastIndex
             ' A new site starts enabled.
-            dv.Cells(1).Value = 1
+            dv.Cells(1).Value = True
             dv.Cells(2).Value = PathTextBox.Text.Trim
             dv.Cells(3).Value = NameTextBox.Text.Trim
             Dim tmp(1) As String

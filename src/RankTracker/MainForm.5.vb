@@ -231,7 +231,7 @@ Partial Public Class MainForm
             Dim id As String = xe.Attributes("id").Value.ToString
             Dim name As String = xe.Attributes("name").Value.ToString
             dr1.Cells(0).Value = id
-            dr1.Cells(1).Value = 1
+            dr1.Cells(1).Value = True
             dr1.Cells(2).Value = name
             dr1.Cells(3).Value = xe.Attributes("url").Value
             dr2 = DetailsGrid.Rows(DetailsGrid.Rows.Add(New DataGridViewRow))

@@ -248,7 +248,7 @@ Partial Public Class MainForm
       Dim wkrow As DataGridViewRow
 
       For Each wkrow In ResultsGrid2.Rows
-        wkrow.Cells.Item(1).Value = 1
+        wkrow.Cells.Item(1).Value = True
       Next
 
       For Each wkrow In FilterGrid.Rows
@@ -267,7 +267,7 @@ Partial Public Class MainForm
       Dim wkrow As DataGridViewRow
 
       For Each wkrow In ResultsGrid2.Rows
-        wkrow.Cells.Item(1).Value = 0
+        wkrow.Cells.Item(1).Value = False
       Next
 
       For Each wkrow In FilterGrid.Rows
@@ -418,7 +418,9 @@ Partial Public Class MainForm
     FilterGrid.Columns(26).Visible = _useYahooMobile
     FilterGrid.Columns(27).Visible = _useYahooMobile
     FilterGrid.Columns(28).Visible = _useYahooMobile
-
+    ' The 一覧表示設定 boxes (結果サイト表示, 件数表示) keep hiding their columns after a redraw.
+    SetPrimaryRankColumns(ArchiveCheckBox, EventArgs.Empty)
+    SetSecondaryRankColumns(NotifyCheckBox, EventArgs.Empty)
   End Sub
 
   '順位保存xml出力
