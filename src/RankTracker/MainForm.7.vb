@@ -195,6 +195,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub OnSelectedRowChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetailsGrid.SelectionChanged
         Dim siteIndex As Integer
+        If DetailsGrid.SelectedRows.Count = 0 Then Exit Sub
         ' Cell 0 of the first selected row holds the site index matched against SummaryGrid's
         ' column 1.
         siteIndex = CInt(DetailsGrid.SelectedRows(0).Cells(0).Value)

@@ -12,7 +12,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Reads Data\&lt;p_keyword&gt;.xml. Each child element needs a D attribute that CDate accepts,
     ''' and may carry an integer rank attribute per engine. When the file is missing, this returns
-    ''' Nothing without touching p_series. All six series are built, but only the one for the
+    ''' p_series untouched. All six series are built, but only the one for the
     ''' checked radio button is added. With none checked, p_series comes back unchanged.
     ''' </summary>
     Private Function BuildHistorySeries(ByRef p_series As dotnetCHARTING.WinForms.SeriesCollection, ByVal p_keyword As String, ByVal p_name As String) As dotnetCHARTING.WinForms.SeriesCollection
@@ -45,7 +45,7 @@ Partial Public Class MainForm
         Dim _xml_element As XmlElement
 
         If Not System.IO.File.Exists(_file_path) Then
-            Return Nothing
+            Return p_series
         End If
 
         _xml_doc.XmlResolver = Nothing
@@ -166,10 +166,10 @@ Partial Public Class MainForm
 
         ' This radio order must match ConfigureChart2's title choice so that the title names the
         ' plotted engine.
-        If Me.PrimaryRadio.Checked Then
+        If Me.SecondaryRadio.Checked Then
 
             p_series.Add(_g_series)
-        ElseIf Me.SecondaryRadio.Checked Then
+        ElseIf Me.PrimaryRadio.Checked Then
 
             p_series.Add(_y_series)
         ElseIf Me.FormatRadio.Checked Then
@@ -197,10 +197,10 @@ Partial Public Class MainForm
             .Use3D = False
 
             ' Same radio order as BuildHistorySeries.
-            If Me.PrimaryRadio.Checked Then
+            If Me.SecondaryRadio.Checked Then
 
                 .Title = "Google"
-            ElseIf Me.SecondaryRadio.Checked Then
+            ElseIf Me.PrimaryRadio.Checked Then
 
                 .Title = "Yahoo"
             ElseIf Me.FormatRadio.Checked Then

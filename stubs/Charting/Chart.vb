@@ -13,7 +13,6 @@ Namespace dotnetCHARTING.WinForms
     End Enum
 
     Public Enum SeriesType
-        Line
         Spline
     End Enum
 
@@ -59,16 +58,13 @@ Namespace dotnetCHARTING.WinForms
     End Class
 
     Public Class Line
-        Public Color As Color = Color.Black
-        Public DashStyle As DashStyle = DashStyle.Solid
         Public Width As Integer = 1
 
         Public Sub New()
         End Sub
 
+        ''' <summary>A zoom area's outline; the stand-in draws no zoom areas.</summary>
         Public Sub New(ByVal color As Color, ByVal dashStyle As DashStyle)
-            Me.Color = color
-            Me.DashStyle = dashStyle
         End Sub
     End Class
 
@@ -94,7 +90,7 @@ Namespace dotnetCHARTING.WinForms
         Public MinimumInterval As Double
         Public TimeScaleLabels As New TimeScaleLabelInfo
         Public ScaleRange As ScaleRange
-        Public ValueConverter As ChangeValueDelegate
+        Private ValueConverter As ChangeValueDelegate
 
         ''' <summary>A new axis whose labels are the given converter's answer for each value.</summary>
         Public Function Calculate(ByVal name As String, ByVal converter As ChangeValueDelegate) As Axis
@@ -166,19 +162,13 @@ Namespace dotnetCHARTING.WinForms
     End Class
 
     Public Class ChartArea
-        Public XAxis As New Axis
         Public YAxis As New Axis
         Public DefaultElement As New Element
         Public Background As New Background
-        Public Line As Line
 
-        ''' <summary>An area that shows the given x range of this area's axis, outlined with the line.</summary>
+        ''' <summary>A new area for the given x range; the stand-in draws the main area only.</summary>
         Public Function GetXZoomChartArea(ByVal axis As Axis, ByVal range As ScaleRange, ByVal line As Line) As ChartArea
-            Dim zoom As New ChartArea
-            zoom.XAxis.ScaleRange = range
-            zoom.YAxis = YAxis
-            zoom.Line = line
-            Return zoom
+            Return New ChartArea
         End Function
     End Class
 
@@ -201,6 +191,8 @@ Namespace dotnetCHARTING.WinForms
         Public PriceArea As New ChartArea
         Public ExtraChartAreas As New List(Of ChartArea)
         Public SeriesCollection As New SeriesCollection
+
+        Private Shared ReadOnly Palette() As Color = {Color.Red, Color.Green, Color.Blue, Color.Magenta, Color.Orange, Color.Black}
 
         Public Sub New()
             DoubleBuffered = True
@@ -225,7 +217,13 @@ Namespace dotnetCHARTING.WinForms
             g.Clear(Color.White)
             Using textFont As New Font(FontFamily.GenericSansSerif, 9.0F)
                 g.DrawString(Title, textFont, Brushes.Black, bounds.Left + 4, bounds.Top + 4)
-                Dim plot As New Rectangle(bounds.Left + 50, bounds.Top + 30, Math.Max(bounds.Width - 170, 10), Math.Max(bounds.Height - 60, 10))
+                Dim legendWidth As Integer = 20
+                If LegendBox.Visible Then
+                    For Each s As Series In SeriesCollection
+                        legendWidth = Math.Max(legendWidth, CInt(g.MeasureString(s.Name, textFont).Width) + 40)
+                    Next
+                End If
+                Dim plot As New Rectangle(bounds.Left + 50, bounds.Top + 30, Math.Max(bounds.Width - 50 - legendWidth, 10), Math.Max(bounds.Height - 60, 10))
                 g.FillRectangle(New SolidBrush(PriceArea.Background.Color), plot)
                 g.DrawRectangle(Pens.Gray, plot)
 
@@ -249,8 +247,11 @@ Namespace dotnetCHARTING.WinForms
                 g.DrawString(last.ToString("yyyy/MM/dd"), textFont, Brushes.Black, plot.Right - 70, plot.Bottom + 4)
 
                 Dim legendY As Integer = plot.Top
+                Dim index As Integer = 0
                 For Each s As Series In SeriesCollection
-                    Dim lineColor As Color = If(s.DefaultElement.Color.IsEmpty, Color.Black, s.DefaultElement.Color)
+                    ' A series without its own colour takes the next one of a few plain colours.
+                    Dim lineColor As Color = If(s.DefaultElement.Color.IsEmpty, Palette(index Mod Palette.Length), s.DefaultElement.Color)
+                    index += 1
                     Using pen As New Pen(lineColor, Math.Max(DefaultSeries.Line.Width, 1))
                         Dim points As New List(Of PointF)
                         For Each el As Element In s.Elements
