@@ -198,7 +198,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OnMoveTabToLeft(ByVal sender As Object, ByVal e As EventArgs) Handles SaveButton.Click
+    Private Sub OnMoveTabToLeft(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
         ' Adding a TabPage to another control's Controls removes it from its current parent, so
         ' the tab is moved, not copied.
         If SubTabControl.SelectedIndex > -1 Then
@@ -207,7 +207,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OnMoveTabToRight(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
+    Private Sub OnMoveTabToRight(ByVal sender As Object, ByVal e As EventArgs) Handles SaveButton.Click
         If MainTabControl.SelectedIndex > -1 Then
             'TabPage を追加.
             SubTabControl.Controls.Add(MainTabControl.SelectedTab)

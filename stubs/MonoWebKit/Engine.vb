@@ -72,8 +72,9 @@ Namespace Mono.WebKit
         End Sub
 
         Private Sub Show(ByVal navigation As Integer, ByVal page As Document)
-            ' A page that a later navigation has replaced is dropped, as a browser drops it.
-            If navigation <> _navigations Then
+            ' A page that a later navigation has replaced, or whose control is gone, is dropped, as a
+            ' browser drops it.
+            If navigation <> _navigations OrElse _browser.IsDisposed Then
                 Return
             End If
             _document = page
@@ -103,6 +104,10 @@ Namespace Mono.WebKit
                     Dim data As New MemoryStream()
                     response.GetResponseStream().CopyTo(data)
                     Dim contentType As String = If(response.ContentType, "").ToLower()
+                    ' A local file has no type of its own; a browser goes by its extension.
+                    If TypeOf response Is FileWebResponse Then
+                        contentType = If(Regex.IsMatch(response.ResponseUri.AbsolutePath, "\.html?$", RegexOptions.IgnoreCase), "text/html", "text/plain")
+                    End If
                     Dim text As String = Decode(data.ToArray(), contentType)
                     If text = "" AndAlso failure <> "" Then
                         Return New Document(url, failure, False)

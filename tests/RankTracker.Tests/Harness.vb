@@ -123,6 +123,10 @@ Public Module Harness
         If server Is Nothing Then Return
         server.StandardInput.Close()
         If Not server.WaitForExit(5000) Then server.Kill()
+        If RunServer IsNot Nothing AndAlso server IsNot RunServer Then
+            SearchPort = RunPort
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", RunPort)
+        End If
     End Sub
 
     ''' <summary>site.xml settings that send the program's requests through the stand-in (manual proxy) and name the MeCab stand-in.</summary>
@@ -141,4 +145,28 @@ Public Module Harness
         Next
     End Sub
 
+    ''' <summary>The stand-in of the whole run (SearchStandIn); a test's own one gives way to it when stopped.</summary>
+    Public RunServer As Process
+    Public RunPort As Integer
+
 End Module
+
+''' <summary>
+''' MainForm opens the vendor's pages at every start, and a page that fails shows a message: one
+''' search stand-in answers them for the whole run.
+''' </summary>
+<SetUpFixture>
+Public Class SearchStandIn
+
+    <OneTimeSetUp>
+    Public Sub StartForTheRun()
+        RunServer = StartSearchServer()
+        RunPort = SearchPort
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub StopForTheRun()
+        StopSearchServer(RunServer)
+    End Sub
+
+End Class
