@@ -2,6 +2,8 @@
 # Builds the program and its tests, runs every test under Mono and Xvfb, and ends with "N passed, N failed".
 set -e
 cd "$(dirname "$0")/.."
+# The comparison asks <tld>.whois-servers.net for domain ages: those names lead to the stand-in.
+grep -q "com.whois-servers.net" /etc/hosts || echo "127.0.0.1 com.whois-servers.net net.whois-servers.net jp.whois-servers.net" >> /etc/hosts
 dotnet build tests/RankTracker.Tests/RankTracker.Tests.vbproj -nologo -v q
 out=tests/RankTracker.Tests/bin/Debug/net48
 set +e

@@ -523,7 +523,7 @@ Partial Public Class MainForm
             wbDetG.CachedCopyUrl = CheckYahooListing(wbDetG.Url)
             wbDetG.Rank = GetDomainAge(wbDetG.Url)
 
-            gui.OwnRankValue.Text = wbDetG.Summary
+            gui.OwnRankValue.Text = IIf(GoogleCompareRadio.Checked, wbDetG.Summary, wbDetG.Snippet)
             gui.OwnPageRankValue.Text = wbDetG.Domain
             gui.OwnGoogleLinksValue.Text = wbDetG.Breadcrumb
             gui.OwnYahooLinksValue.Text = wbDetG.Language
@@ -571,6 +571,9 @@ Partial Public Class MainForm
             Next
 
             'データグリッドビューの一行目を選択
+            ' The grid selects its first row as it is added, still empty; selecting it again after
+            ' a clear raises SelectionChanged, so that its details are shown.
+            gui.ComparisonGrid.ClearSelection()
             gui.ComparisonGrid.Rows.Item(0).Selected = True
 
         Catch ex As Exception

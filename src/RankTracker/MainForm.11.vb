@@ -66,7 +66,7 @@ Partial Public Class MainForm
             chunk = chunk.Substring(chunk.IndexOf("<a href="""))
             chunk = chunk.Substring(0, chunk.IndexOf(">"))
             chunk = chunk.Substring(chunk.IndexOf("""") + 1)
-            chunk = chunk.Substring(0, chunk.IndexOf("""") - 1)
+            chunk = chunk.Substring(0, chunk.IndexOf(""""))
             page.Url = chunk
             ' Keys run 1 to 5 in page order, so the key is the rank.
             results.Add(index, page)
@@ -132,15 +132,16 @@ Partial Public Class MainForm
             chunk = chunk.Substring(chunk.IndexOf("<a href="""))
             chunk = chunk.Substring(0, chunk.IndexOf(">"))
             chunk = chunk.Substring(chunk.IndexOf("""") + 1)
-            chunk = chunk.Substring(0, chunk.IndexOf("""") - 1)
+            chunk = chunk.Substring(0, chunk.IndexOf(""""))
             page.Url = chunk
             results.Add(index, page)
         Next
     End Sub
 
     Private Sub OnResultSelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectionGrid.SelectionChanged
-        ' SelectionChanged also fires when the selection is emptied, and then SelectedRows(0)
-        ' throws.
+        ' SelectionChanged also fires when the selection is emptied (under Mono at each click on
+        ' another row, before the new row is selected), and then there is nothing to show.
+        If SelectionGrid.SelectedRows.Count = 0 Then Exit Sub
         ShowRowsMatching(CInt(SelectionGrid.SelectedRows(0).Cells(0).Value))
     End Sub
 
@@ -167,7 +168,9 @@ Partial Public Class MainForm
         ' DocumentCompleted can fire more than once per navigation, so only the first call is
         ' recorded; _isInitialized must be reset before the next page is read.
         If Not _isInitialized Then
-            _currentPage.LastModified = CStr(CompareWebBrowser.Document.DomDocument.LastModified)
+            ' Mono's HtmlDocument.DomDocument always throws (it has no mshtml), so the page's
+            ' document.lastModified is read through the page's script engine instead.
+            _currentPage.LastModified = CStr(CompareWebBrowser.Document.InvokeScript("eval", New Object() {"document.lastModified"}))
             _currentPage.DocumentTitle = CompareWebBrowser.DocumentTitle
             _pageHtml = CompareWebBrowser.Document.Body.InnerText
             _isInitialized = True

@@ -1,7 +1,8 @@
 ' Stands in for a browser engine for Mono's WebBrowser control, for running the program here:
 ' a fetched page as Mono.WebBrowser.DOM.IDocument, parsed by HtmlAgilityPack. It gives the
-' members that the program reads through the control (Body, Title, Url, Links, GetElementById);
-' the others do nothing.
+' members that the program reads through the control (Body, Title, Url, Links, GetElementById,
+' InvokeScript); the others do nothing.
+Imports System.Globalization
 Imports System.Net
 Imports HtmlAgilityPack
 Imports Mono.WebBrowser.DOM
@@ -13,9 +14,14 @@ Namespace Mono.WebKit
         Implements IDocument
 
         Private ReadOnly _html As New HtmlDocument()
+        Private ReadOnly _lastModified As DateTime
 
-        Public Sub New(ByVal url As String, ByVal text As String, ByVal isHtml As Boolean)
+        Public Sub New(ByVal url As String, ByVal text As String, ByVal isHtml As Boolean, Optional ByVal lastModified As String = Nothing)
             Me.Url = url
+            ' As a browser's document.lastModified: the answer's Last-Modified, else the time it loaded.
+            If Not DateTime.TryParse(lastModified, _lastModified) Then
+                _lastModified = DateTime.Now
+            End If
             If isHtml Then
                 _html.LoadHtml(text)
             Else
@@ -86,8 +92,12 @@ Namespace Mono.WebKit
             Return GetHashCode()
         End Function
 
+        ' A script the control hands to the page runs with Jint; the page's own scripts are not run,
+        ' and of the DOM it sees only document.lastModified, in the browser's form, local time.
         Public Function InvokeScript(ByVal script As String) As String Implements IDocument.InvokeScript
-            Return Nothing
+            Dim js As New Jint.Engine()
+            js.SetValue("document", New With {.lastModified = _lastModified.ToString("MM\/dd\/yyyy HH:mm:ss", CultureInfo.InvariantCulture)})
+            Return js.Evaluate(script).ToString()
         End Function
 
         Public Sub Write(ByVal text As String) Implements IDocument.Write

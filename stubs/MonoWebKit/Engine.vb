@@ -112,7 +112,7 @@ Namespace Mono.WebKit
                     If text = "" AndAlso failure <> "" Then
                         Return New Document(url, failure, False)
                     End If
-                    Return New Document(response.ResponseUri.AbsoluteUri, text, contentType = "" OrElse contentType.Contains("html"))
+                    Return New Document(response.ResponseUri.AbsoluteUri, text, contentType = "" OrElse contentType.Contains("html"), response.Headers("Last-Modified"))
                 End Using
             Catch ex As System.Exception
                 ' A page that cannot be had (connection refused, no such host) completes with the
