@@ -30,13 +30,10 @@ Namespace MSScriptControl
         Public Function Run(ByVal ProcedureName As String, ByVal ParamArray Parameters As Object()) As Object Implements ScriptControl.Run
             Dim values As New List(Of Object)
             For Each p In Parameters
-                Dim list = TryCast(p, IList)
-                If list Is Nothing Then
-                    values.Add(p)
-                Else
-                    ' A collection reaches the script as a COM object is read there: list(0) gives its first item.
-                    values.Add(New Func(Of Integer, Object)(Function(i) list(i)))
-                End If
+                ' The program hands over an ArrayList, which reaches the script as a COM object is read
+                ' there: list(0) gives its first item.
+                Dim list As IList = p
+                values.Add(New Func(Of Integer, Object)(Function(i) list(i)))
             Next
             Return _engine.Invoke(ProcedureName, values.ToArray()).ToObject()
         End Function

@@ -1,0 +1,31 @@
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class LinkCountTests
+
+    Private _form As RankTracker.MainForm
+    Private _server As Process
+
+    <TearDown>
+    Public Sub CloseForm()
+        CloseMainForm(_form)
+        StopSearchServer(_server)
+    End Sub
+
+    <Test>
+    Public Sub CheckFillsPageRankAndLinkCountsOfEachSite()
+        _server = StartSearchServer()
+        _form = OpenMainForm(SiteXml(ProxySettings(), "Tools", "http://www.seo-tools.example.com", "Check", "http://rank-check.example.jp",
+                                     "Unknown", "http://unknown.example.org"), EmptyWord)
+        Dim run As Button = Ctl(Of Button)(_form, "RunButton")
+        Dim grid As DataGridView = Ctl(Of DataGridView)(_form, "ToolsGrid")
+
+        Click(run)
+        Assert.That(run.Enabled, [Is].False)
+        Assert.That(WaitFor(Function() run.Enabled, 30), [Is].True)
+
+        Assert.That(Column(grid, 2), [Is].EqualTo({"5", "2", ""}))
+        Assert.That(Column(grid, 3), [Is].EqualTo({"5", "2", "0"}))
+        Assert.That(Column(grid, 4), [Is].EqualTo({"5", "2", "0"}))
+        Assert.That(Messages, [Is].Empty)
+    End Sub
+
+End Class
