@@ -395,7 +395,9 @@ Partial Public Class MainForm
         End If
 
 
-        ' Needs a selected row. Its first cell is used as the _itemTable key.
+        ' The selected row's first cell is used as the _itemTable key. Under Mono the selection
+        ' is emptied first at each click on another row, and then there is nothing to show.
+        If Me.ResultsGrid.SelectedRows.Count = 0 Then Exit Sub
         Me.ShowCachedKeyword(Me.ResultsGrid.SelectedRows(0).Cells(0).Value)
 
     End Sub

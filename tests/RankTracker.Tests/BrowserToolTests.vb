@@ -38,13 +38,10 @@ Public Class BrowserToolTests
         Return tab.Controls.OfType(Of DataGridView).Single()
     End Function
 
-    Private Sub Tick(ByVal timer As Timer)
-        GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(timer, {EventArgs.Empty})
-    End Sub
-
     <Test>
     Public Sub SearchButtonFillsTheSuggestionsOfTheTypedKeyword()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
+        OpenOtherTab(_form, "HelpTab")
         Click(SearchWordButton())
         Assert.That(Messages, [Is].EqualTo({"キーワードを入力してください。"}))
 
@@ -60,6 +57,7 @@ Public Class BrowserToolTests
     <Test>
     Public Sub AKeywordAskedBeforeAndASelectedOneShowFromTheCache()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
+        OpenOtherTab(_form, "HelpTab")
         SearchWord("SEO")
         SearchWord("温泉")
         Dim history As DataGridView = Ctl(Of DataGridView)(_form, "HistoryGrid")
@@ -81,6 +79,7 @@ Public Class BrowserToolTests
     <Test>
     Public Sub KeywordDensityCountsThePagesWordsWithMeCab()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
+        OpenOtherTab(_form, "ReportsTab2")
         Analyse("http://www.tabi-navi.example.co.jp/onsen/")
 
         Dim tab As TabPage = Ctl(Of TabControl)(_form, "SubTabControl").TabPages(0)
@@ -104,6 +103,7 @@ Public Class BrowserToolTests
     <Test>
     Public Sub KeywordDensityReadsALocalHtmlFileAsAPage()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
+        OpenOtherTab(_form, "ReportsTab2")
         Dim file As String = Path.Combine(AppFolder, "density.html")
         IO.File.WriteAllText(file, "<html><head><title>温泉の宿</title><script>var 旅館;</script></head><body><p>箱根の温泉</p></body></html>")
         Analyse(file)
@@ -116,6 +116,7 @@ Public Class BrowserToolTests
     <Test>
     Public Sub CheckAllAndUncheckAllSetThePartsOfSpeechThatDensityNeeds()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
+        OpenOtherTab(_form, "ReportsTab2")
         Click(Ctl(Of Button)(_form, "BrowseButton"))
         Ctl(Of TextBox)(_form, "CommentTextBox").Text = "http://www.tabi-navi.example.co.jp/onsen/"
 
@@ -131,6 +132,7 @@ Public Class BrowserToolTests
     <Test>
     Public Sub KeywordDensityWithoutMeCabAsksForIt()
         _form = OpenMainForm(SiteXml(""), EmptyWord)
+        OpenOtherTab(_form, "ReportsTab2")
         Ctl(Of TextBox)(_form, "CommentTextBox").Text = "http://www.tabi-navi.example.co.jp/onsen/"
         Click(Ctl(Of Button)(_form, "BrowseButton"))
         Assert.That(Messages, [Is].EqualTo({"Mecabをインストールしてください。"}))

@@ -25,12 +25,8 @@ Public Class ChartTests
             "<ITEM D=""2026/12/02"" G=""1"" Y=""12"" B=""5"" H=""-1"" GM=""-1"" YM=""-1"" /></ROOT>")
     End Sub
 
-    ''' <summary>As a user opens a chart tab: その他機能, the program's own wait there (RefreshTimer, ticked here), then the tab.</summary>
     Private Sub OpenTab(ByVal tab As String)
-        Ctl(Of TabControl)(_form, "MainTabs").SelectedTab = Ctl(Of TabPage)(_form, "AdvancedTab")
-        GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl(Of Timer)(_form, "RefreshTimer"), {EventArgs.Empty})
-        Ctl(Of TabControl)(_form, "SecondaryTabs").SelectedTab = Ctl(Of TabPage)(_form, tab)
-        Pump(50)
+        OpenOtherTab(_form, tab)
     End Sub
 
     Private Function ShownChart(ByVal group As String) As Chart

@@ -18,10 +18,7 @@ Public Class ComparisonTests
     Private Sub OpenComparisonTab(ByVal ParamArray sites() As String)
         _server = StartSearchServer(True)
         _form = OpenMainForm(SiteXml(ProxySettings(), sites), WordXml("1", "温泉", "2", "SEO", "2", "SEO ツール"))
-        Ctl(Of TabControl)(_form, "MainTabs").SelectedIndex = 1
-        GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Ctl(Of Timer)(_form, "RefreshTimer"), {EventArgs.Empty})
-        Ctl(Of TabControl)(_form, "SecondaryTabs").SelectedTab = Ctl(Of TabPage)(_form, "DetailsTabPage")
-        Pump(50)
+        OpenOtherTab(_form, "DetailsTabPage")
     End Sub
 
     ''' <summary>

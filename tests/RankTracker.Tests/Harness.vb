@@ -145,6 +145,20 @@ Public Module Harness
         Next
     End Sub
 
+    ''' <summary>Raises the timer's Tick, as when the time it waits for has passed.</summary>
+    Public Sub Tick(ByVal timer As Timer)
+        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(timer, {EventArgs.Empty})
+        Pump(20)
+    End Sub
+
+    ''' <summary>Opens a tab of その他機能 as a user does: その他機能, the program's sponsor wait there (RefreshTimer, its time passed), then the tab.</summary>
+    Public Sub OpenOtherTab(ByVal form As RankTracker.MainForm, ByVal tab As String)
+        Ctl(Of TabControl)(form, "MainTabs").SelectedTab = Ctl(Of TabPage)(form, "AdvancedTab")
+        Tick(Ctl(Of Timer)(form, "RefreshTimer"))
+        Ctl(Of TabControl)(form, "SecondaryTabs").SelectedTab = Ctl(Of TabPage)(form, tab)
+        Pump(50)
+    End Sub
+
     ''' <summary>The stand-in of the whole run (SearchStandIn); a test's own one gives way to it when stopped.</summary>
     Public RunServer As Process
     Public RunPort As Integer

@@ -20,4 +20,22 @@ Public Class StartupTests
         Assert.That(Messages, [Is].Empty)
     End Sub
 
+    <Test>
+    Public Sub OtherFeaturesOpenOnlyAfterTheSponsorWait()
+        _form = OpenMainForm(SiteXml(""), EmptyWord)
+        Dim wait As Timer = Ctl(Of Timer)(_form, "RefreshTimer")
+        Dim other As TabControl = Ctl(Of TabControl)(_form, "SecondaryTabs")
+        Ctl(Of TabControl)(_form, "MainTabs").SelectedTab = Ctl(Of TabPage)(_form, "AdvancedTab")
+        Assert.That(wait.Enabled, [Is].True)
+        Assert.That(wait.Interval, [Is].EqualTo(600000))
+
+        other.SelectedTab = Ctl(Of TabPage)(_form, "ReportsTab")
+        Assert.That(other.SelectedTab, [Is].SameAs(Ctl(Of TabPage)(_form, "ArchiveTab")))
+
+        Tick(wait)
+        other.SelectedTab = Ctl(Of TabPage)(_form, "ReportsTab")
+        Assert.That(other.SelectedTab, [Is].SameAs(Ctl(Of TabPage)(_form, "ReportsTab")))
+        Assert.That(wait.Enabled, [Is].False)
+    End Sub
+
 End Class
