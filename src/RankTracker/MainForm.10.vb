@@ -374,15 +374,15 @@ Partial Public Class MainForm
                 ' This rounds to the nearest ten, for example 17 becomes 20. CInt rounds halves to
                 ' even, so 25 becomes 20.
                 iiten = CInt(iiten / 10) * 10
-                If iiten < Me._searchCount Then
+                If iiten < Me.RankLimit Then
                     If iiten < chkkensuu Then
                         ' If the count has not changed since the previous page, that page added no
                         ' results and the search stops as 圏外.
                         If iiten <> kaisuu Then
                             kaisuu = iiten
-                            ' This floors to a multiple of _resultCount, for example 27 with 10
-                            ' gives 20.
-                            iiten = (Int(iiten / Me._resultCount)) * Me._resultCount
+                            ' Mobile pages hold ten results, so this floors to a multiple of ten,
+                            ' for example 27 gives 20.
+                            iiten = (Int(iiten / 10)) * 10
                         Else
                             _currentQuery.Detail20 = "圏外"
                             Return True

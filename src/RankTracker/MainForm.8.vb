@@ -650,6 +650,8 @@ Partial Public Class MainForm
                 For Each i_xmlNode As XmlElement In _xml_element.ChildNodes
 
                     _s_date = DateTime.Parse(i_xmlNode.Attributes("D").Value)
+                    ' Records after the end date are never read.
+                    If DateTime.Compare(_s_date, _last_date) > 0 Then Exit For
 
                     If DateTime.Compare(_output_date, _s_date) < 0 Then
                         If Me.ActiveCheckBox.Checked <> True Then
@@ -718,7 +720,6 @@ Partial Public Class MainForm
                     End If
 
 
-                    ' Records after the end date are never read.
                     If DateTime.Compare(_output_date, _last_date) > 0 Then
                         Exit For
                     End If
