@@ -48,11 +48,6 @@ Public Class RankCheckTests
         Assert.That(WaitFor(Function() Ctl(Of Button)(_form, "ClearButton2").Enabled, 60), [Is].True)
     End Sub
 
-    ''' <summary>Raises the timer's Tick, as its interval running out does.</summary>
-    Private Shared Sub Tick(ByVal timer As Timer)
-        GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(timer, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Accepts the program's save dialog, when it opens, with the given file; returns that file.</summary>
     Private Function SaveAs(ByVal name As String) As String
         Const flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
@@ -163,9 +158,7 @@ Public Class RankCheckTests
         Directory.CreateDirectory(Path.Combine(AppFolder, "Data"))
         IO.File.WriteAllText(Path.Combine(AppFolder, "Data", "1_1.xml"), "<ROOT>" & String.Concat({"02", "04", "07"}.Select(
             Function(d) "<ITEM D=""2024/01/" & d & """ G=""3"" Y=""4"" B=""5"" H=""6"" GM=""-1"" YM=""-1"" />")) & "</ROOT>")
-        Ctl(Of TabControl)(_form, "MainTabs").SelectedIndex = 1
-        Tick(Ctl(Of Timer)(_form, "RefreshTimer"))
-        Ctl(Of TabControl)(_form, "SecondaryTabs").SelectedTab = Ctl(Of TabPage)(_form, "GeneralTab2")
+        OpenOtherTab(_form, "GeneralTab2")
         Ctl(Of MonthCalendar)(_form, "EndCalendar").SetDate(New Date(2024, 1, startDay))
         Ctl(Of MonthCalendar)(_form, "StartCalendar").SetDate(New Date(2024, 1, 5))
         Ctl(Of CheckBox)(_form, "ActiveCheckBox").Checked = onlyDaysWithHistory
