@@ -21,6 +21,23 @@ Public Class StartupTests
     End Sub
 
     <Test>
+    Public Sub TheAboutItemShowsTheProgramsNameAndVersion()
+        _form = OpenMainForm(EmptySite, EmptyWord)
+        Dim shown As String = Nothing
+        Dim reader As New Timer With {.Interval = 20}
+        AddHandler reader.Tick, Sub()
+                                    Dim about As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso TypeOf f Is RankTracker.SiteForm)
+                                    If about Is Nothing Then Return
+                                    reader.Dispose()
+                                    shown = about.Text & "|" & about.Controls(0).Text
+                                    about.Close()
+                                End Sub
+        reader.Start()
+        Click(Ctl(Of ToolStripMenuItem)(_form, "ExitMenuItem"))
+        Assert.That(shown, [Is].EqualTo("RankTracker|RankTracker " & GetType(RankTracker.MainForm).Assembly.GetName().Version.ToString()))
+    End Sub
+
+    <Test>
     Public Sub OtherFeaturesOpenOnlyAfterTheSponsorWait()
         _form = OpenMainForm(SiteXml(""), EmptyWord)
         Dim wait As Timer = Ctl(Of Timer)(_form, "RefreshTimer")
