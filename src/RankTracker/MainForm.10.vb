@@ -179,6 +179,7 @@ Partial Public Class MainForm
             ' Standard output is read to the end before waiting, because a child that fills the
             ' pipe would block and both processes would wait forever.
             pr.WaitForExit()
+            pr.Dispose()
             ' Splitting on CR alone leaves the LF at the start of the next line, and the callers'
             ' Trim on the surface form removes it. On failure this returns Nothing, and the
             ' caller's For Each then throws into its own handler.
@@ -359,7 +360,7 @@ Partial Public Class MainForm
 
                 For j = 1 To UBound(datasp)
                     strnumP = datasp(j)
-                    ' A chunk without "</h3>" throws, and the outer handler then reports 圏外.
+                    ' A chunk without "</h3>" throws, and the outer handler then reports the error.
                     strnumP = strnumP.Substring(0, strnumP.IndexOf("</h3>"))
                     ' iiten is never reset between pages, so it is the absolute rank across all
                     ' pages fetched.
@@ -399,11 +400,12 @@ Partial Public Class MainForm
             Loop
 
         Catch ex As Exception
-            ' Every failure, whether network or parsing, is reported as 圏外 with an empty title and
-            ' still returns True.
-            _currentQuery.Detail20 = "圏外"
+            ' Every failure, whether network or parsing, is shown and returns False with the rank
+            ' left empty.
+            MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
+            _currentQuery.Detail20 = ""
             _currentQuery.Detail23 = ""
-            Return True
+            Return False
         End Try
 
     End Function

@@ -58,8 +58,8 @@ Partial Public Class MainForm
         response.Close()
         parts = Split(html, "<h3 class=""r")
         ' parts(0) holds the page text before the first result heading, so reading starts at 1; a
-        ' page with fewer than five headings leaves too few parts and this loop throws.
-        For index = 1 To 5
+        ' page with fewer than five headings gives as many results as it has.
+        For index = 1 To Math.Min(5, UBound(parts))
             page = New PageResult
             chunk = parts(index)
             chunk = chunk.Substring(0, chunk.IndexOf("</a>"))
@@ -122,10 +122,10 @@ Partial Public Class MainForm
         ' After the previous cut html starts at "<ol>", so the subtraction is zero and the cut
         ' ends just before "</ol>".
         html = html.Substring(0, html.IndexOf("</ol>") - html.IndexOf("<ol>"))
-        ' parts(0) is the "<ol>" prefix, so the loop below starts at 1 and needs five "<li>"
+        ' parts(0) is the "<ol>" prefix, so the loop below starts at 1 and reads up to five "<li>"
         ' entries.
         parts = Split(html, "<li>")
-        For index = 1 To 5
+        For index = 1 To Math.Min(5, UBound(parts))
             page = New PageResult
             chunk = parts(index)
             chunk = chunk.Substring(0, chunk.IndexOf("</a>"))

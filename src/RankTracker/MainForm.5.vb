@@ -13,12 +13,11 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
     Private Sub DeleteSiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton2.Click
-        If ResultsGrid2.RowCount = 0 Then
+        If ResultsGrid2.SelectedRows.Count = 0 Then
             Exit Sub
         End If
 
-        ' Index and id are read before the confirmation. SelectedRows(0) requires a selected row
-        ' whenever the grid is not empty.
+        ' Index and id are read before the confirmation, from the selected row.
         Dim ri As Integer = ResultsGrid2.SelectedRows(0).Index
         Dim sid As Integer = CInt(ResultsGrid2.SelectedRows(0).Cells(0).Value)
         Dim gid As Integer = 0

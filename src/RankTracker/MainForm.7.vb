@@ -336,8 +336,9 @@ Partial Public Class MainForm
             Dim strYahooResult As String
 
             ' Stage is set to 0 before the fetch. Each fetch function advances _checkStage only on
-            ' success; on failure it returns "ERROR" and leaves the stage as it was.
-            If _checkStage = 3 Then
+            ' success; on failure it returns "ERROR" and leaves the stage as it was. A failed rank
+            ' fetch leaves stage 0, which moves on to the next row as stage 3 does.
+            If _checkStage = 3 Or _checkStage = 0 Then
                 If ToolsGrid.Rows.Count > _pendingCount Then
                     _checkStage = 0
                     _currentMode = 1
@@ -488,7 +489,7 @@ Partial Public Class MainForm
             ' _us moves negatives into 0 to 2^32-1.
             test.AddCode(js.ToString)
             ch = CStr(test.Run("getPageRank", args))
-            url = "http://www.google.co.jp/search?client=navclient-auto&features=Rank&q=info:" & strUrl & "&ch=" & ch
+            url = "http://www.google.co.jp/search?client=navclient-auto&features=Rank&q=info:" & HttpUtility.UrlEncode(strUrl) & "&ch=" & ch
             Dim enc As Encoding = Encoding.GetEncoding("Shift_JIS")
             Dim objWReq As WebRequest = WebRequest.Create(url)
             ' ProxyMode "2" sends the request with no proxy and "3" uses ProxyHost:ProxyPort. Any
@@ -668,6 +669,7 @@ Partial Public Class MainForm
             newwind.ChartGroup.Controls.Add(graphChart)
             newwind.Show(Me)
         Else
+            If _chartSecondary IsNot Nothing Then _chartSecondary.Dispose()
             Me.FilterGroup.Controls.Clear()
             Me.FilterGroup.Controls.Add(graphChart)
             _chartSecondary = graphChart

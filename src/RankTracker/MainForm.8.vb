@@ -539,7 +539,7 @@ Partial Public Class MainForm
                 Dim _col_value As String
 
                 ' Written in Shift_JIS. Append is False, so an existing file is overwritten.
-                Dim sw As New StreamWriter(_file_name, False, objSJISEncoding)
+                Using sw As New StreamWriter(_file_name, False, objSJISEncoding)
 
                 _col_value = ""
                 ' The header and the rows use the same Visible test, so hidden rank columns are
@@ -569,7 +569,7 @@ Partial Public Class MainForm
                     sw.Write(vbCrLf) 'CR+LF
                 Next
 
-                sw.Close()
+                End Using
                 MsgBox(_file_name & "を出力しました。")
             End If
         Catch ex As Exception
@@ -611,7 +611,7 @@ Partial Public Class MainForm
                 Dim _s_date As DateTime
                 Dim _last_date As DateTime
                 Dim objSJISEncoding As Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
-                Dim sw As New StreamWriter(_file_name, False, objSJISEncoding)
+                Using sw As New StreamWriter(_file_name, False, objSJISEncoding)
                 Dim _str As String
                 _str = """日付"",""Google順位"",""Yahoo順位"",""Bing順位"",""Baidu順位"",""Googleモバイル順位"",""Yahooモバイル順位"""
 
@@ -743,7 +743,7 @@ Partial Public Class MainForm
                     End If
                 End If
 
-                sw.Close()
+                End Using
                 MsgBox(_file_name & "を出力しました。")
             End If
         Catch ex As Exception

@@ -153,7 +153,7 @@ Partial Public Class MainForm
 
                     ' Only the title block up to the first "</h3>" is matched against the domain,
                     ' so snippet text cannot count as a hit. If "</h3>" is missing, IndexOf gives
-                    ' -1, Substring throws, and the outer Catch records 圏外.
+                    ' -1, Substring throws, and the outer Catch reports the error.
                     strBufBef = strBufBef.Substring(0, strBufBef.IndexOf("</h3>"))
                     ' Running 1-based rank across all pages. It is not reset per page.
                     searchAft += 1
@@ -195,11 +195,13 @@ Partial Public Class MainForm
 
 
         Catch ex As Exception
-            ' Any network or parsing exception is reported as 圏外 with an empty title. Every exit
-            ' of this function returns True, so the result is read only from the Detail fields.
-            _currentQuery.Detail4 = "圏外"
+            ' Any network or parsing exception is shown and returns False with the rank left empty.
+            ' Every other exit of this function returns True, so the result is read only from the
+            ' Detail fields.
+            MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
+            _currentQuery.Detail4 = ""
             _currentQuery.Detail7 = ""
-            fl = True
+            fl = False
             Return fl
 
         Finally
@@ -296,7 +298,7 @@ Partial Public Class MainForm
                 myRes.Close()
 
                 ' The header before the first "<ol>" holds the count. Without "<ol>", Substring
-                ' throws and the Catch records 圏外.
+                ' throws and the Catch reports the error.
                 strBuf = result.Substring(0, result.IndexOf("<ol>"))
 
                 result = result.Substring(result.IndexOf("<ol>"))
@@ -345,7 +347,7 @@ Partial Public Class MainForm
                     searchAft += 1
                     If strBuf.IndexOf(subDomain) > -1 Then
                         ' The title is cut at the first "<div>" after the match. If "<div>" is
-                        ' missing, the Catch records 圏外.
+                        ' missing, the Catch reports the error.
                         strBuf = strBuf.Substring(0, strBuf.IndexOf("<div>"))
                         _currentQuery.Detail8 = CType(searchAft, String)
                         _currentQuery.Detail11 = StripTags(strBuf)
@@ -370,9 +372,10 @@ Partial Public Class MainForm
             Loop
 
         Catch ex As Exception
-            _currentQuery.Detail8 = "圏外"
+            MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
+            _currentQuery.Detail8 = ""
             _currentQuery.Detail11 = ""
-            fl = True
+            fl = False
             Return fl
 
         Finally
@@ -544,9 +547,10 @@ Partial Public Class MainForm
             Loop
 
         Catch ex As Exception
-            _currentQuery.Detail12 = "圏外"
+            MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
+            _currentQuery.Detail12 = ""
             _currentQuery.Detail15 = ""
-            fl = True
+            fl = False
             Return fl
 
         Finally
@@ -720,9 +724,10 @@ Partial Public Class MainForm
             Loop
 
         Catch ex As Exception
-            _currentQuery.Detail16 = "圏外"
+            MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
+            _currentQuery.Detail16 = ""
             _currentQuery.Detail19 = ""
-            fl = True
+            fl = False
             Return fl
 
         Finally

@@ -64,12 +64,21 @@ Public Class RankComparisonControl
 
         Dim teibunshiVal As Integer
 
-        ' Returns before any difference is recomputed, so the difference labels keep their old
-        ' values.
+        ' The differences of the row shown before are cleared first, so none is left beside this row.
+        Me.DifferenceRankValue.Text = ""
+        Me.DifferencePageRankValue.Text = ""
+        Me.DifferenceGoogleLinksValue.Text = ""
+        Me.DifferenceYahooLinksValue.Text = ""
+        Me.DifferenceDomainAgeValue.Text = ""
+        Me.DifferenceLastUpdatedValue.Text = ""
+        Me.DifferenceYahooCategoryValue.Text = ""
+        Me.DifferenceKeywordValue.Text = ""
+
+        ' Returns before any difference is computed, so the difference labels stay empty.
         If Me.SelectedRankValue.Text = "" Then Exit Sub
 
         ' Sections run in order and share one Catch, so the first value that fails to parse ends
-        ' the pass silently. Later difference labels keep their previous text.
+        ' the pass silently. Later difference labels stay empty.
         Try
             '順位(google)
             If Not IsNumeric(Me.OwnRankValue.Text) Then

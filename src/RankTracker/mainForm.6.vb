@@ -129,8 +129,7 @@ Partial Public Class MainForm
 
       dt.Cells(2).Value = wkWord
       wkrow.Cells(4).Value = wkWord
-      ' Clears result cells 5–16 and 21–28. Columns 17–20, the Baidu group in
-      ' ApplyColumnVisibility, are left as they are.
+      ' Clears result cells 5–28.
       wkrow.Cells(5).Value = ""
       wkrow.Cells(6).Value = ""
       wkrow.Cells(7).Value = ""
@@ -143,6 +142,10 @@ Partial Public Class MainForm
       wkrow.Cells(14).Value = ""
       wkrow.Cells(15).Value = ""
       wkrow.Cells(16).Value = ""
+      wkrow.Cells(17).Value = ""
+      wkrow.Cells(18).Value = ""
+      wkrow.Cells(19).Value = ""
+      wkrow.Cells(20).Value = ""
       wkrow.Cells(21).Value = ""
       wkrow.Cells(22).Value = ""
       wkrow.Cells(23).Value = ""
@@ -494,7 +497,7 @@ Partial Public Class MainForm
 
   Private Sub ShowRankChart(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopButton.Click
 
-    If SummaryGrid.SelectedRows.Count = 0 Then
+    If SummaryGrid.SelectedRows.Count = 0 Or DetailsGrid.SelectedRows.Count = 0 Then
       MsgBox("検索キーワードを選択してください。")
       Return
     End If
@@ -506,8 +509,8 @@ Partial Public Class MainForm
   End Sub
 
   ''' <summary>
-  ''' Needs a selected row in both DetailsGrid and SummaryGrid for the title, but ShowRankChart
-  ''' checks only SummaryGrid.
+  ''' Needs a selected row in both DetailsGrid and SummaryGrid for the title, as ShowRankChart
+  ''' checks.
   ''' </summary>
   Private Sub ConfigureChart(ByRef line As dotnetCHARTING.WinForms.Chart)
 
@@ -592,6 +595,7 @@ Partial Public Class MainForm
       asd.Show(Me)
     Else
       '普通にウィンドウに表示
+      If _chartPrimary IsNot Nothing Then _chartPrimary.Dispose()
       LogGroup.Controls.Clear()
       LogGroup.Controls.Add(Chart1)
       ' Only the in-window chart is kept here; a chart in a separate window lives in its

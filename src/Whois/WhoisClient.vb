@@ -14,7 +14,7 @@ Public Class WhoisClient
 
         Dim dotIndex As Integer = domain.LastIndexOf(".")
 
-        If dotIndex < 0 OrElse dotIndex = domain.Length Then
+        If dotIndex < 0 OrElse dotIndex = domain.Length - 1 Then
             Throw New ArgumentException()
         End If
 

@@ -246,7 +246,7 @@ Module SearchServer
         Return If(Integer.TryParse(Arg(q, key, ""), n), n, def)
     End Function
 
-    ' A parameter whose value is a URL the program puts in unencoded (q=info:http://..., p=http://...):
+    ' A parameter whose value is a URL, which the program may put in unencoded (p=http://...):
     ' everything up to the next parameter that the program appends.
     Function RawArg(ByVal text As String, ByVal key As String) As String
         Dim k = ("&" & text).IndexOf("&" & key & "=")

@@ -102,11 +102,13 @@ Public Class ChartTests
         OpenWithHistory()
         OpenTab("ReportsTab")
         Click(Ctl(Of Button)(_form, "ThirdButton"))
+        Ctl(Of DataGridView)(_form, "DetailsGrid").ClearSelection()
+        Click(Ctl(Of Button)(_form, "StopButton"))
         OpenTab("HistoryTab")
         Click(Ctl(Of Button)(_form, "SearchButton"))
         Click(Ctl(Of Button)(_form, "FourthButton"))
 
-        Assert.That(Messages, [Is].EqualTo({"グラフが表示されていません。", "検索キーワードを選択してください。", "グラフが表示されていません。"}))
+        Assert.That(Messages, [Is].EqualTo({"グラフが表示されていません。", "検索キーワードを選択してください。", "検索キーワードを選択してください。", "グラフが表示されていません。"}))
     End Sub
 
     ''' <summary>

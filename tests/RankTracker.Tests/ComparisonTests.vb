@@ -22,13 +22,13 @@ Public Class ComparisonTests
     End Sub
 
     ''' <summary>
-    ''' Picks the second site as the user does and clicks 解析実行; returns the new result tab's control.
+    ''' Picks the site in the given row as the user does and clicks 解析実行; returns the new result tab's control.
     ''' The program waits for each page without a limit: past 30 seconds its waits are ended, so that
     ''' a page that never completes fails the test instead of hanging it.
     ''' </summary>
-    Private Function AnalyseSecondSite() As RankTracker.RankComparisonControl
+    Private Function AnalyseSite(ByVal row As Integer) As RankTracker.RankComparisonControl
         Dim sites As DataGridView = Ctl(Of DataGridView)(_form, "SelectionGrid")
-        sites.CurrentCell = sites.Rows(1).Cells(1)
+        sites.CurrentCell = sites.Rows(row).Cells(1)
         Pump(50)
         Dim deadline As DateTime = DateTime.Now.AddSeconds(30)
         Using watchdog As New Timer With {.Interval = 100, .Enabled = True}
@@ -63,7 +63,7 @@ Public Class ComparisonTests
     <Test>
     Public Sub AnalyseListsTheTopFivePagesOfTheSitesKeywordAndARowShowsItsDifferences()
         OpenComparisonTab("Travel", "http://travel-guide.example.net/", "SEO Tools", "http://www.seo-tools.example.com/")
-        Dim result As RankTracker.RankComparisonControl = AnalyseSecondSite()
+        Dim result As RankTracker.RankComparisonControl = AnalyseSite(1)
         Dim words As DataGridView = Ctl(Of DataGridView)(_form, "MainGrid")
         Assert.That(words.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells(2).Value), [Is].EqualTo({"SEO", "SEO ツール"}))
         Assert.That(Ctl(Of TabControl)(_form, "CompareTabs").SelectedTab.Text, [Is].EqualTo("SEO Tools - SEO"))
@@ -86,6 +86,10 @@ Public Class ComparisonTests
         rows.CurrentCell = rows.Rows(2).Cells(0)
         Assert.That(Shown(result, "SelectedRankValue", "DifferenceRankValue", "DifferenceDomainAgeValue", "DifferenceLastUpdatedValue", "DifferenceKeywordValue"),
                     [Is].EqualTo({"3", "0 Blue", "+ 0年0ヶ月 Blue", "0日 Blue", ":0.00%　SEO:0.00%　 ControlText"}))
+        ' A row whose date the user has emptied shows no difference from the row before.
+        rows.Rows(3).Cells(10).Value = ""
+        rows.CurrentCell = rows.Rows(3).Cells(0)
+        Assert.That(Ctl(Of Label)(result, "DifferenceLastUpdatedValue").Text, [Is].Empty)
         Assert.That(Messages, [Is].Empty)
     End Sub
 
@@ -93,10 +97,18 @@ Public Class ComparisonTests
     Public Sub AnalyseOnYahooReadsYahoosResultsAndTheSitesYahooRank()
         OpenComparisonTab("Travel", "http://travel-guide.example.net/", "SEO Tools", "http://www.seo-tools.example.com/")
         Ctl(Of RadioButton)(_form, "ThirdRadioButton").Checked = True
-        Dim result As RankTracker.RankComparisonControl = AnalyseSecondSite()
+        Dim result As RankTracker.RankComparisonControl = AnalyseSite(1)
         Assert.That(Column(Grid(result), 1), [Is].EqualTo({"http://cooking-lab.example.com/seo-for-food-blogs/", "http://rank-check.example.jp/", "http://www.seo-tools.example.com/",
                                                            "http://rank-check.example.jp/blog/", "http://www.seo-tools.example.com/keyword/"}))
         Assert.That(Shown(result, "EngineValue", "OwnRankValue"), [Is].EqualTo({"Yahoo", "3"}))
+    End Sub
+
+    <Test>
+    Public Sub AKeywordWithFewerThanFivePagesListsThosePages()
+        OpenComparisonTab("Tabi", "http://www.tabi-navi.example.co.jp/", "SEO Tools", "http://www.seo-tools.example.com/")
+        Dim result As RankTracker.RankComparisonControl = AnalyseSite(0)
+        Assert.That(Column(Grid(result), 1), [Is].EquivalentTo({"http://www.tabi-navi.example.co.jp/", "http://www.tabi-navi.example.co.jp/onsen/"}))
+        Assert.That(Messages, [Is].Empty)
     End Sub
 
     <Test>
@@ -109,7 +121,7 @@ Public Class ComparisonTests
         Assert.That(Ctl(Of TabControl)(_form, "CompareTabs").TabCount, [Is].EqualTo(0))
 
         ' The own page answers 404, WHOIS has no match and the directory no entry.
-        Dim result As RankTracker.RankComparisonControl = AnalyseSecondSite()
+        Dim result As RankTracker.RankComparisonControl = AnalyseSite(1)
         Assert.That(Shown(result, "OwnRankValue", "OwnDomainAgeValue", "OwnYahooCategoryValue", "OwnKeywordValue"), [Is].EqualTo({"圏外", "-", "登録なし", ":0.00%　SEO:0.00%　"}))
         Assert.That(DateTime.Now - DateTime.Parse(Ctl(Of Label)(result, "OwnLastUpdatedValue").Text, CultureInfo.InvariantCulture), [Is].LessThan(TimeSpan.FromMinutes(1)))
         Assert.That(Shown(result, "DifferenceRankValue", "DifferenceDomainAgeValue", "DifferenceYahooCategoryValue"),

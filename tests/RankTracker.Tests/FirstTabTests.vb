@@ -136,6 +136,11 @@ Public Class FirstTabTests
         Assert.That(Column(Grid("ResultsGrid2"), 2), [Is].EqualTo({"Alpha", "Beta 2"}))
         Assert.That(Items("site.xml", "SiteConfig/Site/Item", "name"), [Is].EqualTo({"Alpha", "Beta 2"}))
 
+        ' With no site selected, 削除 deletes nothing.
+        Grid("ResultsGrid2").ClearSelection()
+        Click(Ctl(Of Button)(_form, "PrintButton2"))
+        Assert.That(Column(Grid("ResultsGrid2"), 2), [Is].EqualTo({"Alpha", "Beta 2"}))
+
         ' Deleting Alpha takes its keyword with it.
         Grid("ResultsGrid2").CurrentCell = Grid("ResultsGrid2").Rows(0).Cells(2)
         Click(Ctl(Of Button)(_form, "PrintButton2"))

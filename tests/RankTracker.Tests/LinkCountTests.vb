@@ -27,6 +27,12 @@ Public Class LinkCountTests
         Assert.That(Column(grid, 3), [Is].EqualTo({"5", "2", "0"}))
         Assert.That(Column(grid, 4), [Is].EqualTo({"5", "2", "0"}))
         Assert.That(Messages, [Is].Empty)
+
+        ' A rank request that fails (nothing listens at the proxy's port) marks its row and the check goes on to the end.
+        _form.ProxyPort = "1"
+        Click(run)
+        Assert.That(WaitFor(Function() run.Enabled, 30), [Is].True)
+        Assert.That(Column(grid, 2), [Is].EqualTo({"ERROR", "ERROR", "ERROR"}))
     End Sub
 
 End Class

@@ -90,6 +90,17 @@ Public Class RankCheckTests
     End Sub
 
     <Test>
+    Public Sub AFailedRankRequestIsShownAndLeavesTheRankUnsaved()
+        Dim grid = Open("<s_google>False</s_google><s_yahoo>False</s_yahoo><s_bing>False</s_bing><s_baidu>False</s_baidu>" & Mobile, Word(1, 1, "SEO", ""))
+        _form.ProxyPort = "1"
+        Click(Ctl(Of Button)(_form, "ClearButton2"))
+
+        Assert.That(WaitFor(Function() Messages.Count = 1, 30), [Is].True)
+        Assert.That(Column(grid, 21), [Is].EqualTo({""}))
+        Assert.That(Directory.Exists(Path.Combine(AppFolder, "Data")), [Is].False)
+    End Sub
+
+    <Test>
     Public Sub StopButtonHaltsARunningCheck()
         Dim grid = Open("", Word(1, 1, "SEO", ""), Word(2, 2, "温泉", ""))
         Click(Ctl(Of Button)(_form, "ClearButton2"))
