@@ -10,15 +10,15 @@ Namespace RankTracker
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub OnBrowserDocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles BrowserView.DocumentCompleted
+    Private Sub OnBrowserDocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles DensityBrowser.DocumentCompleted
         Dim lineData As String()
         Dim dictAtapyn As New Collections.Hashtable
 
         Try
-            ' The analysis runs only while BrowseButton is disabled, and the Finally block
+            ' The analysis runs only while AnalyzeButton is disabled, and the Finally block
             ' re-enables it, so only the first DocumentCompleted after a browse is analysed and
             ' later ones return here.
-            If BrowseButton.Enabled = True Then
+            If AnalyzeButton.Enabled = True Then
                 Exit Sub
             End If
 
@@ -28,7 +28,7 @@ Partial Public Class MainForm
 
             Dim strJ As String
             tempFilename = Me._mecabFolder & "\title.txt"
-            strJ = BrowserView.DocumentTitle
+            strJ = DensityBrowser.DocumentTitle
             ' MeCab reads the file in the encoding given by _mecabMojiCode, and False overwrites
             ' the previous title.txt instead of appending to it.
             Dim stwObj As New StreamWriter(tempFilename, False, Encoding.GetEncoding(Me._mecabMojiCode))
@@ -49,7 +49,7 @@ Partial Public Class MainForm
             Next
 
             tempFilename = Me._mecabFolder & "\body.txt"
-            Dim bodyText As String = BrowserView.Document.Body.InnerText
+            Dim bodyText As String = DensityBrowser.Document.Body.InnerText
             stwObj = New StreamWriter(tempFilename, False, Encoding.GetEncoding(Me._mecabMojiCode))
             stwObj.Write(bodyText)
             stwObj.Close()
@@ -105,8 +105,8 @@ Partial Public Class MainForm
             Next
             pnlTitle.Height = 60
 
-            ' The tab is named after the text chosen through OnBrowseClick.
-            tpanel.Text = CommentTextBox.Text
+            ' The tab is named after the text chosen through OnSelectFileClick.
+            tpanel.Text = SourceTextBox.Text
             dgvWordList.Dock = DockStyle.Fill
 
             dgvWordList.Columns.Add("キーワード", "キーワード")
@@ -151,13 +151,13 @@ Partial Public Class MainForm
             ' inside the panel.
             dgvWordList.BringToFront()
             lblBumon.BringToFront()
-            Me.SubTabControl.Controls.Add(tpanel)
-            Me.SubTabControl.SelectedTab = tpanel
+            Me.DensityLeftTabs.Controls.Add(tpanel)
+            Me.DensityLeftTabs.SelectedTab = tpanel
 
         Catch ex As Exception
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod.ToString & ":" & ex.Message)
         Finally
-            BrowseButton.Enabled = True
+            AnalyzeButton.Enabled = True
         End Try
     End Sub
 
@@ -193,58 +193,58 @@ Partial Public Class MainForm
         End Try
     End Function
 
-    Private Sub OnBrowseClick(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteButton.Click
-        If OpenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            CommentTextBox.Text = OpenDialog.FileName
+    Private Sub OnSelectFileClick(ByVal sender As Object, ByVal e As EventArgs) Handles SelectFileButton.Click
+        If SelectFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            SourceTextBox.Text = SelectFileDialog.FileName
         End If
     End Sub
 
-    Private Sub OnMoveTabToLeft(ByVal sender As Object, ByVal e As EventArgs) Handles PrintButton.Click
+    Private Sub OnMoveTabToRight(ByVal sender As Object, ByVal e As EventArgs) Handles MoveTabRightButton.Click
         ' Adding a TabPage to another control's Controls removes it from its current parent, so
         ' the tab is moved, not copied.
-        If SubTabControl.SelectedIndex > -1 Then
+        If DensityLeftTabs.SelectedIndex > -1 Then
             'TabPage を追加.
-            MainTabControl.Controls.Add(SubTabControl.SelectedTab)
+            DensityRightTabs.Controls.Add(DensityLeftTabs.SelectedTab)
         End If
     End Sub
 
-    Private Sub OnMoveTabToRight(ByVal sender As Object, ByVal e As EventArgs) Handles SaveButton.Click
-        If MainTabControl.SelectedIndex > -1 Then
+    Private Sub OnMoveTabToLeft(ByVal sender As Object, ByVal e As EventArgs) Handles MoveTabLeftButton.Click
+        If DensityRightTabs.SelectedIndex > -1 Then
             'TabPage を追加.
-            SubTabControl.Controls.Add(MainTabControl.SelectedTab)
+            DensityLeftTabs.Controls.Add(DensityRightTabs.SelectedTab)
         End If
     End Sub
 
-    Private Sub OnCheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles SecondButton.Click
-        FourthCheckBox.Checked = True
-        ThirdCheckBox.Checked = True
-        SecondCheckBox.Checked = True
-        FirstCheckBox.Checked = True
-        ThirteenthCheckBox.Checked = True
-        TwelfthCheckBox.Checked = True
-        EleventhCheckBox.Checked = True
-        TenthCheckBox.Checked = True
-        NinthCheckBox.Checked = True
-        EighthCheckBox.Checked = True
-        SeventhCheckBox.Checked = True
-        SixthCheckBox.Checked = True
-        FifthCheckBox.Checked = True
+    Private Sub OnCheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles CheckAllButton.Click
+        NounCheckBox.Checked = True
+        AdjectiveCheckBox.Checked = True
+        ParticleCheckBox.Checked = True
+        AdverbCheckBox.Checked = True
+        VerbCheckBox.Checked = True
+        AuxiliaryVerbCheckBox.Checked = True
+        SymbolCheckBox.Checked = True
+        PrefixCheckBox.Checked = True
+        ConjunctionCheckBox.Checked = True
+        AdnominalCheckBox.Checked = True
+        OtherCheckBox.Checked = True
+        InterjectionCheckBox.Checked = True
+        FillerCheckBox.Checked = True
     End Sub
 
-    Private Sub OnUncheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles FirstButton.Click
-        FourthCheckBox.Checked = False
-        ThirdCheckBox.Checked = False
-        SecondCheckBox.Checked = False
-        FirstCheckBox.Checked = False
-        ThirteenthCheckBox.Checked = False
-        TwelfthCheckBox.Checked = False
-        EleventhCheckBox.Checked = False
-        TenthCheckBox.Checked = False
-        NinthCheckBox.Checked = False
-        EighthCheckBox.Checked = False
-        SeventhCheckBox.Checked = False
-        SixthCheckBox.Checked = False
-        FifthCheckBox.Checked = False
+    Private Sub OnUncheckAllClick(ByVal sender As Object, ByVal e As EventArgs) Handles UncheckAllButton.Click
+        NounCheckBox.Checked = False
+        AdjectiveCheckBox.Checked = False
+        ParticleCheckBox.Checked = False
+        AdverbCheckBox.Checked = False
+        VerbCheckBox.Checked = False
+        AuxiliaryVerbCheckBox.Checked = False
+        SymbolCheckBox.Checked = False
+        PrefixCheckBox.Checked = False
+        ConjunctionCheckBox.Checked = False
+        AdnominalCheckBox.Checked = False
+        OtherCheckBox.Checked = False
+        InterjectionCheckBox.Checked = False
+        FillerCheckBox.Checked = False
     End Sub
 
     Private Function FetchRank() As Boolean
@@ -414,7 +414,7 @@ Partial Public Class MainForm
 
     End Function
 
-    Private Sub OnPrintChart1Click(ByVal sender As Object, ByVal e As EventArgs) Handles ThirdButton.Click
+    Private Sub OnPrintChart1Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintChartButton.Click
 
         If _chartPrimary Is Nothing Then
             MessageBox.Show("グラフが表示されていません。")
@@ -434,7 +434,7 @@ Partial Public Class MainForm
         canvasGraph.DrawImage(bmpImage, 0, 0, bmpImage.Width, bmpImage.Height)
     End Sub
 
-    Private Sub OnPrintChart2Click(ByVal sender As Object, ByVal e As EventArgs) Handles FourthButton.Click
+    Private Sub OnPrintChart2Click(ByVal sender As Object, ByVal e As EventArgs) Handles PrintKeywordChartButton.Click
 
         If _chartSecondary Is Nothing Then
             MessageBox.Show("グラフが表示されていません。")
@@ -452,7 +452,7 @@ Partial Public Class MainForm
         canvasGraph.DrawImage(bmpImage, 0, 0, bmpImage.Width, bmpImage.Height)
     End Sub
 
-    Private Sub OnAnalyzeKeywordClick(ByVal sender As Object, ByVal e As EventArgs) Handles FifthButton.Click
+    Private Sub OnAnalyzeKeywordClick(ByVal sender As Object, ByVal e As EventArgs) Handles AnalyzeComparisonButton.Click
         'GoogleとYahooのチェックされている行の検索結果サイトの文字列を抽出し、キーワードを解析する
 
         Dim datagrow As DataGridViewRow
@@ -464,27 +464,27 @@ Partial Public Class MainForm
         Dim dictG As Dictionary(Of Integer, PageResult)
 
         Try
-            If MainGrid.SelectedRows.Item(0).Visible = False Then
+            If ComparisonKeywordGrid.SelectedRows.Item(0).Visible = False Then
                 MsgBox("キーワードを選択してください。")
                 Exit Sub
             End If
             ' The button stays disabled during the DoEvents calls below so the handler cannot run
             ' twice. Finally re-enables it, even after Exit Sub.
-            FifthButton.Enabled = False
+            AnalyzeComparisonButton.Enabled = False
 
             tPage.Controls.Add(gui)
             gui.Dock = DockStyle.Fill
             ' Inserting at index 0 puts the newest comparison first.
-            CompareTabs.TabPages.Insert(0, tPage)
-            CompareTabs.SelectedIndex = 0
+            ComparisonTabs.TabPages.Insert(0, tPage)
+            ComparisonTabs.SelectedIndex = 0
             ' This lets the new tab paint before the long network work blocks the UI.
             Application.DoEvents()
 
-            i = MainGrid.SelectedRows.Item(0).Index
+            i = ComparisonKeywordGrid.SelectedRows.Item(0).Index
 
             gui.ClearResults()
-            gui.KeywordValue.Text = MainGrid.Rows(i).Cells(2).Value.ToString
-            tPage.Text = SelectionGrid.Rows(SelectionGrid.SelectedRows.Item(0).Index).Cells(1).Value.ToString & " - " & MainGrid.Rows(MainGrid.SelectedRows.Item(0).Index).Cells(2).Value.ToString
+            gui.KeywordValue.Text = ComparisonKeywordGrid.Rows(i).Cells(2).Value.ToString
+            tPage.Text = ComparisonSiteGrid.Rows(ComparisonSiteGrid.SelectedRows.Item(0).Index).Cells(1).Value.ToString & " - " & ComparisonKeywordGrid.Rows(ComparisonKeywordGrid.SelectedRows.Item(0).Index).Cells(2).Value.ToString
 
             If GoogleCompareRadio.Checked = True Then
                 gui.EngineValue.Text = "Google"
@@ -495,9 +495,9 @@ Partial Public Class MainForm
 
             ' These fields are filled before the rank check, and FetchRank reads Detail2 and
             ' Detail3 from here.
-            _currentQuery.Detail1 = MainGrid.Rows(i).Cells(0).Value.ToString
-            _currentQuery.Detail2 = MainGrid.Rows(i).Cells(1).Value.ToString
-            _currentQuery.Detail3 = MainGrid.Rows(i).Cells(2).Value.ToString
+            _currentQuery.Detail1 = ComparisonKeywordGrid.Rows(i).Cells(0).Value.ToString
+            _currentQuery.Detail2 = ComparisonKeywordGrid.Rows(i).Cells(1).Value.ToString
+            _currentQuery.Detail3 = ComparisonKeywordGrid.Rows(i).Cells(2).Value.ToString
 
             wbDetG = New PageResult
 
@@ -581,16 +581,16 @@ Partial Public Class MainForm
         Catch ex As Exception
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod.ToString & ":" & ex.Message)
         Finally
-            FifthButton.Enabled = True
+            AnalyzeComparisonButton.Enabled = True
         End Try
 
     End Sub
 
     Private Sub FetchPageDetails(ByRef page As PageResult)
-        ' Only the part of speech named by FourthCheckBox is counted, and this replaces the list
+        ' Only the part of speech named by NounCheckBox is counted, and this replaces the list
         ' that the browser handler also reads.
         _extractedWords = New List(Of String)
-        _extractedWords.Add(FourthCheckBox.Text)
+        _extractedWords.Add(NounCheckBox.Text)
 
         Dim rcStr As String
         Dim dictprefG As New Dictionary(Of String, String)
@@ -603,7 +603,7 @@ Partial Public Class MainForm
             _currentPage = page
             ' The blank page is waited for in full before the real URL is loaded. Both waits end
             ' only when _isInitialized turns True.
-            Me.CompareWebBrowser.Navigate("")
+            Me.ComparisonBrowser.Navigate("")
 
             Do
                 If _isInitialized = True Then
@@ -615,7 +615,7 @@ Partial Public Class MainForm
 
             _pageHtml = ""
             _isInitialized = False
-            Me.CompareWebBrowser.Navigate(page.Url)
+            Me.ComparisonBrowser.Navigate(page.Url)
 
             Do
                 If _isInitialized = True Then
@@ -633,11 +633,11 @@ Partial Public Class MainForm
 
             Dim tempFilename As String
             Dim titleStr As String
-            i = MainGrid.SelectedRows.Item(0).Index
+            i = ComparisonKeywordGrid.SelectedRows.Item(0).Index
             Dim stwObj As StreamWriter
             ' The selected row's keyword is written to title.txt and tokenized. Each token starts
             ' at 0, and only those tokens are counted in the page.
-            txtI = MainGrid.Rows(i).Cells(2).Value.ToString
+            txtI = ComparisonKeywordGrid.Rows(i).Cells(2).Value.ToString
             tempFilename = Me._mecabFolder & "\title.txt"
 
             stwObj = New StreamWriter(tempFilename, False, System.Text.Encoding.GetEncoding(Me._mecabMojiCode))

@@ -24,10 +24,10 @@ Partial Public Class MainForm
         Dim query As String = ""
 
         results.Clear()
-        ' Needs a selected row in MainGrid whose third cell holds the keywords; with no selection,
+        ' Needs a selected row in ComparisonKeywordGrid whose third cell holds the keywords; with no selection,
         ' SelectedRows(0) throws.
-        rowIndex = MainGrid.SelectedRows(0).Index
-        keywords = MainGrid.Rows(rowIndex).Cells(2).Value.ToString()
+        rowIndex = ComparisonKeywordGrid.SelectedRows(0).Index
+        keywords = ComparisonKeywordGrid.Rows(rowIndex).Cells(2).Value.ToString()
         words = Split(keywords, " ")
         Dim word As String
         Dim page As PageResult
@@ -92,8 +92,8 @@ Partial Public Class MainForm
 
         query = ""
         results.Clear()
-        rowIndex = MainGrid.SelectedRows(0).Index
-        keywords = MainGrid.Rows(rowIndex).Cells(2).Value.ToString()
+        rowIndex = ComparisonKeywordGrid.SelectedRows(0).Index
+        keywords = ComparisonKeywordGrid.Rows(rowIndex).Cells(2).Value.ToString()
         words = Split(keywords, " ")
         Dim word As String
         Dim page As PageResult
@@ -138,18 +138,18 @@ Partial Public Class MainForm
         Next
     End Sub
 
-    Private Sub OnResultSelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectionGrid.SelectionChanged
+    Private Sub OnComparisonSiteSelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComparisonSiteGrid.SelectionChanged
         ' SelectionChanged also fires when the selection is emptied (under Mono at each click on
         ' another row, before the new row is selected), and then there is nothing to show.
-        If SelectionGrid.SelectedRows.Count = 0 Then Exit Sub
-        ShowRowsMatching(CInt(SelectionGrid.SelectedRows(0).Cells(0).Value))
+        If ComparisonSiteGrid.SelectedRows.Count = 0 Then Exit Sub
+        ShowRowsMatching(CInt(ComparisonSiteGrid.SelectedRows(0).Cells(0).Value))
     End Sub
 
     Private Sub ShowRowsMatching(ByVal id As Integer)
         Dim selectedFirst As Boolean = False
         Dim row As System.Windows.Forms.DataGridViewRow
-        For Each row In MainGrid.Rows
-            ' Column 1 of MainGrid holds the id that column 0 of SelectionGrid shows; unmatched
+        For Each row In ComparisonKeywordGrid.Rows
+            ' Column 1 of ComparisonKeywordGrid holds the id that column 0 of ComparisonSiteGrid shows; unmatched
             ' rows are hidden, not removed.
             If CInt(row.Cells(1).Value) = id Then
                 row.Visible = True
@@ -164,30 +164,30 @@ Partial Public Class MainForm
         Next
     End Sub
 
-    Private Sub OnDocumentCompleted2(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles CompareWebBrowser.DocumentCompleted
+    Private Sub OnComparisonPageCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles ComparisonBrowser.DocumentCompleted
         ' DocumentCompleted can fire more than once per navigation, so only the first call is
         ' recorded; _isInitialized must be reset before the next page is read.
         If Not _isInitialized Then
             ' Mono's HtmlDocument.DomDocument always throws (it has no mshtml), so the page's
             ' document.lastModified is read through the page's script engine instead.
-            _currentPage.LastModified = CStr(CompareWebBrowser.Document.InvokeScript("eval", New Object() {"document.lastModified"}))
-            _currentPage.DocumentTitle = CompareWebBrowser.DocumentTitle
-            _pageHtml = CompareWebBrowser.Document.Body.InnerText
+            _currentPage.LastModified = CStr(ComparisonBrowser.Document.InvokeScript("eval", New Object() {"document.lastModified"}))
+            _currentPage.DocumentTitle = ComparisonBrowser.DocumentTitle
+            _pageHtml = ComparisonBrowser.Document.Body.InnerText
             _isInitialized = True
         End If
     End Sub
 
     ''' <summary>
-    ''' Runs on every SearchTimer tick and skips the tick while _isBusy2 is set.
+    ''' Runs on every AutoSearchTimer tick and skips the tick while _isBusy2 is set.
     ''' </summary>
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoSearchTimer.Tick
+    Private Sub OnAutoSearchTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoSearchTimer.Tick
         Try
             If Not _isBusy2 Then
                 _closeRequested = False
                 ' Visible rows are cleared before the new search so stale ranks are not mixed with
                 ' new ones.
                 ClearVisibleRows(ClearButton, System.EventArgs.Empty)
-                BeginSearch(ClearButton2, System.EventArgs.Empty)
+                BeginSearch(SearchButton, System.EventArgs.Empty)
                 ScheduleAutoSearch()
             End If
         Catch ex As Exception
@@ -197,7 +197,7 @@ Partial Public Class MainForm
     Private Sub ClearVisibleRows(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearButton.Click
         Dim row As System.Windows.Forms.DataGridViewRow
         ' Only rows left visible by the filter are cleared; hidden rows keep their values.
-        For Each row In FilterGrid.Rows
+        For Each row In ResultsGrid.Rows
             If row.Visible Then
                 ' Column 6 and every fourth column after it up to 26 are left untouched.
                 row.Cells(5).Value = ""

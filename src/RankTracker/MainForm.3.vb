@@ -9,11 +9,10 @@ Namespace RankTracker
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents SplitContainer As System.Windows.Forms.SplitContainer
     Friend WithEvents GoogleCompareRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents CompareGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents CompareTabs As System.Windows.Forms.TabControl
-    Friend WithEvents CompareWebBrowser As System.Windows.Forms.WebBrowser
+    Friend WithEvents ComparisonResultGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents ComparisonTabs As System.Windows.Forms.TabControl
+    Friend WithEvents ComparisonBrowser As System.Windows.Forms.WebBrowser
     Friend WithEvents AutoSearchTimer As System.Windows.Forms.Timer
     Friend WithEvents ClearButton As System.Windows.Forms.Button
 
@@ -26,32 +25,32 @@ Partial Public Class MainForm
         Try
 
             '見出し
-            Me.FilterGrid.Columns(5).HeaderText = "Google" + vbCrLf + "順位"         'Google順位
-            Me.FilterGrid.Columns(6).HeaderText = "Google" + vbCrLf + "前回" 'Google前回順位
-            Me.FilterGrid.Columns(7).HeaderText = "Google" + vbCrLf + "件数"          'Google件数	
-            Me.FilterGrid.Columns(8).HeaderText = "Google" + vbCrLf + "結果ページ"      'Google結果ページ
-            Me.FilterGrid.Columns(9).HeaderText = "Yahoo" + vbCrLf + "順位"             'Yahoo順位	
-            Me.FilterGrid.Columns(10).HeaderText = "Yahoo" + vbCrLf + "前回"            'Yahoo前回順位
-            Me.FilterGrid.Columns(11).HeaderText = "Yahoo" + vbCrLf + "件数"              'Yahoo件数	
-            Me.FilterGrid.Columns(12).HeaderText = "Yahoo" + vbCrLf + "結果ページ"           'Yahoo結果ページ
-            Me.FilterGrid.Columns(13).HeaderText = "Bing" + vbCrLf + "順位"              'Bing順位	
-            Me.FilterGrid.Columns(14).HeaderText = "Bing" + vbCrLf + "前回"              'Bing前回順位
-            Me.FilterGrid.Columns(15).HeaderText = "Bing" + vbCrLf + "件数"              'Bing件数	
-            Me.FilterGrid.Columns(16).HeaderText = "Bing" + vbCrLf + "結果ページ"          'Bing結果ページ
-            Me.FilterGrid.Columns(17).HeaderText = "Baidu" + vbCrLf + "順位"              'Baidu順位	
-            Me.FilterGrid.Columns(18).HeaderText = "Baidu" + vbCrLf + "前回"              'Baidu前回順位
-            Me.FilterGrid.Columns(19).HeaderText = "Baidu" + vbCrLf + "件数"              'Baidu件数	
-            Me.FilterGrid.Columns(20).HeaderText = "Baidu" + vbCrLf + "結果ページ"          'Baidu結果ページ
+            Me.ResultsGrid.Columns(5).HeaderText = "Google" + vbCrLf + "順位"         'Google順位
+            Me.ResultsGrid.Columns(6).HeaderText = "Google" + vbCrLf + "前回" 'Google前回順位
+            Me.ResultsGrid.Columns(7).HeaderText = "Google" + vbCrLf + "件数"          'Google件数	
+            Me.ResultsGrid.Columns(8).HeaderText = "Google" + vbCrLf + "結果ページ"      'Google結果ページ
+            Me.ResultsGrid.Columns(9).HeaderText = "Yahoo" + vbCrLf + "順位"             'Yahoo順位	
+            Me.ResultsGrid.Columns(10).HeaderText = "Yahoo" + vbCrLf + "前回"            'Yahoo前回順位
+            Me.ResultsGrid.Columns(11).HeaderText = "Yahoo" + vbCrLf + "件数"              'Yahoo件数	
+            Me.ResultsGrid.Columns(12).HeaderText = "Yahoo" + vbCrLf + "結果ページ"           'Yahoo結果ページ
+            Me.ResultsGrid.Columns(13).HeaderText = "Bing" + vbCrLf + "順位"              'Bing順位	
+            Me.ResultsGrid.Columns(14).HeaderText = "Bing" + vbCrLf + "前回"              'Bing前回順位
+            Me.ResultsGrid.Columns(15).HeaderText = "Bing" + vbCrLf + "件数"              'Bing件数	
+            Me.ResultsGrid.Columns(16).HeaderText = "Bing" + vbCrLf + "結果ページ"          'Bing結果ページ
+            Me.ResultsGrid.Columns(17).HeaderText = "Baidu" + vbCrLf + "順位"              'Baidu順位	
+            Me.ResultsGrid.Columns(18).HeaderText = "Baidu" + vbCrLf + "前回"              'Baidu前回順位
+            Me.ResultsGrid.Columns(19).HeaderText = "Baidu" + vbCrLf + "件数"              'Baidu件数	
+            Me.ResultsGrid.Columns(20).HeaderText = "Baidu" + vbCrLf + "結果ページ"          'Baidu結果ページ
 
-            Me.FilterGrid.Columns(21).HeaderText = "Gモバ" + vbCrLf + "順位"             'Gモバ順位	
-            Me.FilterGrid.Columns(22).HeaderText = "Gモバ" + vbCrLf + "前回"             'Gモバ前回順位
-            Me.FilterGrid.Columns(23).HeaderText = "Gモバ" + vbCrLf + "件数"             'Gモバ件数
-            Me.FilterGrid.Columns(24).HeaderText = "Gモバ" + vbCrLf + "結果ページ"         'Gモバ結果ページ
+            Me.ResultsGrid.Columns(21).HeaderText = "Gモバ" + vbCrLf + "順位"             'Gモバ順位	
+            Me.ResultsGrid.Columns(22).HeaderText = "Gモバ" + vbCrLf + "前回"             'Gモバ前回順位
+            Me.ResultsGrid.Columns(23).HeaderText = "Gモバ" + vbCrLf + "件数"             'Gモバ件数
+            Me.ResultsGrid.Columns(24).HeaderText = "Gモバ" + vbCrLf + "結果ページ"         'Gモバ結果ページ
 
-            Me.FilterGrid.Columns(25).HeaderText = "Yモバ" + vbCrLf + "順位"             'Yモバ順位	
-            Me.FilterGrid.Columns(26).HeaderText = "Yモバ" + vbCrLf + "前回"             'Yモバ前回順位
-            Me.FilterGrid.Columns(27).HeaderText = "Yモバ" + vbCrLf + "件数"             'Yモバ件数
-            Me.FilterGrid.Columns(28).HeaderText = "Yモバ" + vbCrLf + "結果ページ"         'Yモバ結果ページ
+            Me.ResultsGrid.Columns(25).HeaderText = "Yモバ" + vbCrLf + "順位"             'Yモバ順位	
+            Me.ResultsGrid.Columns(26).HeaderText = "Yモバ" + vbCrLf + "前回"             'Yモバ前回順位
+            Me.ResultsGrid.Columns(27).HeaderText = "Yモバ" + vbCrLf + "件数"             'Yモバ件数
+            Me.ResultsGrid.Columns(28).HeaderText = "Yモバ" + vbCrLf + "結果ページ"         'Yモバ結果ページ
 
 
 
@@ -73,25 +72,25 @@ Partial Public Class MainForm
             Me.RefreshTimer.Interval = 600000
             Me.ReportBrowser.Navigate("http://www.vendor.example/PR/IKKO.htm")
             Me.PreviewBrowser.Navigate("http://www.vendor.example/PR/PR2.htm")
-            Me.MainTabs.SelectedTab = Me.GeneralTab
+            Me.MainTabs.SelectedTab = Me.SearchTab
             Me._isBusy = False                 '一覧読込終了
 
 
-            Me.OnSiteSelectionChanged(ResultsGrid2, System.EventArgs.Empty)       '一覧取得
-            Me.SyncSearchBox(DetailGrid, System.EventArgs.Empty)       '日時取得
+            Me.OnSiteSelectionChanged(SiteGrid, System.EventArgs.Empty)       '一覧取得
+            Me.SyncSearchBox(KeywordGrid, System.EventArgs.Empty)       '日時取得
 
-            Me.LogGroup.Dock = DockStyle.Fill
+            Me.ChartGroup.Dock = DockStyle.Fill
 
             Call ApplyColumnVisibility()                     'URL取得    
 
             ' The end calendar starts 30 days back and the start calendar starts today.
-            Me.EndCalendar.SelectionStart = DateTime.Now.AddDays(-30)
-            Me.EndCalendar.SelectionEnd = DateTime.Now.AddDays(-30)
-            Me.StartCalendar.SelectionStart = DateTime.Now
-            Me.StartCalendar.SelectionEnd = DateTime.Now
-            Me.NameTextBox2.Text = Me.EndCalendar.SelectionStart.ToString("yyyy/MM/dd")
-            Me.FilterTextBox.Text = Me.StartCalendar.SelectionStart.ToString("yyyy/MM/dd")
-            Me.SearchTextBox.Text = "CSVの出力項目は、" & vbCrLf & _
+            Me.StartDateCalendar.SelectionStart = DateTime.Now.AddDays(-30)
+            Me.StartDateCalendar.SelectionEnd = DateTime.Now.AddDays(-30)
+            Me.EndDateCalendar.SelectionStart = DateTime.Now
+            Me.EndDateCalendar.SelectionEnd = DateTime.Now
+            Me.StartDateTextBox.Text = Me.StartDateCalendar.SelectionStart.ToString("yyyy/MM/dd")
+            Me.EndDateTextBox.Text = Me.EndDateCalendar.SelectionStart.ToString("yyyy/MM/dd")
+            Me.CsvColumnsTextBox.Text = "CSVの出力項目は、" & vbCrLf & _
                     "「日付」「Google順位」「Yahoo順位」「Bing順位」「Baidu順位」" & vbCrLf & _
                     "となります。" & vbCrLf & _
                     "検索履歴がない日付は、" & vbCrLf & _
@@ -143,7 +142,7 @@ Partial Public Class MainForm
     Private Sub SaveWordConfig()
         Dim dgvr As DataGridViewRow
         Dim node As XmlNode
-        For Each dgvr In Me.FilterGrid.Rows
+        For Each dgvr In Me.ResultsGrid.Rows
             ' Every row's id in column 0 must match an Item in word.xml with these attributes, or
             ' node or Attributes(...) is Nothing here.
             node = Me._wordDocument.SelectSingleNode("WordConfig/Word/Item[@id='" & dgvr.Cells(0).Value & "']")
@@ -172,8 +171,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ResetSearchState()            '検索待機状態
-        ' Stopping RefreshTimer2 halts the search loop that BeginSearch starts.
-        Me.RefreshTimer2.Enabled = False                             '検索実行停止
+        ' Stopping SearchTimer halts the search loop that BeginSearch starts.
+        Me.SearchTimer.Enabled = False                             '検索実行停止
         Me._checkStage = 0
         Me._isBusy2 = False
         Me.SetControlsEnabled(True)
@@ -206,7 +205,7 @@ Partial Public Class MainForm
         Return tmpColor
     End Function
 
-    Private Sub BeginSearch(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearButton2.Click           '検索ボタンクリック(単一)
+    Private Sub BeginSearch(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click           '検索ボタンクリック(単一)
 
         Try
             '検索位置リセット
@@ -215,9 +214,9 @@ Partial Public Class MainForm
 
             Me._isBusy2 = True
             Me.SetControlsEnabled(False)                       '検索実行中
-            ' Enabling RefreshTimer2 drives the search, and the position counters above are reset
+            ' Enabling SearchTimer drives the search, and the position counters above are reset
             ' first.
-            Me.RefreshTimer2.Enabled = True                             '検索実行開始
+            Me.SearchTimer.Enabled = True                             '検索実行開始
 
         Catch ex As Exception
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod.ToString() & ":" & ex.Message)
@@ -226,17 +225,17 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub SetControlsEnabled(ByVal enb As Boolean)
-        Me.SearchGroup.Enabled = enb                          '検索条件
-        Me.FilterGroup2.Enabled = enb                          'モード
-        Me.OptionsGroup2.Enabled = enb                          '検索エンジン設定
+        Me.SiteGroup.Enabled = enb                          '検索条件
+        Me.SearchSettingsGroup.Enabled = enb                          'モード
+        Me.KeywordGroup.Enabled = enb                          '検索エンジン設定
         ' The grid stays enabled whatever enb is.
-        Me.FilterGrid.Enabled = True                            'grid
-        Me.ClearButton2.Enabled = enb                          '検索ボタン
+        Me.ResultsGrid.Enabled = True                            'grid
+        Me.SearchButton.Enabled = enb                          '検索ボタン
         ' The stop button works the opposite way: it is enabled only while the other controls are
         ' disabled.
-        Me.HelpButton.Enabled = Not enb                      '中止ボタン
+        Me.StopSearchButton.Enabled = Not enb                      '中止ボタン
         Me.ClearButton.Enabled = enb
-        Me.ApplyButton2.Enabled = enb                           'モード
+        Me.ExportResultsButton.Enabled = enb                           'モード
     End Sub
 
 End Class

@@ -2,23 +2,22 @@ Namespace RankTracker
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
 #Region "自動巡回"
     ''' <summary>
     ''' Runs once per timer tick. The timer is switched off first so a slow fetch cannot re-enter,
     ''' and it is switched back on only after a row has been saved.
     ''' </summary>
-    Private Sub ProcessNextRankRow(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshTimer2.Tick
+    Private Sub ProcessNextRankRow(ByVal sender As Object, ByVal e As EventArgs) Handles SearchTimer.Tick
         ''自動巡回
         Try
-            RefreshTimer2.Enabled = False
+            SearchTimer.Enabled = False
             If _isFetchingRank = True Then
                 Exit Sub
             End If
             If _isBusy2 = False Then Exit Sub
             '複数繰り返し自動実行-----------------------------
-            For i = _currentRowIndex To FilterGrid.RowCount - 1
-                If FilterGrid.Rows(_currentRowIndex).Cells(2).Value = 1 Then
+            For i = _currentRowIndex To ResultsGrid.RowCount - 1
+                If ResultsGrid.Rows(_currentRowIndex).Cells(2).Value = 1 Then
                     Exit For 'この行を処理する。
                 Else
                     _currentRowIndex = _currentRowIndex + 1
@@ -26,16 +25,16 @@ Partial Public Class MainForm
             Next
             ' No enabled row is left, so the cycle ends. The auto flag is cleared, controls are
             ' re-enabled and the word settings are saved.
-            If FilterGrid.Rows.Count <= _currentRowIndex Then
+            If ResultsGrid.Rows.Count <= _currentRowIndex Then
                 _isBusy2 = False
                 SetControlsEnabled(True)
-                RefreshTimer2.Enabled = False
+                SearchTimer.Enabled = False
                 SaveWordConfig()
                 Exit Sub
             End If
             _checkStage = 0 '初期化
-            FilterGrid.Rows(_currentRowIndex).Selected = True
-            _currentRow = FilterGrid.Rows(_currentRowIndex)
+            ResultsGrid.Rows(_currentRowIndex).Selected = True
+            _currentRow = ResultsGrid.Rows(_currentRowIndex)
             ' The rank cells are every fourth column, from 5 to 25. Empty ones are set to "" so
             ' later reads do not meet Nothing.
             If _currentRow.Cells(5).Value = Nothing Then _currentRow.Cells(5).Value = ""
@@ -46,35 +45,35 @@ Partial Public Class MainForm
             If _currentRow.Cells(25).Value = Nothing Then _currentRow.Cells(25).Value = ""
             ' Each DetailN is read from cell N+1. Detail1-3 call ToString directly, so cells 0, 1
             ' and 4 must hold a value.
-            _currentQuery.Detail1 = FilterGrid.Rows(_currentRowIndex).Cells(0).Value.ToString
-            _currentQuery.Detail2 = FilterGrid.Rows(_currentRowIndex).Cells(1).Value.ToString
-            _currentQuery.Detail3 = FilterGrid.Rows(_currentRowIndex).Cells(4).Value.ToString
+            _currentQuery.Detail1 = ResultsGrid.Rows(_currentRowIndex).Cells(0).Value.ToString
+            _currentQuery.Detail2 = ResultsGrid.Rows(_currentRowIndex).Cells(1).Value.ToString
+            _currentQuery.Detail3 = ResultsGrid.Rows(_currentRowIndex).Cells(4).Value.ToString
             ' IIf evaluates both branches. Here that is harmless because neither branch has side
             ' effects.
-            _currentQuery.Detail5 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(6).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(6).Value)
-            _currentQuery.Detail4 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(5).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(5).Value)
-            _currentQuery.Detail6 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(7).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(7).Value)
-            _currentQuery.Detail7 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(8).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(8).Value)
-            _currentQuery.Detail9 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(10).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(10).Value)
-            _currentQuery.Detail8 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(9).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(9).Value)
-            _currentQuery.Detail10 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(11).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(11).Value)
-            _currentQuery.Detail11 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(12).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(12).Value)
-            _currentQuery.Detail13 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(14).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(14).Value)
-            _currentQuery.Detail12 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(13).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(13).Value)
-            _currentQuery.Detail14 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(15).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(15).Value)
-            _currentQuery.Detail15 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(16).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(16).Value)
-            _currentQuery.Detail17 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(18).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(18).Value)
-            _currentQuery.Detail16 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(17).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(17).Value)
-            _currentQuery.Detail18 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(19).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(19).Value)
-            _currentQuery.Detail19 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(20).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(20).Value)
-            _currentQuery.Detail21 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(22).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(22).Value)
-            _currentQuery.Detail20 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(21).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(21).Value)
-            _currentQuery.Detail22 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(23).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(23).Value)
-            _currentQuery.Detail23 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(24).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(24).Value)
-            _currentQuery.Detail25 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(26).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(26).Value)
-            _currentQuery.Detail24 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(25).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(25).Value)
-            _currentQuery.Detail26 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(27).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(27).Value)
-            _currentQuery.Detail27 = IIf(FilterGrid.Rows(_currentRowIndex).Cells(28).Value = Nothing, "", FilterGrid.Rows(_currentRowIndex).Cells(28).Value)
+            _currentQuery.Detail5 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(6).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(6).Value)
+            _currentQuery.Detail4 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(5).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(5).Value)
+            _currentQuery.Detail6 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(7).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(7).Value)
+            _currentQuery.Detail7 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(8).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(8).Value)
+            _currentQuery.Detail9 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(10).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(10).Value)
+            _currentQuery.Detail8 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(9).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(9).Value)
+            _currentQuery.Detail10 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(11).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(11).Value)
+            _currentQuery.Detail11 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(12).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(12).Value)
+            _currentQuery.Detail13 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(14).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(14).Value)
+            _currentQuery.Detail12 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(13).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(13).Value)
+            _currentQuery.Detail14 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(15).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(15).Value)
+            _currentQuery.Detail15 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(16).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(16).Value)
+            _currentQuery.Detail17 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(18).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(18).Value)
+            _currentQuery.Detail16 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(17).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(17).Value)
+            _currentQuery.Detail18 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(19).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(19).Value)
+            _currentQuery.Detail19 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(20).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(20).Value)
+            _currentQuery.Detail21 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(22).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(22).Value)
+            _currentQuery.Detail20 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(21).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(21).Value)
+            _currentQuery.Detail22 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(23).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(23).Value)
+            _currentQuery.Detail23 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(24).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(24).Value)
+            _currentQuery.Detail25 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(26).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(26).Value)
+            _currentQuery.Detail24 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(25).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(25).Value)
+            _currentQuery.Detail26 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(27).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(27).Value)
+            _currentQuery.Detail27 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(28).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(28).Value)
             _isFetchingRank = True
             If FetchAllEngines() = False Then Exit Sub
             ' In a custom format "/" is the culture's date separator, so the stored text can
@@ -86,39 +85,39 @@ Partial Public Class MainForm
             Dim tmp4 As String
             Dim tmp5 As String
             Dim tmp6 As String
-            If Not FilterGrid.Rows(_currentRowIndex).Cells(5).Value = Nothing Then
-                tmp = FilterGrid.Rows(_currentRowIndex).Cells(5).Value.ToString.Trim
+            If Not ResultsGrid.Rows(_currentRowIndex).Cells(5).Value = Nothing Then
+                tmp = ResultsGrid.Rows(_currentRowIndex).Cells(5).Value.ToString.Trim
             Else
                 tmp = ""
             End If
-            If Not FilterGrid.Rows(_currentRowIndex).Cells(9).Value = Nothing Then
-                tmp3 = FilterGrid.Rows(_currentRowIndex).Cells(9).Value.ToString.Trim
+            If Not ResultsGrid.Rows(_currentRowIndex).Cells(9).Value = Nothing Then
+                tmp3 = ResultsGrid.Rows(_currentRowIndex).Cells(9).Value.ToString.Trim
             Else
                 tmp3 = ""
             End If
-            If Not FilterGrid.Rows(_currentRowIndex).Cells(13).Value = Nothing Then
-                tmp2 = FilterGrid.Rows(_currentRowIndex).Cells(13).Value.ToString.Trim
+            If Not ResultsGrid.Rows(_currentRowIndex).Cells(13).Value = Nothing Then
+                tmp2 = ResultsGrid.Rows(_currentRowIndex).Cells(13).Value.ToString.Trim
             Else
                 tmp2 = ""
             End If
-            If Not FilterGrid.Rows(_currentRowIndex).Cells(17).Value = Nothing Then
-                tmp5 = FilterGrid.Rows(_currentRowIndex).Cells(17).Value.ToString.Trim
+            If Not ResultsGrid.Rows(_currentRowIndex).Cells(17).Value = Nothing Then
+                tmp5 = ResultsGrid.Rows(_currentRowIndex).Cells(17).Value.ToString.Trim
             Else
                 tmp5 = ""
             End If
-            If Not FilterGrid.Rows(_currentRowIndex).Cells(21).Value = Nothing Then
-                tmp4 = FilterGrid.Rows(_currentRowIndex).Cells(21).Value.ToString.Trim
+            If Not ResultsGrid.Rows(_currentRowIndex).Cells(21).Value = Nothing Then
+                tmp4 = ResultsGrid.Rows(_currentRowIndex).Cells(21).Value.ToString.Trim
             Else
                 tmp4 = ""
             End If
-            If Not FilterGrid.Rows(_currentRowIndex).Cells(25).Value = Nothing Then
-                tmp6 = FilterGrid.Rows(_currentRowIndex).Cells(25).Value.ToString.Trim
+            If Not ResultsGrid.Rows(_currentRowIndex).Cells(25).Value = Nothing Then
+                tmp6 = ResultsGrid.Rows(_currentRowIndex).Cells(25).Value.ToString.Trim
             Else
                 tmp6 = ""
             End If
             ' The history key is site id, then "_", then keyword id. For example, cell 1 = 3 and
             ' cell 0 = 12 gives "3_12".
-            Dim tmp7 As String = FilterGrid.Rows(_currentRowIndex).Cells(1).Value & "_" & FilterGrid.Rows(_currentRowIndex).Cells(0).Value
+            Dim tmp7 As String = ResultsGrid.Rows(_currentRowIndex).Cells(1).Value & "_" & ResultsGrid.Rows(_currentRowIndex).Cells(0).Value
             ' data1-data6 follow cells 5, 9, 13, 17, 21 and 25 in that order. This differs from
             ' the order of the tmp names.
             Dim data1, data2, data3, data4, data5, data6 As Integer
@@ -159,11 +158,11 @@ Partial Public Class MainForm
             '次行へ 2013/7/21 自動巡回
             _currentRowIndex = _currentRowIndex + 1
             _isFetchingRank = False
-            RefreshTimer2.Enabled = True
+            SearchTimer.Enabled = True
 
         Catch ex As Exception
             ' The timer stays off, so after an error the cycle does not continue by itself.
-            RefreshTimer2.Enabled = False
+            SearchTimer.Enabled = False
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod().ToString & ":" & ex.Message)
         End Try
     End Sub
@@ -173,18 +172,18 @@ Partial Public Class MainForm
     ''' the site id in cell 0. That cell 2 is the flag the cycle checks. _isBusy suppresses this
     ''' copy.
     ''' </summary>
-    Private Sub OnSiteCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ResultsGrid2.CellValueChanged
+    Private Sub OnSiteCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles SiteGrid.CellValueChanged
         Try
             If _isBusy = False Then
                 If e.ColumnIndex = 1 Then
                     ' A tick commits "1"/"0" (TrueValue/FalseValue) on .NET but True/False under Mono, where CInt(True) is -1.
-                    Dim tmp As Integer = If(CBool(ResultsGrid2.Rows(e.RowIndex).Cells(1).Value), 1, 0)
-                    For Each i As DataGridViewRow In FilterGrid.Rows
-                        If i.Cells(1).Value = ResultsGrid2.Rows(e.RowIndex).Cells(0).Value Then
+                    Dim tmp As Integer = If(CBool(SiteGrid.Rows(e.RowIndex).Cells(1).Value), 1, 0)
+                    For Each i As DataGridViewRow In ResultsGrid.Rows
+                        If i.Cells(1).Value = SiteGrid.Rows(e.RowIndex).Cells(0).Value Then
                             i.Cells(2).Value = tmp '同一番号の設定
                         End If
                     Next
-                    Call ApplyRowFilter(EnableCheckBox, EventArgs.Empty)
+                    Call ApplyRowFilter(CheckedSitesOnlyCheckBox, EventArgs.Empty)
                 End If
             End If
         Catch ex As Exception
@@ -192,12 +191,12 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OnSiteCurrentCellDirty(ByVal sender As Object, ByVal e As EventArgs) Handles ResultsGrid2.CurrentCellDirtyStateChanged
+    Private Sub OnSiteCurrentCellDirty(ByVal sender As Object, ByVal e As EventArgs) Handles SiteGrid.CurrentCellDirtyStateChanged
         Try
             ' DataGridView normally raises CellValueChanged only when the cell is left. Committing
             ' here makes a column 1 toggle take effect at once.
-            If ResultsGrid2.CurrentCellAddress.X = 1 AndAlso ResultsGrid2.IsCurrentCellDirty = True Then
-                ResultsGrid2.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            If SiteGrid.CurrentCellAddress.X = 1 AndAlso SiteGrid.IsCurrentCellDirty = True Then
+                SiteGrid.CommitEdit(DataGridViewDataErrorContexts.Commit)
             End If
         Catch ex As Exception
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod().ToString & ":" & ex.Message)
@@ -205,69 +204,69 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub OnSiteSelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ResultsGrid2.SelectionChanged
+    Private Sub OnSiteSelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SiteGrid.SelectionChanged
         Try
             ' _isChecking is set while Add/Update change rows and selection, so the text boxes are
             ' not overwritten mid-edit.
             If _isChecking = True Then Exit Sub
-            If ResultsGrid2.SelectedRows.Count > 0 Then
-                PathTextBox.Text = ResultsGrid2.SelectedRows(0).Cells(2).Value
-                NameTextBox.Text = ResultsGrid2.SelectedRows(0).Cells(3).Value
-                QueryTextBox.Text = ""
-                FilterWordsBySite(CInt(ResultsGrid2.SelectedRows(0).Cells(0).Value))
+            If SiteGrid.SelectedRows.Count > 0 Then
+                SiteNameTextBox.Text = SiteGrid.SelectedRows(0).Cells(2).Value
+                UrlTextBox.Text = SiteGrid.SelectedRows(0).Cells(3).Value
+                KeywordTextBox.Text = ""
+                FilterWordsBySite(CInt(SiteGrid.SelectedRows(0).Cells(0).Value))
                 ' The selected row's URL is kept so Update can refuse a changed URL.
-                _activeEngine = NameTextBox.Text
+                _activeEngine = UrlTextBox.Text
             Else
-                PathTextBox.Text = ""
-                NameTextBox.Text = ""
-                QueryTextBox.Text = ""
+                SiteNameTextBox.Text = ""
+                UrlTextBox.Text = ""
+                KeywordTextBox.Text = ""
             End If
         Catch ex As Exception
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod().ToString & ":" & ex.Message)
         End Try
     End Sub
 
-    Private Sub OnAddSiteClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExportButton.Click
+    Private Sub OnAddSiteClick(ByVal sender As Object, ByVal e As EventArgs) Handles AddSiteButton.Click
         '新規
         Try
-            If PathTextBox.Text.Trim = "" Then
+            If SiteNameTextBox.Text.Trim = "" Then
                 MsgBox("サイト名を入力してください。")
                 Exit Sub
             End If
-            If NameTextBox.Text.Trim = "" Then
+            If UrlTextBox.Text.Trim = "" Then
                 MsgBox("URLを入力してください。")
                 Exit Sub
             End If
             ' Names and URLs are compared after trimming, against every row, because none is
             ' selected as an exception here.
-            For Each i As DataGridViewRow In ResultsGrid2.Rows
-                If i.Cells(2).Value = PathTextBox.Text.Trim Then
+            For Each i As DataGridViewRow In SiteGrid.Rows
+                If i.Cells(2).Value = SiteNameTextBox.Text.Trim Then
                     MsgBox("同一サイト名が存在します。")
                     Exit Sub
                 End If
-                If i.Cells(3).Value = NameTextBox.Text.Trim Then
+                If i.Cells(3).Value = UrlTextBox.Text.Trim Then
                     MsgBox("同一URLが存在します。")
                     Exit Sub
                 End If
             Next
             ' The site list is capped at 100 rows.
-            If ResultsGrid2.RowCount >= 100 Then
+            If SiteGrid.RowCount >= 100 Then
                 MsgBox("これ以上追加できません。削除するか修正してください。")
                 Exit Sub
             End If
             _isChecking = True
-            Dim dv As DataGridViewRow = ResultsGrid2.Rows(ResultsGrid2.Rows.Add(New DataGridViewRow))
+            Dim dv As DataGridViewRow = SiteGrid.Rows(SiteGrid.Rows.Add(New DataGridViewRow))
             ' Ids come from an increasing counter, so a deleted site's id is not given out again
             ' by this method.
             _lastIndex = _lastIndex + 1
             dv.Cells(0).Value = _lastIndex
             ' A new site starts enabled.
             dv.Cells(1).Value = True
-            dv.Cells(2).Value = PathTextBox.Text.Trim
-            dv.Cells(3).Value = NameTextBox.Text.Trim
+            dv.Cells(2).Value = SiteNameTextBox.Text.Trim
+            dv.Cells(3).Value = UrlTextBox.Text.Trim
             Dim tmp(1) As String
-            tmp(0) = PathTextBox.Text.Trim 'サイト名
-            tmp(1) = NameTextBox.Text.Trim 'url
+            tmp(0) = SiteNameTextBox.Text.Trim 'サイト名
+            tmp(1) = UrlTextBox.Text.Trim 'url
             ' EngineUrls maps the id text to {site name, URL}. Hashtable.Add throws if the key
             ' already exists.
             EngineUrls.Add(_lastIndex.ToString, tmp)
@@ -281,54 +280,54 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OnUpdateSiteClick(ByVal sender As Object, ByVal e As EventArgs) Handles SearchButton2.Click
+    Private Sub OnUpdateSiteClick(ByVal sender As Object, ByVal e As EventArgs) Handles UpdateSiteButton.Click
         '修正
         Try
-            If ResultsGrid2.SelectedRows.Count < 1 Or ResultsGrid2.Rows.Count < 1 Then
+            If SiteGrid.SelectedRows.Count < 1 Or SiteGrid.Rows.Count < 1 Then
                 MsgBox("修正行が選択されていません。")
                 Exit Sub
             End If
-            If PathTextBox.Text.Trim = "" Then
+            If SiteNameTextBox.Text.Trim = "" Then
                 MsgBox("サイト名を入力してください。")
                 Exit Sub
             End If
-            If NameTextBox.Text.Trim = "" Then
+            If UrlTextBox.Text.Trim = "" Then
                 MsgBox("URLを入力してください。")
                 Exit Sub
             End If
             ' The URL cannot be edited. Only the site name may change.
-            If _activeEngine <> NameTextBox.Text.Trim Then
+            If _activeEngine <> UrlTextBox.Text.Trim Then
                 MsgBox("URLは修正できません。")
                 Exit Sub
             End If
 
-            For Each i As DataGridViewRow In ResultsGrid2.Rows
+            For Each i As DataGridViewRow In SiteGrid.Rows
                 ' The selected row is skipped so its own name and URL do not count as duplicates.
-                If Not i.Index = ResultsGrid2.SelectedRows(0).Index Then
+                If Not i.Index = SiteGrid.SelectedRows(0).Index Then
 
-                    If i.Cells(2).Value = PathTextBox.Text.Trim Then
+                    If i.Cells(2).Value = SiteNameTextBox.Text.Trim Then
                         MsgBox("同一サイト名が存在します。")
                         Exit Sub
                     End If
-                    If i.Cells(3).Value = NameTextBox.Text.Trim Then
+                    If i.Cells(3).Value = UrlTextBox.Text.Trim Then
                         MsgBox("同一URLが存在します。")
                         Exit Sub
                     End If
                 End If
             Next
             _isChecking = True
-            Dim dr As DataGridViewRow = ResultsGrid2.Rows(ResultsGrid2.SelectedRows(0).Index)
-            dr.Cells(2).Value = PathTextBox.Text.Trim
-            dr.Cells(3).Value = NameTextBox.Text.Trim
+            Dim dr As DataGridViewRow = SiteGrid.Rows(SiteGrid.SelectedRows(0).Index)
+            dr.Cells(2).Value = SiteNameTextBox.Text.Trim
+            dr.Cells(3).Value = UrlTextBox.Text.Trim
             Call UpdateSiteItem(dr)
             dr.Selected = True
             _isChecking = False
             ' The stored array is changed in place through the same key, so the id-to-site mapping
             ' stays the same.
-            EngineUrls(dr.Cells(0).Value.ToString)(0) = PathTextBox.Text.Trim
-            EngineUrls(dr.Cells(0).Value.ToString)(1) = NameTextBox.Text.Trim
+            EngineUrls(dr.Cells(0).Value.ToString)(0) = SiteNameTextBox.Text.Trim
+            EngineUrls(dr.Cells(0).Value.ToString)(1) = UrlTextBox.Text.Trim
             ' The new name is copied to cell 3 of every keyword row that belongs to this site.
-            For Each i As DataGridViewRow In FilterGrid.Rows
+            For Each i As DataGridViewRow In ResultsGrid.Rows
                 If i.Cells(1).Value = dr.Cells(0).Value Then
                     i.Cells(3).Value = EngineUrls(dr.Cells(0).Value.ToString)(0)
                 End If

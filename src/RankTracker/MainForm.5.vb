@@ -12,14 +12,14 @@ Namespace RankTracker
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub DeleteSiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton2.Click
-        If ResultsGrid2.SelectedRows.Count = 0 Then
+    Private Sub DeleteSiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSiteButton.Click
+        If SiteGrid.SelectedRows.Count = 0 Then
             Exit Sub
         End If
 
         ' Index and id are read before the confirmation, from the selected row.
-        Dim ri As Integer = ResultsGrid2.SelectedRows(0).Index
-        Dim sid As Integer = CInt(ResultsGrid2.SelectedRows(0).Cells(0).Value)
+        Dim ri As Integer = SiteGrid.SelectedRows(0).Index
+        Dim sid As Integer = CInt(SiteGrid.SelectedRows(0).Cells(0).Value)
         Dim gid As Integer = 0
         Try
             If MsgBox("サイトを削除すると検索順位履歴がクリアされます。よろしいですか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
@@ -30,17 +30,17 @@ Partial Public Class MainForm
             _isChecking = True
             ' When the last row is deleted, selection first moves to the row above so a selected
             ' row remains after removal. With a single row nothing is moved.
-            If ResultsGrid2.SelectedRows(0).Index = ResultsGrid2.RowCount - 1 AndAlso ResultsGrid2.RowCount > 1 Then
-                ResultsGrid2.Rows(ri - 1).Selected = True
+            If SiteGrid.SelectedRows(0).Index = SiteGrid.RowCount - 1 AndAlso SiteGrid.RowCount > 1 Then
+                SiteGrid.Rows(ri - 1).Selected = True
             End If
 
-            ResultsGrid2.Rows.RemoveAt(ri)
+            SiteGrid.Rows.RemoveAt(ri)
             RemoveSiteItem(sid)
             ' Walks from the last row down because RemoveWordRow shifts every later row up by one.
             ' A forward loop would skip the row after each removal.
-            Dim i As Integer = DetailGrid.RowCount - 1
+            Dim i As Integer = KeywordGrid.RowCount - 1
             While i >= 0
-                Dim dr As DataGridViewRow = DetailGrid.Rows(i)
+                Dim dr As DataGridViewRow = KeywordGrid.Rows(i)
                 If dr.Cells(1).Value = sid Then
                     ' Series files are keyed "<siteId>_<wordId>": site 3 with keyword 12 gives
                     ' "3_12".
@@ -52,8 +52,8 @@ Partial Public Class MainForm
                 i -= 1
             End While
             _isChecking = False
-            OnSiteSelectionChanged(ResultsGrid2, EventArgs.Empty)
-            SyncSearchBox(DetailGrid, EventArgs.Empty)
+            OnSiteSelectionChanged(SiteGrid, EventArgs.Empty)
+            SyncSearchBox(KeywordGrid, EventArgs.Empty)
         Catch ex As Exception
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod.ToString & ":" & ex.Message)
         End Try
@@ -65,7 +65,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub FilterWordsBySite(ByVal zid As Integer)
         Dim isFirstSelected As Boolean = False
-        For Each dr As DataGridViewRow In DetailGrid.Rows
+        For Each dr As DataGridViewRow In KeywordGrid.Rows
             If CInt(dr.Cells(1).Value) = zid Then
                 dr.Visible = True
                 If isFirstSelected = False Then
@@ -217,7 +217,7 @@ Partial Public Class MainForm
 
 
         ' With SearchCnt 100 and SearchMobCnt 20 the label reads "100（ﾓﾊﾞｲﾙ：20）位まで検索".
-        PathLabel.Text = _searchCount.ToString & "（ﾓﾊﾞｲﾙ：" & RankLimit.ToString & "）位まで検索"
+        RankLimitLabel.Text = _searchCount.ToString & "（ﾓﾊﾞｲﾙ：" & RankLimit.ToString & "）位まで検索"
 
         Dim xn As XmlElement = CType(_siteDocument.SelectSingleNode("SiteConfig/Site"), XmlElement)
         Dim xnList As XmlNodeList = xn.GetElementsByTagName("Item")
@@ -226,20 +226,20 @@ Partial Public Class MainForm
             Dim dr2 As DataGridViewRow
             Dim dr3 As DataGridViewRow
             Dim dr4 As DataGridViewRow
-            dr1 = ResultsGrid2.Rows(ResultsGrid2.Rows.Add(New DataGridViewRow))
+            dr1 = SiteGrid.Rows(SiteGrid.Rows.Add(New DataGridViewRow))
             Dim id As String = xe.Attributes("id").Value.ToString
             Dim name As String = xe.Attributes("name").Value.ToString
             dr1.Cells(0).Value = id
             dr1.Cells(1).Value = True
             dr1.Cells(2).Value = name
             dr1.Cells(3).Value = xe.Attributes("url").Value
-            dr2 = DetailsGrid.Rows(DetailsGrid.Rows.Add(New DataGridViewRow))
+            dr2 = ChartSiteGrid.Rows(ChartSiteGrid.Rows.Add(New DataGridViewRow))
             dr2.Cells(0).Value = id
             dr2.Cells(1).Value = name
-            dr3 = ToolsGrid.Rows(ToolsGrid.Rows.Add(New DataGridViewRow))
+            dr3 = PageRankGrid.Rows(PageRankGrid.Rows.Add(New DataGridViewRow))
             dr3.Cells(0).Value = name
             dr3.Cells(1).Value = xe.Attributes("url").Value
-            dr4 = SelectionGrid.Rows(SelectionGrid.Rows.Add(New DataGridViewRow))
+            dr4 = ComparisonSiteGrid.Rows(ComparisonSiteGrid.Rows.Add(New DataGridViewRow))
             dr4.Cells(0).Value = id
             dr4.Cells(1).Value = name
             ' A repeated id still adds grid rows, but the table keeps the name and url of the
@@ -271,11 +271,11 @@ Partial Public Class MainForm
             Dim xn As XmlElement = CType(_wordDocument.SelectSingleNode("WordConfig/Word"), XmlElement)
             Dim xnList As XmlNodeList = xn.GetElementsByTagName("Item")
             For Each xe As XmlNode In xnList
-                zdr = DetailGrid.Rows(DetailGrid.Rows.Add(New DataGridViewRow))
+                zdr = KeywordGrid.Rows(KeywordGrid.Rows.Add(New DataGridViewRow))
                 zdr.Cells(0).Value = xe.Attributes("id").Value
                 zdr.Cells(1).Value = xe.Attributes("pid").Value
                 zdr.Cells(2).Value = xe.Attributes("sword").Value
-                qzdr = FilterGrid.Rows(FilterGrid.Rows.Add(New DataGridViewRow))
+                qzdr = ResultsGrid.Rows(ResultsGrid.Rows.Add(New DataGridViewRow))
                 qzdr.Cells(0).Value = xe.Attributes("id").Value
                 qzdr.Cells(1).Value = xe.Attributes("pid").Value
                 qzdr.Cells(2).Value = 1
@@ -331,24 +331,24 @@ Partial Public Class MainForm
                 End If
 
 
-                qzdr2 = SummaryGrid.Rows(SummaryGrid.Rows.Add(New DataGridViewRow))
+                qzdr2 = ChartKeywordGrid.Rows(ChartKeywordGrid.Rows.Add(New DataGridViewRow))
                 qzdr2.Cells(0).Value = xe.Attributes("id").Value
                 qzdr2.Cells(1).Value = xe.Attributes("pid").Value
                 qzdr2.Cells(2).Value = xe.Attributes("sword").Value
 
-                zdra = MainGrid.Rows(MainGrid.Rows.Add(New DataGridViewRow))
+                zdra = ComparisonKeywordGrid.Rows(ComparisonKeywordGrid.Rows.Add(New DataGridViewRow))
                 zdra.Cells(0).Value = xe.Attributes("id").Value
                 zdra.Cells(1).Value = xe.Attributes("pid").Value
                 zdra.Cells(2).Value = xe.Attributes("sword").Value
 
-                q1dr = ActionsGrid.Rows(ActionsGrid.Rows.Add(New DataGridViewRow))
+                q1dr = KeywordChartGrid.Rows(KeywordChartGrid.Rows.Add(New DataGridViewRow))
                 q1dr.Cells(0).Value = xe.Attributes("id").Value
                 q1dr.Cells(1).Value = xe.Attributes("pid").Value
                 q1dr.Cells(2).Value = 0
                 q1dr.Cells(3).Value = EngineUrls.Item(xe.Attributes("pid").Value.ToString)(0)
                 q1dr.Cells(4).Value = xe.Attributes("sword").Value
 
-                w1dr = SummaryGrid2.Rows(SummaryGrid2.Rows.Add(New DataGridViewRow))
+                w1dr = CsvGrid.Rows(CsvGrid.Rows.Add(New DataGridViewRow))
                 w1dr.Cells(0).Value = xe.Attributes("id").Value
                 w1dr.Cells(1).Value = xe.Attributes("pid").Value
                 w1dr.Cells(2).Value = EngineUrls.Item(xe.Attributes("pid").Value.ToString)(0)
@@ -372,7 +372,7 @@ Partial Public Class MainForm
             ' children, so the grid alone supplies the rebuilt list.
             xn.RemoveAll()
             Dim dr As DataGridViewRow
-            For Each dr In ResultsGrid2.Rows
+            For Each dr In SiteGrid.Rows
                 ' AppendSiteItem saves site.xml itself, so the file is written once per row and
                 ' once more below.
                 AppendSiteItem(dr)
@@ -383,7 +383,7 @@ Partial Public Class MainForm
             xne.RemoveAll()
 
             Dim dr1 As DataGridViewRow
-            For Each dr1 In DetailGrid.Rows
+            For Each dr1 In KeywordGrid.Rows
                 AppendWordItem(dr1)
             Next dr1
             _wordDocument.Save(My.Application.Info.DirectoryPath & "\word.xml")
@@ -483,22 +483,22 @@ Partial Public Class MainForm
         r.Attributes("sword").Value = dgr.Cells(2).Value.ToString
         _wordDocument.Save(My.Application.Info.DirectoryPath & "\word.xml")
     End Sub
-    Private Sub DeleteWordClick(ByVal s As Object, ByVal e As EventArgs) Handles SaveButton2.Click
-        If DetailGrid.RowCount = 0 Then
+    Private Sub DeleteWordClick(ByVal s As Object, ByVal e As EventArgs) Handles DeleteKeywordButton.Click
+        If KeywordGrid.RowCount = 0 Then
             Exit Sub
         End If
-        If DetailGrid.SelectedRows.Count = 0 Then
+        If KeywordGrid.SelectedRows.Count = 0 Then
             MsgBox("行を選択してください")
             Exit Sub
         End If
         ' Index and id are captured before the confirmation dialog and used after it.
-        Dim ri As Integer = DetailGrid.SelectedRows(0).Index
-        Dim gid As Integer = CInt(DetailGrid.SelectedRows(0).Cells(0).Value)
+        Dim ri As Integer = KeywordGrid.SelectedRows(0).Index
+        Dim gid As Integer = CInt(KeywordGrid.SelectedRows(0).Cells(0).Value)
 
         Try
             ' Rows hidden by FilterWordsBySite can still be the selected row. Only a visible
             ' keyword may be deleted.
-            If DetailGrid.SelectedRows(0).Visible = False Then
+            If KeywordGrid.SelectedRows(0).Visible = False Then
                 MsgBox("行を選択してください")
                 Exit Sub
             End If
@@ -510,20 +510,20 @@ Partial Public Class MainForm
             RemoveWordItem(gid)
 
             _isChecking = False
-            SyncSearchBox(DetailGrid, EventArgs.Empty)
+            SyncSearchBox(KeywordGrid, EventArgs.Empty)
         Catch ex As Exception
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod.ToString & ":" & ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' DetailGrid and FilterGrid are filled row by row in the same loop of LoadWordConfig, so one
+    ''' KeywordGrid and ResultsGrid are filled row by row in the same loop of LoadWordConfig, so one
     ''' index names the same keyword in both. Adding, removing or sorting rows in only one of them
     ''' breaks this removal.
     ''' </summary>
     Private Sub RemoveWordRow(ByVal ri As Integer)
-        DetailGrid.Rows.RemoveAt(ri)
-        FilterGrid.Rows.RemoveAt(ri)
+        KeywordGrid.Rows.RemoveAt(ri)
+        ResultsGrid.Rows.RemoveAt(ri)
     End Sub
 
 End Class

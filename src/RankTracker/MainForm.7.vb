@@ -177,7 +177,7 @@ Partial Public Class MainForm
     Private Sub FilterRows(ByVal siteIndex As Integer)
         Dim flg As Boolean = False
         Dim currentRow As DataGridViewRow
-        For Each currentRow In SummaryGrid.Rows
+        For Each currentRow In ChartKeywordGrid.Rows
             ' Cells(1) holds the site index. Only matching rows stay visible, and the first match
             ' becomes selected.
             If CInt(currentRow.Cells(1).Value) = siteIndex Then
@@ -193,12 +193,12 @@ Partial Public Class MainForm
 
         Next
     End Sub
-    Private Sub OnSelectedRowChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetailsGrid.SelectionChanged
+    Private Sub OnSelectedRowChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChartSiteGrid.SelectionChanged
         Dim siteIndex As Integer
-        If DetailsGrid.SelectedRows.Count = 0 Then Exit Sub
-        ' Cell 0 of the first selected row holds the site index matched against SummaryGrid's
+        If ChartSiteGrid.SelectedRows.Count = 0 Then Exit Sub
+        ' Cell 0 of the first selected row holds the site index matched against ChartKeywordGrid's
         ' column 1.
-        siteIndex = CInt(DetailsGrid.SelectedRows(0).Cells(0).Value)
+        siteIndex = CInt(ChartSiteGrid.SelectedRows(0).Cells(0).Value)
         FilterRows(siteIndex)
     End Sub
     '検索後のページを下に表示
@@ -312,26 +312,26 @@ Partial Public Class MainForm
     ''' Stage 3 makes the first tick start from row 0. The button stays disabled until the run ends
     ''' or fails.
     ''' </summary>
-    Private Sub OnToggleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RunButton.Click
-        If PollTimer.Enabled = True Then
-            PollTimer.Enabled = False
+    Private Sub OnPageRankCheckClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageRankCheckButton.Click
+        If LinkCheckTimer.Enabled = True Then
+            LinkCheckTimer.Enabled = False
             _isBusy2 = False
         Else
 
             _checkStage = 3
             _pendingCount = 0
             _isBusy2 = True
-            PollTimer.Enabled = True
-            RunButton.Enabled = False
+            LinkCheckTimer.Enabled = True
+            PageRankCheckButton.Enabled = False
         End If
     End Sub
 
     ''' <summary>
-    ''' Runs as a state machine, one request per tick. Stage 3 picks the next ToolsGrid row and
+    ''' Runs as a state machine, one request per tick. Stage 3 picks the next PageRankGrid row and
     ''' fetches its rank, stage 1 fetches the Google link count and stage 2 the Yahoo count, which
     ''' brings the stage back to 3.
     ''' </summary>
-    Private Sub OnProcessTick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PollTimer.Tick
+    Private Sub OnLinkCheckTick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkCheckTimer.Tick
         Try
             Dim strYahooResult As String
 
@@ -339,18 +339,18 @@ Partial Public Class MainForm
             ' success; on failure it returns "ERROR" and leaves the stage as it was. A failed rank
             ' fetch leaves stage 0, which moves on to the next row as stage 3 does.
             If _checkStage = 3 Or _checkStage = 0 Then
-                If ToolsGrid.Rows.Count > _pendingCount Then
+                If PageRankGrid.Rows.Count > _pendingCount Then
                     _checkStage = 0
                     _currentMode = 1
-                    ToolsGrid.Rows(_pendingCount).Selected = True
-                    _currentRow = ToolsGrid.Rows(_pendingCount)
+                    PageRankGrid.Rows(_pendingCount).Selected = True
+                    _currentRow = PageRankGrid.Rows(_pendingCount)
                     Dim strGoogleResult As String = GetGoogleRank(CStr(_currentRow.Cells(1).Value))
                     _currentRow.Cells(2).Value = strGoogleResult
                     _pendingCount = _pendingCount + 1
                 Else
                     _isBusy2 = False
-                    RunButton.Enabled = True
-                    PollTimer.Enabled = False
+                    PageRankCheckButton.Enabled = True
+                    LinkCheckTimer.Enabled = False
                     Exit Sub
                 End If
             ElseIf _checkStage = 1 Then
@@ -361,9 +361,9 @@ Partial Public Class MainForm
                 _currentRow.Cells(4).Value = strYahooMobileRes
             End If
         Catch ex As Exception
-            PollTimer.Enabled = False
+            LinkCheckTimer.Enabled = False
             _isBusy2 = False
-            RunButton.Enabled = True
+            PageRankCheckButton.Enabled = True
             MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
         End Try
     End Sub
@@ -611,14 +611,14 @@ Partial Public Class MainForm
         Return strResult
     End Function
 
-    Private Sub OnShowChartClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click
+    Private Sub OnShowChartClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KeywordChartButton.Click
         Dim searchKey As New Hashtable
         Dim keyStr As String
         Dim siteName As String
         Dim currentRow As DataGridViewRow
 
         '選択されたものを表示する
-        For Each currentRow In ActionsGrid.Rows
+        For Each currentRow In KeywordChartGrid.Rows
 
             ' Cells(2) is the check box. The key is column 1 and column 0 joined with "_", and
             ' Hashtable.Add throws if two checked rows give the same key.
@@ -662,16 +662,16 @@ Partial Public Class MainForm
         graphChart.ExtraChartAreas.Add(reportchart)
         reportchart.YAxis = graphChart.YAxis.Calculate("検索順位", AddressOf InvertRank)
         ' When checked, the chart opens in its own window. Otherwise it replaces whatever
-        ' FilterGroup showed and is kept in _chartSecondary.
-        If (ReadOnlyCheckBox.Checked) Then
+        ' KeywordChartChartGroup showed and is kept in _chartSecondary.
+        If (KeywordChartNewWindowCheckBox.Checked) Then
             Dim newwind As New ChartForm
             newwind.Text = graphChart.Title
             newwind.ChartGroup.Controls.Add(graphChart)
             newwind.Show(Me)
         Else
             If _chartSecondary IsNot Nothing Then _chartSecondary.Dispose()
-            Me.FilterGroup.Controls.Clear()
-            Me.FilterGroup.Controls.Add(graphChart)
+            Me.KeywordChartChartGroup.Controls.Clear()
+            Me.KeywordChartChartGroup.Controls.Add(graphChart)
             _chartSecondary = graphChart
         End If
 

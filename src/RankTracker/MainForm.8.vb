@@ -166,22 +166,22 @@ Partial Public Class MainForm
 
         ' This radio order must match ConfigureChart2's title choice so that the title names the
         ' plotted engine.
-        If Me.SecondaryRadio.Checked Then
+        If Me.GoogleRadio.Checked Then
 
             p_series.Add(_g_series)
-        ElseIf Me.PrimaryRadio.Checked Then
+        ElseIf Me.YahooRadio.Checked Then
 
             p_series.Add(_y_series)
-        ElseIf Me.FormatRadio.Checked Then
+        ElseIf Me.BingRadio.Checked Then
 
             p_series.Add(_b_series)
-        ElseIf Me.AllRadio.Checked Then
+        ElseIf Me.BaiduRadio.Checked Then
 
             p_series.Add(_h_series)
-        ElseIf Me.SecondRadioButton.Checked Then
+        ElseIf Me.GoogleMobileRadio.Checked Then
 
             p_series.Add(_gm_series)
-        ElseIf Me.FirstRadioButton.Checked Then
+        ElseIf Me.YahooMobileRadio.Checked Then
 
             p_series.Add(_ym_series)
         End If
@@ -197,22 +197,22 @@ Partial Public Class MainForm
             .Use3D = False
 
             ' Same radio order as BuildHistorySeries.
-            If Me.SecondaryRadio.Checked Then
+            If Me.GoogleRadio.Checked Then
 
                 .Title = "Google"
-            ElseIf Me.PrimaryRadio.Checked Then
+            ElseIf Me.YahooRadio.Checked Then
 
                 .Title = "Yahoo"
-            ElseIf Me.FormatRadio.Checked Then
+            ElseIf Me.BingRadio.Checked Then
 
                 .Title = "Bing"
-            ElseIf Me.AllRadio.Checked Then
+            ElseIf Me.BaiduRadio.Checked Then
 
                 .Title = "Baidu"
-            ElseIf Me.SecondRadioButton.Checked Then
+            ElseIf Me.GoogleMobileRadio.Checked Then
 
                 .Title = "Googleモバイル"
-            ElseIf Me.FirstRadioButton.Checked Then
+            ElseIf Me.YahooMobileRadio.Checked Then
 
                 .Title = "Yahooモバイル"
             End If
@@ -264,25 +264,25 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SearchKeyword(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+    Private Sub SearchKeyword(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SuggestButton.Click
         Dim _row As DataGridViewRow
         Dim _keyword As String = ""
         Dim _keyword_t As String
         Dim _words() As String
         Dim _add_flg As Boolean
         Dim _url As String = ""
-        _words = Split(Me.PathTextBox2.Text.Trim, " ")
+        _words = Split(Me.SuggestKeywordTextBox.Text.Trim, " ")
 
         _add_flg = True
 
-        ' Only requests actually sent count toward the 50. Keywords already in ResultsGrid are
+        ' Only requests actually sent count toward the 50. Keywords already in HistoryGrid are
         ' served from _itemTable and are not counted.
         If Me._clickCount >= 50 Then
             MsgBox("この機能には使用回数制限があります。")
             Exit Sub
         End If
 
-        If Me.PathTextBox2.Text.Trim = "" Then
+        If Me.SuggestKeywordTextBox.Text.Trim = "" Then
             MsgBox("キーワードを入力してください。")
             Exit Sub
         End If
@@ -292,15 +292,15 @@ Partial Public Class MainForm
         ' and the new row is added, ShowSelectedKeyword ignores selection changes.
         Me._hasChanges = True
 
-        For Each _row In Me.ResultsGrid.Rows
-            If _row.Cells(0).Value = Me.PathTextBox2.Text.Trim Then
+        For Each _row In Me.HistoryGrid.Rows
+            If _row.Cells(0).Value = Me.SuggestKeywordTextBox.Text.Trim Then
                 _add_flg = False
                 Exit For
             End If
         Next
 
         If _add_flg = False Then
-            Me.ShowCachedKeyword(Me.PathTextBox2.Text.Trim)
+            Me.ShowCachedKeyword(Me.SuggestKeywordTextBox.Text.Trim)
             Me._hasChanges = False
             Exit Sub
         End If
@@ -318,20 +318,20 @@ Partial Public Class MainForm
 
         _clickCount = _clickCount + 1
         ' The response is handled when the page completes, in ParseSearchResults.
-        HelpBrowser.Navigate(_url)
+        SuggestionBrowser.Navigate(_url)
     End Sub
 
-    Private Sub ParseSearchResults(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles HelpBrowser.DocumentCompleted
+    Private Sub ParseSearchResults(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles SuggestionBrowser.DocumentCompleted
         Dim _html_body As String
         Dim _row As DataGridViewRow
         Dim _row_count As Integer
         Dim _keywords As List(Of String)
         ' The tags are searched for in the body's text, not in parsed XML.
-        _html_body = Me.HelpBrowser.Document.Body.InnerText
+        _html_body = Me.SuggestionBrowser.Document.Body.InnerText
         _row_count = 0
         _keywords = New List(Of String)
 
-        Me.HistoryGrid.Rows.Clear()
+        Me.SuggestionGrid.Rows.Clear()
 
         If _html_body.IndexOf("<Result>") > -1 Then
             _html_body = _html_body.Substring(_html_body.IndexOf("<Result>"))
@@ -349,7 +349,7 @@ Partial Public Class MainForm
             For Each _return_string In _keywords_t.Split(_divide_chr)
                 _return_string = _return_string.Trim
                 If _return_string <> "" Then
-                    _row = Me.HistoryGrid.Rows(Me.HistoryGrid.Rows.Add(New DataGridViewRow))
+                    _row = Me.SuggestionGrid.Rows(Me.SuggestionGrid.Rows.Add(New DataGridViewRow))
                     _row_count = _row_count + 1
                     _row.Cells(0).Value = _row_count
                     _row.Cells(1).Value = _return_string
@@ -358,12 +358,12 @@ Partial Public Class MainForm
             Next
         End If
         ' Hashtable.Add throws if the key already exists. SearchKeyword only sends a request for
-        ' text not yet in ResultsGrid, which keeps one table entry per grid row. The key is the
+        ' text not yet in HistoryGrid, which keeps one table entry per grid row. The key is the
         ' text box's trimmed text at the moment the page completes. An empty suggestion list is
         ' still stored and listed.
-        Me._itemTable.Add(Me.PathTextBox2.Text.Trim, _keywords)
-        _row = Me.ResultsGrid.Rows(Me.ResultsGrid.Rows.Add(New DataGridViewRow))
-        _row.Cells(0).Value = Me.PathTextBox2.Text.Trim
+        Me._itemTable.Add(Me.SuggestKeywordTextBox.Text.Trim, _keywords)
+        _row = Me.HistoryGrid.Rows(Me.HistoryGrid.Rows.Add(New DataGridViewRow))
+        _row.Cells(0).Value = Me.SuggestKeywordTextBox.Text.Trim
         Me._hasChanges = False
     End Sub
 
@@ -372,14 +372,14 @@ Partial Public Class MainForm
         Dim _row_count As Integer = 0
         Dim _row As DataGridViewRow
         Dim _keyword_str As String
-        Me.HistoryGrid.Rows.Clear()
+        Me.SuggestionGrid.Rows.Clear()
 
 
         ' p_keyword must already be a key in _itemTable. Rows are numbered from 1 on every call.
         For Each _keyword_str In Me._itemTable.Item(p_keyword)
             _keyword_str = _keyword_str.Trim
             If _keyword_str <> "" Then
-                _row = Me.HistoryGrid.Rows(Me.HistoryGrid.Rows.Add(New DataGridViewRow))
+                _row = Me.SuggestionGrid.Rows(Me.SuggestionGrid.Rows.Add(New DataGridViewRow))
                 _row_count = _row_count + 1
                 _row.Cells(0).Value = _row_count
                 _row.Cells(1).Value = _keyword_str
@@ -389,7 +389,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ShowSelectedKeyword(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResultsGrid.SelectionChanged
+    Private Sub ShowSelectedKeyword(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HistoryGrid.SelectionChanged
         If Me._hasChanges = True Then
             Exit Sub
         End If
@@ -397,8 +397,8 @@ Partial Public Class MainForm
 
         ' The selected row's first cell is used as the _itemTable key. Under Mono the selection
         ' is emptied first at each click on another row, and then there is nothing to show.
-        If Me.ResultsGrid.SelectedRows.Count = 0 Then Exit Sub
-        Me.ShowCachedKeyword(Me.ResultsGrid.SelectedRows(0).Cells(0).Value)
+        If Me.HistoryGrid.SelectedRows.Count = 0 Then Exit Sub
+        Me.ShowCachedKeyword(Me.HistoryGrid.SelectedRows(0).Cells(0).Value)
 
     End Sub
 
@@ -436,88 +436,88 @@ Partial Public Class MainForm
     ''' mobile 25. This box toggles the fourth column of each group (8, 12, ...). Checking shows
     ''' only enabled engines, while unchecking hides all six.
     ''' </summary>
-    Private Sub SetPrimaryRankColumns(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArchiveCheckBox.CheckedChanged
+    Private Sub SetResultSiteColumns(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowResultSitesCheckBox.CheckedChanged
         If Me._isBusy = True Then
             Exit Sub
         End If
 
-        If Me.ArchiveCheckBox.Checked = True Then
+        If Me.ShowResultSitesCheckBox.Checked = True Then
             If Me._useGoogle = True Then
-                Me.FilterGrid.Columns(8).Visible = True
+                Me.ResultsGrid.Columns(8).Visible = True
             End If
 
             If Me._useYahoo = True Then
-                Me.FilterGrid.Columns(12).Visible = True
+                Me.ResultsGrid.Columns(12).Visible = True
             End If
 
             If Me._useBing = True Then
-                Me.FilterGrid.Columns(16).Visible = True
+                Me.ResultsGrid.Columns(16).Visible = True
             End If
             If Me._useBaidu = True Then
-                Me.FilterGrid.Columns(20).Visible = True
+                Me.ResultsGrid.Columns(20).Visible = True
             End If
 
             If Me._useGoogleMobile = True Then
-                Me.FilterGrid.Columns(24).Visible = True
+                Me.ResultsGrid.Columns(24).Visible = True
             End If
 
             If Me._useYahooMobile = True Then
-                Me.FilterGrid.Columns(28).Visible = True
+                Me.ResultsGrid.Columns(28).Visible = True
             End If
         Else
-            Me.FilterGrid.Columns(8).Visible = False
-            Me.FilterGrid.Columns(12).Visible = False
-            Me.FilterGrid.Columns(16).Visible = False
-            Me.FilterGrid.Columns(20).Visible = False
-            Me.FilterGrid.Columns(24).Visible = False
-            Me.FilterGrid.Columns(28).Visible = False
+            Me.ResultsGrid.Columns(8).Visible = False
+            Me.ResultsGrid.Columns(12).Visible = False
+            Me.ResultsGrid.Columns(16).Visible = False
+            Me.ResultsGrid.Columns(20).Visible = False
+            Me.ResultsGrid.Columns(24).Visible = False
+            Me.ResultsGrid.Columns(28).Visible = False
         End If
 
     End Sub
 
     ''' <summary>
-    ''' Same layout as SetPrimaryRankColumns. This box toggles the third column of each group (7,
+    ''' Same layout as SetResultSiteColumns. This box toggles the third column of each group (7,
     ''' 11, ...).
     ''' </summary>
-    Private Sub SetSecondaryRankColumns(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotifyCheckBox.CheckedChanged
+    Private Sub SetCountColumns(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowCountsCheckBox.CheckedChanged
         If Me._isBusy = True Then
             Exit Sub
         End If
 
-        If Me.NotifyCheckBox.Checked = True Then
+        If Me.ShowCountsCheckBox.Checked = True Then
             If Me._useGoogle = True Then
-                Me.FilterGrid.Columns(7).Visible = True
+                Me.ResultsGrid.Columns(7).Visible = True
             End If
 
             If Me._useYahoo = True Then
-                Me.FilterGrid.Columns(11).Visible = True
+                Me.ResultsGrid.Columns(11).Visible = True
             End If
 
             If Me._useBing = True Then
-                Me.FilterGrid.Columns(15).Visible = True
+                Me.ResultsGrid.Columns(15).Visible = True
             End If
             If Me._useBaidu = True Then
-                Me.FilterGrid.Columns(19).Visible = True
+                Me.ResultsGrid.Columns(19).Visible = True
             End If
 
             If Me._useGoogleMobile = True Then
-                Me.FilterGrid.Columns(23).Visible = True
+                Me.ResultsGrid.Columns(23).Visible = True
             End If
 
             If Me._useYahooMobile = True Then
-                Me.FilterGrid.Columns(27).Visible = True
+                Me.ResultsGrid.Columns(27).Visible = True
             End If
         Else
-            Me.FilterGrid.Columns(7).Visible = False
-            Me.FilterGrid.Columns(11).Visible = False
-            Me.FilterGrid.Columns(15).Visible = False
-            Me.FilterGrid.Columns(19).Visible = False
-            Me.FilterGrid.Columns(23).Visible = False
-            Me.FilterGrid.Columns(27).Visible = False
+            Me.ResultsGrid.Columns(7).Visible = False
+            Me.ResultsGrid.Columns(11).Visible = False
+            Me.ResultsGrid.Columns(15).Visible = False
+            Me.ResultsGrid.Columns(19).Visible = False
+            Me.ResultsGrid.Columns(23).Visible = False
+            Me.ResultsGrid.Columns(27).Visible = False
         End If
     End Sub
 
-    Private Sub ExportResultsCsv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplyButton2.Click
+    Private Sub ExportResultsCsv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportResultsButton.Click
 
         Dim _file_name As String
         Try
@@ -544,9 +544,9 @@ Partial Public Class MainForm
                 _col_value = ""
                 ' The header and the rows use the same Visible test, so hidden rank columns are
                 ' left out and the fields stay aligned.
-                For i = 0 To Me.FilterGrid.ColumnCount - 1
-                    If Me.FilterGrid.Columns(i).Visible = True Then
-                        _col_value = _col_value & """" & Me.FilterGrid.Columns(i).HeaderText & ""","
+                For i = 0 To Me.ResultsGrid.ColumnCount - 1
+                    If Me.ResultsGrid.Columns(i).Visible = True Then
+                        _col_value = _col_value & """" & Me.ResultsGrid.Columns(i).HeaderText & ""","
                     End If
                 Next
                 ' Removes the trailing comma. With no visible column this throws, and the Catch
@@ -556,10 +556,10 @@ Partial Public Class MainForm
                 sw.Write(_col_value)
                 sw.Write(vbCrLf) 'CR+LF
 
-                For Each _download_row In Me.FilterGrid.Rows
+                For Each _download_row In Me.ResultsGrid.Rows
                     _col_value = ""
-                    For i = 0 To Me.FilterGrid.ColumnCount - 1
-                        If Me.FilterGrid.Columns(i).Visible = True Then
+                    For i = 0 To Me.ResultsGrid.ColumnCount - 1
+                        If Me.ResultsGrid.Columns(i).Visible = True Then
                             _col_value = _col_value & """" & _download_row.Cells(i).Value & ""","
                         End If
                     Next
@@ -578,19 +578,19 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub ExportHistoryCsv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
+    Private Sub ExportHistoryCsv(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportHistoryButton.Click
         Try
-            If Me.SummaryGrid2.SelectedRows.Count < 1 Then
+            If Me.CsvGrid.SelectedRows.Count < 1 Then
                 MsgBox("出力するキーワードを選択してください。")
                 Exit Sub
             End If
 
             Try
-                Dim s_date As DateTime = DateTime.Parse(Me.NameTextBox2.Text)
-                Dim e_date As DateTime = DateTime.Parse(Me.FilterTextBox.Text)
-                ' The start date (NameTextBox2) must not be after the end date (FilterTextBox).
+                Dim s_date As DateTime = DateTime.Parse(Me.StartDateTextBox.Text)
+                Dim e_date As DateTime = DateTime.Parse(Me.EndDateTextBox.Text)
+                ' The start date (StartDateTextBox) must not be after the end date (EndDateTextBox).
                 ' Unparsable text gets the same message.
-                If DateTime.Compare(DateTime.Parse(Me.NameTextBox2.Text), DateTime.Parse(Me.FilterTextBox.Text)) > 0 Then
+                If DateTime.Compare(DateTime.Parse(Me.StartDateTextBox.Text), DateTime.Parse(Me.EndDateTextBox.Text)) > 0 Then
                     MsgBox("出力期間が正しく入力されていません。")
                     Exit Sub
                 End If
@@ -600,7 +600,7 @@ Partial Public Class MainForm
             End Try
 
             Dim _target_row As DataGridViewRow
-            _target_row = Me.SummaryGrid2.SelectedRows(0)
+            _target_row = Me.CsvGrid.SelectedRows(0)
             Me.SaveDialog.FileName = _target_row.Cells(2).Value & "_" & _target_row.Cells(3).Value & ".csv"
 
             Me.SaveDialog.Filter = "CSVファイル|*.csv"
@@ -620,16 +620,16 @@ Partial Public Class MainForm
 
                 Dim _get_date As DateTime
 
-                _get_date = DateTime.Parse(Me.NameTextBox2.Text)
+                _get_date = DateTime.Parse(Me.StartDateTextBox.Text)
 
-                _last_date = DateTime.Parse(Me.FilterTextBox.Text)
+                _last_date = DateTime.Parse(Me.EndDateTextBox.Text)
 
                 _output_date = _get_date
                 Dim _history_file_name As String
 
                 ' The history file name uses cells 1 and 0 of the selected row. The suggested CSV
                 ' name uses cells 2 and 3, so the two can differ.
-                _history_file_name = Me.SummaryGrid2.SelectedRows(0).Cells(1).Value & "_" & Me.SummaryGrid2.SelectedRows(0).Cells(0).Value
+                _history_file_name = Me.CsvGrid.SelectedRows(0).Cells(1).Value & "_" & Me.CsvGrid.SelectedRows(0).Cells(0).Value
                 Dim _history_path As String = Application.StartupPath & "\Data\" & _history_file_name & ".xml"
                 Dim _xml_doc As New XmlDocument
                 Dim _xml_element As XmlElement
@@ -644,7 +644,7 @@ Partial Public Class MainForm
                 _xml_element = _xml_doc.DocumentElement
 
                 ' Records must be in ascending date order. _output_date is the next day to write.
-                ' Days before a record get blank rows unless ActiveCheckBox is checked. A record
+                ' Days before a record get blank rows unless HistoryDaysOnlyCheckBox is checked. A record
                 ' on that day gets its ranks and moves it on one day. A record dated before it
                 ' (before the start date, or a repeated day) is skipped. Example: a range of day 1
                 ' to day 5 with records on days 2 and 4 writes five rows, with days 1, 3 and 5
@@ -656,7 +656,7 @@ Partial Public Class MainForm
                     If DateTime.Compare(_s_date, _last_date) > 0 Then Exit For
 
                     If DateTime.Compare(_output_date, _s_date) < 0 Then
-                        If Me.ActiveCheckBox.Checked <> True Then
+                        If Me.HistoryDaysOnlyCheckBox.Checked <> True Then
                             'CSVに設定
                             Do While DateTime.Compare(_output_date, _s_date) < 0
                                 _str = """" & _output_date.ToString("yyyy/MM/dd") & ""","
@@ -732,7 +732,7 @@ Partial Public Class MainForm
                 If DateTime.Compare(_output_date, _last_date) <= 0 Then
                     ' After the last record, the days up to and including the end date are filled
                     ' with blank rows.
-                    If Me.ActiveCheckBox.Checked <> True Then
+                    If Me.HistoryDaysOnlyCheckBox.Checked <> True Then
                         Do While DateTime.Compare(_output_date, _last_date) <= 0
                             _str = """" & _output_date.ToString("yyyy/MM/dd") & ""","
                             _str = _str & """"","""","""","""","""","""""
@@ -754,18 +754,18 @@ Partial Public Class MainForm
 
 
     ''' <summary>
-    ''' NameTextBox2 holds the history export's start date and follows EndCalendar. ExportHistoryCsv
+    ''' StartDateTextBox holds the history export's start date and follows StartDateCalendar. ExportHistoryCsv
     ''' parses this yyyy/MM/dd text back.
     ''' </summary>
-    Private Sub SetStartDate(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles EndCalendar.DateChanged
-        Me.NameTextBox2.Text = Me.EndCalendar.SelectionStart.ToString("yyyy/MM/dd")
+    Private Sub SetStartDate(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles StartDateCalendar.DateChanged
+        Me.StartDateTextBox.Text = Me.StartDateCalendar.SelectionStart.ToString("yyyy/MM/dd")
     End Sub
 
     ''' <summary>
-    ''' FilterTextBox holds the history export's end date and follows StartCalendar.
+    ''' EndDateTextBox holds the history export's end date and follows EndDateCalendar.
     ''' </summary>
-    Private Sub SetEndDate(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles StartCalendar.DateChanged
-        Me.FilterTextBox.Text = Me.StartCalendar.SelectionStart.ToString("yyyy/MM/dd")
+    Private Sub SetEndDate(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles EndDateCalendar.DateChanged
+        Me.EndDateTextBox.Text = Me.EndDateCalendar.SelectionStart.ToString("yyyy/MM/dd")
     End Sub
 
     ''' <summary>
@@ -895,8 +895,8 @@ Partial Public Class MainForm
             Me._currentRow.Cells(28).Value = Me._currentQuery.Detail27
 
         Else
-            ' Any value other than 1 to 6 runs StartRankCheck instead.
-            Me.StartRankCheck(Me.HelpButton, EventArgs.Empty)
+            ' Any value other than 1 to 6 runs StopSearch instead.
+            Me.StopSearch(Me.StopSearchButton, EventArgs.Empty)
         End If
     End Sub
 #End Region

@@ -770,7 +770,7 @@ Partial Public Class MainForm
 
 
     '「抽出」ボタンクリック処理
-    Private Sub RunMecabAnalysis(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrowseButton.Click
+    Private Sub RunMecabAnalysis(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalyzeButton.Click
 
         'Mecabの生存確認
         Dim strMecabPass As String = _mecabFolder + "\bin\mecab.exe"
@@ -781,7 +781,7 @@ Partial Public Class MainForm
         End If
 
         'URL・ファイル名の入力チェック
-        If CommentTextBox.Text = String.Empty Then
+        If SourceTextBox.Text = String.Empty Then
             MsgBox("URL・ファイル名を入力してください。")
             Exit Sub
         End If
@@ -790,29 +790,29 @@ Partial Public Class MainForm
         _extractedWords = New List(Of String)
         ' Each checkbox Text is a part-of-speech name. List order follows these checks, not the
         ' control numbering.
-        If FourthCheckBox.Checked Then _extractedWords.Add(FourthCheckBox.Text)
-        If ThirdCheckBox.Checked Then _extractedWords.Add(ThirdCheckBox.Text)
-        If SecondCheckBox.Checked Then _extractedWords.Add(SecondCheckBox.Text)
-        If FirstCheckBox.Checked Then _extractedWords.Add(FirstCheckBox.Text)
-        If ThirteenthCheckBox.Checked Then _extractedWords.Add(ThirteenthCheckBox.Text)
-        If TwelfthCheckBox.Checked Then _extractedWords.Add(TwelfthCheckBox.Text)
-        If EleventhCheckBox.Checked Then _extractedWords.Add(EleventhCheckBox.Text)
-        If TenthCheckBox.Checked Then _extractedWords.Add(TenthCheckBox.Text)
-        If NinthCheckBox.Checked Then _extractedWords.Add(NinthCheckBox.Text)
-        If EighthCheckBox.Checked Then _extractedWords.Add(EighthCheckBox.Text)
-        If SeventhCheckBox.Checked Then _extractedWords.Add(SeventhCheckBox.Text)
-        If SixthCheckBox.Checked Then _extractedWords.Add(SixthCheckBox.Text)
-        If FifthCheckBox.Checked Then _extractedWords.Add(FifthCheckBox.Text)
+        If NounCheckBox.Checked Then _extractedWords.Add(NounCheckBox.Text)
+        If AdjectiveCheckBox.Checked Then _extractedWords.Add(AdjectiveCheckBox.Text)
+        If ParticleCheckBox.Checked Then _extractedWords.Add(ParticleCheckBox.Text)
+        If AdverbCheckBox.Checked Then _extractedWords.Add(AdverbCheckBox.Text)
+        If VerbCheckBox.Checked Then _extractedWords.Add(VerbCheckBox.Text)
+        If AuxiliaryVerbCheckBox.Checked Then _extractedWords.Add(AuxiliaryVerbCheckBox.Text)
+        If SymbolCheckBox.Checked Then _extractedWords.Add(SymbolCheckBox.Text)
+        If PrefixCheckBox.Checked Then _extractedWords.Add(PrefixCheckBox.Text)
+        If ConjunctionCheckBox.Checked Then _extractedWords.Add(ConjunctionCheckBox.Text)
+        If AdnominalCheckBox.Checked Then _extractedWords.Add(AdnominalCheckBox.Text)
+        If OtherCheckBox.Checked Then _extractedWords.Add(OtherCheckBox.Text)
+        If InterjectionCheckBox.Checked Then _extractedWords.Add(InterjectionCheckBox.Text)
+        If FillerCheckBox.Checked Then _extractedWords.Add(FillerCheckBox.Text)
         If _extractedWords.Count = 0 Then
             MsgBox("抽出品詞が選択されていません。")
             Exit Sub
         End If
 
         'ボタンの非活性化
-        BrowseButton.Enabled = False
+        AnalyzeButton.Enabled = False
 
         ' This only starts loading the URL or file. No word extraction happens in this method.
-        BrowserView.Navigate(CommentTextBox.Text)
+        DensityBrowser.Navigate(SourceTextBox.Text)
 
     End Sub
 

@@ -8,17 +8,17 @@ Partial Public Class MainForm
 
 
 
-  Private Sub AddKeyword(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrowseButton2.Click
+  Private Sub AddKeyword(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddKeywordButton.Click
     Try
       Dim checkRow As DataGridViewRow
-      If ResultsGrid2.SelectedRows.Count < 1 Then
+      If SiteGrid.SelectedRows.Count < 1 Then
         MsgBox("サイトが選択されていません。")
         Return
       End If
 
       ' Trim removes outer whitespace, including full-width spaces. Inner full-width spaces become
       ' ASCII spaces, so duplicate checks compare one form.
-      Dim wkWord As String = QueryTextBox.Text.Trim.Replace("　", " ")
+      Dim wkWord As String = KeywordTextBox.Text.Trim.Replace("　", " ")
 
       If wkWord = "" Then
         MsgBox("語句を入力してください。")
@@ -26,8 +26,8 @@ Partial Public Class MainForm
       End If
 
       '同一語句が存在していたら注意を表示
-      For Each checkRow In DetailGrid.Rows
-        ' Hidden DetailGrid rows are not compared, so a phrase matching only a hidden row is
+      For Each checkRow In KeywordGrid.Rows
+        ' Hidden KeywordGrid rows are not compared, so a phrase matching only a hidden row is
         ' accepted.
         If checkRow.Visible Then
           If checkRow.Cells.Item(2).Value = wkWord Then
@@ -37,8 +37,8 @@ Partial Public Class MainForm
         End If
       Next
 
-      ' The 500 limit counts all DetailGrid rows, hidden ones included.
-      If DetailGrid.RowCount >= 500 Then
+      ' The 500 limit counts all KeywordGrid rows, hidden ones included.
+      If KeywordGrid.RowCount >= 500 Then
         MsgBox("これ以上追加できません。削除するか修正してください。")
         Return
       End If
@@ -47,29 +47,29 @@ Partial Public Class MainForm
       _isChecking = True
 
       Dim dt As DataGridViewRow
-      ' Each keyword adds one row to DetailGrid and one to FilterGrid at the same moment, keeping
-      ' their indices aligned. EditKeyword relies on this when it takes the FilterGrid row at the
-      ' DetailGrid index.
-      dt = DetailGrid.Rows(DetailGrid.Rows.Add(New DataGridViewRow))
+      ' Each keyword adds one row to KeywordGrid and one to ResultsGrid at the same moment, keeping
+      ' their indices aligned. EditKeyword relies on this when it takes the ResultsGrid row at the
+      ' KeywordGrid index.
+      dt = KeywordGrid.Rows(KeywordGrid.Rows.Add(New DataGridViewRow))
 
       Dim cknow As DataGridViewRow
-      cknow = FilterGrid.Rows(FilterGrid.Rows.Add(New DataGridViewRow))
+      cknow = ResultsGrid.Rows(ResultsGrid.Rows.Add(New DataGridViewRow))
 
       ' Word ids here only grow, so a new row never reuses the id of a deleted one in this
       ' session.
       _maxWordId = _maxWordId + 1
 
       dt.Cells.Item(0).Value = _maxWordId
-      dt.Cells.Item(1).Value = ResultsGrid2.SelectedRows(0).Cells.Item(0).Value
+      dt.Cells.Item(1).Value = SiteGrid.SelectedRows(0).Cells.Item(0).Value
       dt.Cells.Item(2).Value = wkWord
 
       cknow.Cells.Item(0).Value = _maxWordId
-      cknow.Cells.Item(1).Value = ResultsGrid2.SelectedRows(0).Cells.Item(0).Value
+      cknow.Cells.Item(1).Value = SiteGrid.SelectedRows(0).Cells.Item(0).Value
       ' New keywords start with filter flag 1, so ApplyRowFilter keeps them visible.
       cknow.Cells.Item(2).Value = 1
       ' EngineUrls is keyed by the site value as a string; the first element of that entry is
       ' stored.
-      cknow.Cells.Item(3).Value = EngineUrls.Item(ResultsGrid2.SelectedRows(0).Cells.Item(0).Value.ToString)(0)
+      cknow.Cells.Item(3).Value = EngineUrls.Item(SiteGrid.SelectedRows(0).Cells.Item(0).Value.ToString)(0)
       cknow.Cells.Item(4).Value = wkWord
 
       Call AppendWordItem(dt)
@@ -81,18 +81,18 @@ Partial Public Class MainForm
     End Try
   End Sub
 
-  Private Sub EditKeyword(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton2.Click
+  Private Sub EditKeyword(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditKeywordButton.Click
     Try
       '未選択、サイトなしはマスター読込エラー
-      If DetailGrid.SelectedRows.Count < 1 Or ResultsGrid2.Rows.Count < 1 Then
+      If KeywordGrid.SelectedRows.Count < 1 Or SiteGrid.Rows.Count < 1 Then
         MsgBox("修正行が選択されていません。")
         Return
       End If
-      If ResultsGrid2.SelectedRows.Count < 1 Then
+      If SiteGrid.SelectedRows.Count < 1 Then
         MsgBox("サイトが選択されていません。")
         Return
       End If
-      Dim wkWord As String = QueryTextBox.Text.Trim.Replace("　", " ")
+      Dim wkWord As String = KeywordTextBox.Text.Trim.Replace("　", " ")
 
       If wkWord = "" Then
         MsgBox("語句を入力してください。")
@@ -100,9 +100,9 @@ Partial Public Class MainForm
       End If
 
       Dim checkRow As DataGridViewRow
-      For Each checkRow In DetailGrid.Rows
+      For Each checkRow In KeywordGrid.Rows
         ' The row being edited is skipped, so saving it with its own phrase is allowed.
-        If checkRow.Index <> DetailGrid.SelectedRows(0).Index Then
+        If checkRow.Index <> KeywordGrid.SelectedRows(0).Index Then
           If checkRow.Visible Then
             If checkRow.Cells.Item(2).Value = wkWord Then
               MsgBox("同一検索語句が存在します。")
@@ -120,9 +120,9 @@ Partial Public Class MainForm
 
       Dim dt As DataGridViewRow
       Dim wkrow As DataGridViewRow
-      dt = DetailGrid.Rows(DetailGrid.SelectedRows(0).Index)
-      ' Same index as the DetailGrid row, per the pairing made in AddKeyword.
-      wkrow = FilterGrid.Rows(DetailGrid.SelectedRows(0).Index)
+      dt = KeywordGrid.Rows(KeywordGrid.SelectedRows(0).Index)
+      ' Same index as the KeywordGrid row, per the pairing made in AddKeyword.
+      wkrow = ResultsGrid.Rows(KeywordGrid.SelectedRows(0).Index)
       ' History files are keyed site_wordId, e.g. site 3 and word 12 give "3_12". The history is
       ' removed because the prompt above warned it would be cleared.
       DeleteSeriesFile(dt.Cells(1).Value & "_" & dt.Cells(0).Value)
@@ -163,17 +163,17 @@ Partial Public Class MainForm
     End Try
   End Sub
 
-  Private Sub SyncSearchBox(ByVal sender As Object, ByVal e As System.EventArgs) Handles DetailGrid.SelectionChanged
+  Private Sub SyncSearchBox(ByVal sender As Object, ByVal e As System.EventArgs) Handles KeywordGrid.SelectionChanged
     Try
       ' Skipped during add or edit and while busy, so programmatic selection changes leave
-      ' QueryTextBox alone.
+      ' KeywordTextBox alone.
       If Not _isBusy AndAlso Not _isChecking Then
 
         '検索キーワード登録クリア
-        If DetailGrid.SelectedRows.Count > 0 Then
-          QueryTextBox.Text = DetailGrid.SelectedRows(0).Cells.Item(2).Value
+        If KeywordGrid.SelectedRows.Count > 0 Then
+          KeywordTextBox.Text = KeywordGrid.SelectedRows(0).Cells.Item(2).Value
         Else
-          QueryTextBox.Text = ""
+          KeywordTextBox.Text = ""
         End If
 
       End If
@@ -235,7 +235,7 @@ Partial Public Class MainForm
       _siteDocument.Save(My.Application.Info.DirectoryPath + "\site.xml")
 
       ' E.g. 50 and 30 give "50（ﾓﾊﾞｲﾙ：30）位まで検索".
-      PathLabel.Text = _searchCount.ToString + "（ﾓﾊﾞｲﾙ：" + RankLimit.ToString + "）位まで検索"
+      RankLimitLabel.Text = _searchCount.ToString + "（ﾓﾊﾞｲﾙ：" + RankLimit.ToString + "）位まで検索"
 
       '再描画
       ApplyColumnVisibility()
@@ -246,57 +246,57 @@ Partial Public Class MainForm
     End Try
   End Sub
 
-  Private Sub MarkAllVisible(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetButton.Click
+  Private Sub CheckAllSites(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckAllSitesButton.Click
     Try
       Dim wkrow As DataGridViewRow
 
-      For Each wkrow In ResultsGrid2.Rows
+      For Each wkrow In SiteGrid.Rows
         wkrow.Cells.Item(1).Value = True
       Next
 
-      For Each wkrow In FilterGrid.Rows
+      For Each wkrow In ResultsGrid.Rows
         wkrow.Cells.Item(2).Value = 1
       Next
 
       ' Called directly so rows refresh even when the checkbox state does not change.
-      ApplyRowFilter(EnableCheckBox, EventArgs.Empty)
+      ApplyRowFilter(CheckedSitesOnlyCheckBox, EventArgs.Empty)
     Catch ex As Exception
       MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString + ":" + ex.Message)
     End Try
   End Sub
 
-  Private Sub MarkAllHidden(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
+  Private Sub UncheckAllSites(ByVal sender As Object, ByVal e As System.EventArgs) Handles UncheckAllSitesButton.Click
     Try
       Dim wkrow As DataGridViewRow
 
-      For Each wkrow In ResultsGrid2.Rows
+      For Each wkrow In SiteGrid.Rows
         wkrow.Cells.Item(1).Value = False
       Next
 
-      For Each wkrow In FilterGrid.Rows
+      For Each wkrow In ResultsGrid.Rows
         wkrow.Cells.Item(2).Value = 0
       Next
-      ApplyRowFilter(EnableCheckBox, EventArgs.Empty)
+      ApplyRowFilter(CheckedSitesOnlyCheckBox, EventArgs.Empty)
     Catch ex As Exception
       MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString + ":" + ex.Message)
     End Try
   End Sub
 
   'チェックボックス押した時にも表示
-  Private Sub ApplyRowFilter(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnableCheckBox.CheckedChanged
+  Private Sub ApplyRowFilter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckedSitesOnlyCheckBox.CheckedChanged
     Dim dt As DataGridViewRow
     ' Unchecked shows every row whatever its flag; checked hides rows whose flag cell is 0.
-    If Not EnableCheckBox.Checked Then
+    If Not CheckedSitesOnlyCheckBox.Checked Then
       '表示にする
-      For Each dt In FilterGrid.Rows
+      For Each dt In ResultsGrid.Rows
         dt.Visible = True
       Next
 
-      If FilterGrid.RowCount > 0 Then
-        FilterGrid.FirstDisplayedScrollingRowIndex = 0
+      If ResultsGrid.RowCount > 0 Then
+        ResultsGrid.FirstDisplayedScrollingRowIndex = 0
       End If
     Else
-      For Each dt In FilterGrid.Rows
+      For Each dt In ResultsGrid.Rows
         If dt.Cells.Item(2).Value = 0 Then
           dt.Visible = False
         Else
@@ -306,7 +306,7 @@ Partial Public Class MainForm
     End If
   End Sub
 
-  Private Sub HandleNoOp(ByVal sender As Object, ByVal e As System.EventArgs) Handles FilterGrid.SelectionChanged
+  Private Sub HandleNoOp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResultsGrid.SelectionChanged
 
 
   End Sub
@@ -366,64 +366,64 @@ Partial Public Class MainForm
     End Try
   End Sub
 
-  Private Sub StartRankCheck(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpButton.Click
+  Private Sub StopSearch(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopSearchButton.Click
     Try
       _isBusy2 = False
       Call SetControlsEnabled(True)
-      RefreshTimer2.Enabled = False
+      SearchTimer.Enabled = False
       Call SaveWordConfig()
     Catch ex As Exception
       MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString + ":" + ex.Message)
     End Try
   End Sub
-  Private Sub OpenSiteDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
+  Private Sub OpenOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
 
     ' Hands this form to the dialog before it opens modally.
     My.Forms.OptionsForm.CurrentSettings = Me
     My.Forms.OptionsForm.ShowDialog()
   End Sub
 
-  Private Sub OpenOptionsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click
+  Private Sub OpenAboutDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
     My.Forms.SiteForm.ShowDialog()
   End Sub
 
   ''' <summary>
-  ''' FilterGrid result columns come in groups of four per engine: 5–8 Google, 9–12 Yahoo, 13–16
+  ''' ResultsGrid result columns come in groups of four per engine: 5–8 Google, 9–12 Yahoo, 13–16
   ''' Bing, 17–20 Baidu, 21–24 Google mobile, 25–28 Yahoo mobile.
   ''' </summary>
   Private Sub ApplyColumnVisibility()
-    FilterGrid.Columns(5).Visible = _useGoogle
-    FilterGrid.Columns(6).Visible = _useGoogle
-    FilterGrid.Columns(7).Visible = _useGoogle
-    FilterGrid.Columns(8).Visible = _useGoogle
+    ResultsGrid.Columns(5).Visible = _useGoogle
+    ResultsGrid.Columns(6).Visible = _useGoogle
+    ResultsGrid.Columns(7).Visible = _useGoogle
+    ResultsGrid.Columns(8).Visible = _useGoogle
 
-    FilterGrid.Columns(9).Visible = _useYahoo
-    FilterGrid.Columns(10).Visible = _useYahoo
-    FilterGrid.Columns(11).Visible = _useYahoo
-    FilterGrid.Columns(12).Visible = _useYahoo
+    ResultsGrid.Columns(9).Visible = _useYahoo
+    ResultsGrid.Columns(10).Visible = _useYahoo
+    ResultsGrid.Columns(11).Visible = _useYahoo
+    ResultsGrid.Columns(12).Visible = _useYahoo
 
-    FilterGrid.Columns(13).Visible = _useBing
-    FilterGrid.Columns(14).Visible = _useBing
-    FilterGrid.Columns(15).Visible = _useBing
-    FilterGrid.Columns(16).Visible = _useBing
+    ResultsGrid.Columns(13).Visible = _useBing
+    ResultsGrid.Columns(14).Visible = _useBing
+    ResultsGrid.Columns(15).Visible = _useBing
+    ResultsGrid.Columns(16).Visible = _useBing
 
-    FilterGrid.Columns(17).Visible = _useBaidu
-    FilterGrid.Columns(18).Visible = _useBaidu
-    FilterGrid.Columns(19).Visible = _useBaidu
-    FilterGrid.Columns(20).Visible = _useBaidu
+    ResultsGrid.Columns(17).Visible = _useBaidu
+    ResultsGrid.Columns(18).Visible = _useBaidu
+    ResultsGrid.Columns(19).Visible = _useBaidu
+    ResultsGrid.Columns(20).Visible = _useBaidu
 
-    FilterGrid.Columns(21).Visible = _useGoogleMobile
-    FilterGrid.Columns(22).Visible = _useGoogleMobile
-    FilterGrid.Columns(23).Visible = _useGoogleMobile
-    FilterGrid.Columns(24).Visible = _useGoogleMobile
+    ResultsGrid.Columns(21).Visible = _useGoogleMobile
+    ResultsGrid.Columns(22).Visible = _useGoogleMobile
+    ResultsGrid.Columns(23).Visible = _useGoogleMobile
+    ResultsGrid.Columns(24).Visible = _useGoogleMobile
 
-    FilterGrid.Columns(25).Visible = _useYahooMobile
-    FilterGrid.Columns(26).Visible = _useYahooMobile
-    FilterGrid.Columns(27).Visible = _useYahooMobile
-    FilterGrid.Columns(28).Visible = _useYahooMobile
+    ResultsGrid.Columns(25).Visible = _useYahooMobile
+    ResultsGrid.Columns(26).Visible = _useYahooMobile
+    ResultsGrid.Columns(27).Visible = _useYahooMobile
+    ResultsGrid.Columns(28).Visible = _useYahooMobile
     ' The 一覧表示設定 boxes (結果サイト表示, 件数表示) keep hiding their columns after a redraw.
-    SetPrimaryRankColumns(ArchiveCheckBox, EventArgs.Empty)
-    SetSecondaryRankColumns(NotifyCheckBox, EventArgs.Empty)
+    SetResultSiteColumns(ShowResultSitesCheckBox, EventArgs.Empty)
+    SetCountColumns(ShowCountsCheckBox, EventArgs.Empty)
   End Sub
 
   '順位保存xml出力
@@ -495,21 +495,21 @@ Partial Public Class MainForm
     sw.Close()
   End Sub
 
-  Private Sub ShowRankChart(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopButton.Click
+  Private Sub ShowRankChart(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChartButton.Click
 
-    If SummaryGrid.SelectedRows.Count = 0 Or DetailsGrid.SelectedRows.Count = 0 Then
+    If ChartKeywordGrid.SelectedRows.Count = 0 Or ChartSiteGrid.SelectedRows.Count = 0 Then
       MsgBox("検索キーワードを選択してください。")
       Return
     End If
 
     ' Builds the same site_wordId key used for the history file name.
-    Dim nowid As String = SummaryGrid.SelectedRows(0).Cells.Item(1).Value & "_" & SummaryGrid.SelectedRows(0).Cells.Item(0).Value
+    Dim nowid As String = ChartKeywordGrid.SelectedRows(0).Cells.Item(1).Value & "_" & ChartKeywordGrid.SelectedRows(0).Cells.Item(0).Value
     BuildChartView(nowid)
 
   End Sub
 
   ''' <summary>
-  ''' Needs a selected row in both DetailsGrid and SummaryGrid for the title, as ShowRankChart
+  ''' Needs a selected row in both ChartSiteGrid and ChartKeywordGrid for the title, as ShowRankChart
   ''' checks.
   ''' </summary>
   Private Sub ConfigureChart(ByRef line As dotnetCHARTING.WinForms.Chart)
@@ -521,7 +521,7 @@ Partial Public Class MainForm
       .Debug = True
       .Use3D = False
       'グラフのタイトル
-      .Title = DetailsGrid.SelectedRows(0).Cells.Item(1).Value & " > " & SummaryGrid.SelectedRows(0).Cells.Item(2).Value
+      .Title = ChartSiteGrid.SelectedRows(0).Cells.Item(1).Value & " > " & ChartKeywordGrid.SelectedRows(0).Cells.Item(2).Value
 
       'X軸、Y軸のタイトル
       .XAxis.Label.Text = ""
@@ -587,7 +587,7 @@ Partial Public Class MainForm
     ' main area.
     ChartArea2.YAxis = Chart1.YAxis.Calculate("検索順位", New dotnetCHARTING.WinForms.ChangeValueDelegate(AddressOf InvertRank))
     'ロケーションスワップ
-    If IncludeHeadersCheckBox.Checked Then
+    If ChartNewWindowCheckBox.Checked Then
       '別ウィンドウ表示
       Dim asd As ChartForm = New ChartForm
       asd.Text = Chart1.Title
@@ -596,8 +596,8 @@ Partial Public Class MainForm
     Else
       '普通にウィンドウに表示
       If _chartPrimary IsNot Nothing Then _chartPrimary.Dispose()
-      LogGroup.Controls.Clear()
-      LogGroup.Controls.Add(Chart1)
+      ChartGroup.Controls.Clear()
+      ChartGroup.Controls.Add(Chart1)
       ' Only the in-window chart is kept here; a chart in a separate window lives in its
       ' ChartForm.
       _chartPrimary = Chart1

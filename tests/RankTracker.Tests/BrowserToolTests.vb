@@ -5,8 +5,8 @@ Imports System.Reflection
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class BrowserToolTests
 
-    Private ReadOnly PartsOfSpeech As String() = {"FirstCheckBox", "SecondCheckBox", "ThirdCheckBox", "FourthCheckBox", "FifthCheckBox", "SixthCheckBox", "SeventhCheckBox",
-                                                  "EighthCheckBox", "NinthCheckBox", "TenthCheckBox", "EleventhCheckBox", "TwelfthCheckBox", "ThirteenthCheckBox"}
+    Private ReadOnly PartsOfSpeech As String() = {"AdverbCheckBox", "ParticleCheckBox", "AdjectiveCheckBox", "NounCheckBox", "FillerCheckBox", "InterjectionCheckBox", "OtherCheckBox",
+                                                  "AdnominalCheckBox", "ConjunctionCheckBox", "PrefixCheckBox", "SymbolCheckBox", "AuxiliaryVerbCheckBox", "VerbCheckBox"}
 
     Private _form As RankTracker.MainForm
 
@@ -15,23 +15,23 @@ Public Class BrowserToolTests
         CloseMainForm(_form)
     End Sub
 
-    ' The keyword-suggestion search button (検索); Form has a CancelButton of its own.
+    ' The keyword-suggestion search button (検索).
     Private Function SearchWordButton() As Button
-        Return Ctl(Of Button)(_form, "_CancelButton")
+        Return Ctl(Of Button)(_form, "SuggestButton")
     End Function
 
     Private Sub SearchWord(ByVal keyword As String)
-        Dim asked As Integer = Ctl(Of DataGridView)(_form, "ResultsGrid").RowCount
-        Ctl(Of TextBox)(_form, "PathTextBox2").Text = keyword
+        Dim asked As Integer = Ctl(Of DataGridView)(_form, "HistoryGrid").RowCount
+        Ctl(Of TextBox)(_form, "SuggestKeywordTextBox").Text = keyword
         Click(SearchWordButton())
-        Assert.That(WaitFor(Function() Ctl(Of DataGridView)(_form, "ResultsGrid").RowCount > asked, 10), [Is].True)
+        Assert.That(WaitFor(Function() Ctl(Of DataGridView)(_form, "HistoryGrid").RowCount > asked, 10), [Is].True)
     End Sub
 
     Private Sub Analyse(ByVal urlOrFile As String)
-        Dim tabs As Integer = Ctl(Of TabControl)(_form, "SubTabControl").TabCount
-        Ctl(Of TextBox)(_form, "CommentTextBox").Text = urlOrFile
-        Click(Ctl(Of Button)(_form, "BrowseButton"))
-        Assert.That(WaitFor(Function() Ctl(Of TabControl)(_form, "SubTabControl").TabCount > tabs, 15), [Is].True)
+        Dim tabs As Integer = Ctl(Of TabControl)(_form, "DensityLeftTabs").TabCount
+        Ctl(Of TextBox)(_form, "SourceTextBox").Text = urlOrFile
+        Click(Ctl(Of Button)(_form, "AnalyzeButton"))
+        Assert.That(WaitFor(Function() Ctl(Of TabControl)(_form, "DensityLeftTabs").TabCount > tabs, 15), [Is].True)
     End Sub
 
     Private Function WordGrid(ByVal tab As TabPage) As DataGridView
@@ -41,35 +41,35 @@ Public Class BrowserToolTests
     <Test>
     Public Sub SearchButtonFillsTheSuggestionsOfTheTypedKeyword()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
-        OpenOtherTab(_form, "HelpTab")
+        OpenOtherTab(_form, "SuggestionTab")
         Click(SearchWordButton())
         Assert.That(Messages, [Is].EqualTo({"キーワードを入力してください。"}))
 
         SearchWord("SEO")
 
-        Dim suggestions As List(Of String) = Column(Ctl(Of DataGridView)(_form, "HistoryGrid"), 1)
+        Dim suggestions As List(Of String) = Column(Ctl(Of DataGridView)(_form, "SuggestionGrid"), 1)
         Assert.That(suggestions.Count, [Is].EqualTo(20))
         Assert.That(suggestions.Take(2), [Is].EqualTo({"SEO 検索順位", "SEO ツール"}))
-        Assert.That(Column(Ctl(Of DataGridView)(_form, "HistoryGrid"), 0).Last(), [Is].EqualTo("20"))
-        Assert.That(Column(Ctl(Of DataGridView)(_form, "ResultsGrid"), 0), [Is].EqualTo({"SEO"}))
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "SuggestionGrid"), 0).Last(), [Is].EqualTo("20"))
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "HistoryGrid"), 0), [Is].EqualTo({"SEO"}))
     End Sub
 
     <Test>
     Public Sub AKeywordAskedBeforeAndASelectedOneShowFromTheCache()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
-        OpenOtherTab(_form, "HelpTab")
+        OpenOtherTab(_form, "SuggestionTab")
         SearchWord("SEO")
         SearchWord("温泉")
-        Dim history As DataGridView = Ctl(Of DataGridView)(_form, "HistoryGrid")
+        Dim history As DataGridView = Ctl(Of DataGridView)(_form, "SuggestionGrid")
         Dim onsen As List(Of String) = Column(history, 1)
         Assert.That(onsen(0), Does.StartWith("温泉 "))
 
-        Ctl(Of TextBox)(_form, "PathTextBox2").Text = " SEO "
+        Ctl(Of TextBox)(_form, "SuggestKeywordTextBox").Text = " SEO "
         Click(SearchWordButton())
         Assert.That(Column(history, 1)(0), [Is].EqualTo("SEO 検索順位"))
-        Assert.That(Column(Ctl(Of DataGridView)(_form, "ResultsGrid"), 0), [Is].EqualTo({"SEO", "温泉"}))
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "HistoryGrid"), 0), [Is].EqualTo({"SEO", "温泉"}))
 
-        Dim asked As DataGridView = Ctl(Of DataGridView)(_form, "ResultsGrid")
+        Dim asked As DataGridView = Ctl(Of DataGridView)(_form, "HistoryGrid")
         asked.CurrentCell = asked.Rows(1).Cells(0)
         Pump(50)
         Assert.That(Column(history, 1), [Is].EqualTo(onsen))
@@ -79,36 +79,36 @@ Public Class BrowserToolTests
     <Test>
     Public Sub KeywordDensityCountsThePagesWordsWithMeCab()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
-        OpenOtherTab(_form, "ReportsTab2")
+        OpenOtherTab(_form, "KeywordDensityTab")
         Analyse("http://www.tabi-navi.example.co.jp/onsen/")
 
-        Dim tab As TabPage = Ctl(Of TabControl)(_form, "SubTabControl").TabPages(0)
+        Dim tab As TabPage = Ctl(Of TabControl)(_form, "DensityLeftTabs").TabPages(0)
         Dim words As DataGridView = WordGrid(tab)
         Assert.That(tab.Text, [Is].EqualTo("http://www.tabi-navi.example.co.jp/onsen/"))
         Assert.That(tab.Controls.OfType(Of Panel).Single().Controls.Cast(Of Control).Select(Function(c) c.Text), Has.Member("タイトル ： 箱根の温泉旅行ガイド | 旅ナビ"))
         Assert.That({Column(words, 0)(0), Column(words, 1)(0), Column(words, 2)(0), Column(words, 3)(0)}, [Is].EqualTo({"温泉", "名詞(一般)", "5", "11.90%"}))
         Assert.That(words.Rows(0).Cells(0).Style.ForeColor, [Is].EqualTo(Drawing.Color.Blue))
         Assert.That(Column(words, 0), Has.No.Member("の").And.No.Member("を"))
-        Assert.That(Ctl(Of Button)(_form, "BrowseButton").Enabled, [Is].True)
+        Assert.That(Ctl(Of Button)(_form, "AnalyzeButton").Enabled, [Is].True)
         Assert.That(Messages, [Is].Empty)
 
         ' >> moves the result tab from the left pane to the right one, << brings it back.
-        Click(Ctl(Of Button)(_form, "PrintButton"))
-        Assert.That(Ctl(Of TabControl)(_form, "MainTabControl").TabPages.Cast(Of TabPage), [Is].EqualTo({tab}))
-        Click(Ctl(Of Button)(_form, "SaveButton"))
-        Assert.That(Ctl(Of TabControl)(_form, "SubTabControl").TabPages.Cast(Of TabPage), [Is].EqualTo({tab}))
-        Assert.That(Ctl(Of TabControl)(_form, "MainTabControl").TabCount, [Is].EqualTo(0))
+        Click(Ctl(Of Button)(_form, "MoveTabRightButton"))
+        Assert.That(Ctl(Of TabControl)(_form, "DensityRightTabs").TabPages.Cast(Of TabPage), [Is].EqualTo({tab}))
+        Click(Ctl(Of Button)(_form, "MoveTabLeftButton"))
+        Assert.That(Ctl(Of TabControl)(_form, "DensityLeftTabs").TabPages.Cast(Of TabPage), [Is].EqualTo({tab}))
+        Assert.That(Ctl(Of TabControl)(_form, "DensityRightTabs").TabCount, [Is].EqualTo(0))
     End Sub
 
     <Test>
     Public Sub KeywordDensityReadsALocalHtmlFileAsAPage()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
-        OpenOtherTab(_form, "ReportsTab2")
+        OpenOtherTab(_form, "KeywordDensityTab")
         Dim file As String = Path.Combine(AppFolder, "density.html")
         IO.File.WriteAllText(file, "<html><head><title>温泉の宿</title><script>var 旅館;</script></head><body><p>箱根の温泉</p></body></html>")
         Analyse(file)
 
-        Dim words As DataGridView = WordGrid(Ctl(Of TabControl)(_form, "SubTabControl").TabPages(0))
+        Dim words As DataGridView = WordGrid(Ctl(Of TabControl)(_form, "DensityLeftTabs").TabPages(0))
         Assert.That(Column(words, 0), [Is].EquivalentTo({"箱根", "温泉"}))
         Assert.That(words.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(0).Value = "温泉").Cells(0).Style.ForeColor, [Is].EqualTo(Drawing.Color.Blue))
     End Sub
@@ -116,27 +116,27 @@ Public Class BrowserToolTests
     <Test>
     Public Sub CheckAllAndUncheckAllSetThePartsOfSpeechThatDensityNeeds()
         _form = OpenMainForm(SiteXml(ProxySettings()), EmptyWord)
-        OpenOtherTab(_form, "ReportsTab2")
-        Click(Ctl(Of Button)(_form, "BrowseButton"))
-        Ctl(Of TextBox)(_form, "CommentTextBox").Text = "http://www.tabi-navi.example.co.jp/onsen/"
+        OpenOtherTab(_form, "KeywordDensityTab")
+        Click(Ctl(Of Button)(_form, "AnalyzeButton"))
+        Ctl(Of TextBox)(_form, "SourceTextBox").Text = "http://www.tabi-navi.example.co.jp/onsen/"
 
-        Click(Ctl(Of Button)(_form, "FirstButton"))
+        Click(Ctl(Of Button)(_form, "UncheckAllButton"))
         Assert.That(PartsOfSpeech.Select(Function(n) Ctl(Of CheckBox)(_form, n).Checked), Has.All.False)
-        Click(Ctl(Of Button)(_form, "BrowseButton"))
+        Click(Ctl(Of Button)(_form, "AnalyzeButton"))
         Assert.That(Messages, [Is].EqualTo({"URL・ファイル名を入力してください。", "抽出品詞が選択されていません。"}))
 
-        Click(Ctl(Of Button)(_form, "SecondButton"))
+        Click(Ctl(Of Button)(_form, "CheckAllButton"))
         Assert.That(PartsOfSpeech.Select(Function(n) Ctl(Of CheckBox)(_form, n).Checked), Has.All.True)
     End Sub
 
     <Test>
     Public Sub KeywordDensityWithoutMeCabAsksForIt()
         _form = OpenMainForm(SiteXml(""), EmptyWord)
-        OpenOtherTab(_form, "ReportsTab2")
-        Ctl(Of TextBox)(_form, "CommentTextBox").Text = "http://www.tabi-navi.example.co.jp/onsen/"
-        Click(Ctl(Of Button)(_form, "BrowseButton"))
+        OpenOtherTab(_form, "KeywordDensityTab")
+        Ctl(Of TextBox)(_form, "SourceTextBox").Text = "http://www.tabi-navi.example.co.jp/onsen/"
+        Click(Ctl(Of Button)(_form, "AnalyzeButton"))
         Assert.That(Messages, [Is].EqualTo({"Mecabをインストールしてください。"}))
-        Assert.That(Ctl(Of Button)(_form, "BrowseButton").Enabled, [Is].True)
+        Assert.That(Ctl(Of Button)(_form, "AnalyzeButton").Enabled, [Is].True)
     End Sub
 
     ' Opens MainForm with the ad counter (MaxId) and the link position (SpId) as given, until both browsers show the pages they lead to.

@@ -38,18 +38,18 @@ Public Class ChartTests
     End Function
 
     Private Sub ShowRankChartOfBetaWord()
-        OpenTab("ReportsTab")
-        Dim sites As DataGridView = Ctl(Of DataGridView)(_form, "DetailsGrid")
+        OpenTab("ChartTab")
+        Dim sites As DataGridView = Ctl(Of DataGridView)(_form, "ChartSiteGrid")
         sites.CurrentCell = sites.Rows(1).Cells(1)
-        Click(Ctl(Of Button)(_form, "StopButton"))
+        Click(Ctl(Of Button)(_form, "ChartButton"))
     End Sub
 
     Private Sub ShowHistoryChartOfCheckedRows(ByVal ParamArray rows() As Integer)
-        OpenTab("HistoryTab")
+        OpenTab("KeywordChartTab")
         For Each row As Integer In rows
-            Ctl(Of DataGridView)(_form, "ActionsGrid").Rows(row).Cells(2).Value = True
+            Ctl(Of DataGridView)(_form, "KeywordChartGrid").Rows(row).Cells(2).Value = True
         Next
-        Click(Ctl(Of Button)(_form, "SearchButton"))
+        Click(Ctl(Of Button)(_form, "KeywordChartButton"))
     End Sub
 
     <Test>
@@ -57,7 +57,7 @@ Public Class ChartTests
         OpenWithHistory()
         ShowRankChartOfBetaWord()
 
-        Dim chart As Chart = ShownChart("LogGroup")
+        Dim chart As Chart = ShownChart("ChartGroup")
         Assert.That(chart.Title, [Is].EqualTo("Beta > beta word"))
         Assert.That(chart.SeriesCollection.Select(AddressOf Values),
                     [Is].EqualTo({"Google: 12/01=97 12/02=99", "Yahoo: 12/01=90 12/02=88", "Bing: 12/01=0 12/02=95", "Baidu: 12/01=0 12/02=0"}))
@@ -69,7 +69,7 @@ Public Class ChartTests
         OpenWithHistory()
         ShowHistoryChartOfCheckedRows(0)
 
-        Dim chart As Chart = ShownChart("FilterGroup")
+        Dim chart As Chart = ShownChart("KeywordChartChartGroup")
         Assert.That(chart.Title, [Is].EqualTo("Google"))
         Assert.That(chart.SeriesCollection.Select(AddressOf Values), [Is].EqualTo({"Beta_beta word: 12/01=97 12/02=99"}))
     End Sub
@@ -79,14 +79,14 @@ Public Class ChartTests
         OpenWithHistory()
         ShowHistoryChartOfCheckedRows(0, 1)
 
-        Assert.That(ShownChart("FilterGroup").SeriesCollection.Select(Function(s) s.Name), [Is].EqualTo({"Beta_beta word"}))
+        Assert.That(ShownChart("KeywordChartChartGroup").SeriesCollection.Select(Function(s) s.Name), [Is].EqualTo({"Beta_beta word"}))
     End Sub
 
     <Test>
     Public Sub HistoryChartOpensInItsOwnWindowWhenAsked()
         OpenWithHistory()
-        Ctl(Of CheckBox)(_form, "ReadOnlyCheckBox").Checked = True
-        Ctl(Of Panel)(_form, "ToolbarPanel").Controls.OfType(Of RadioButton)().Single(Function(r) r.Text = "Yahoo").Checked = True
+        Ctl(Of CheckBox)(_form, "KeywordChartNewWindowCheckBox").Checked = True
+        Ctl(Of Panel)(_form, "KeywordChartPanel").Controls.OfType(Of RadioButton)().Single(Function(r) r.Text = "Yahoo").Checked = True
         ShowHistoryChartOfCheckedRows(0)
 
         Dim window As RankTracker.ChartForm = Application.OpenForms.OfType(Of RankTracker.ChartForm)().Single()
@@ -94,19 +94,19 @@ Public Class ChartTests
         window.Close()
         Assert.That(window.Text, [Is].EqualTo("Yahoo"))
         Assert.That(chart.SeriesCollection.Select(AddressOf Values), [Is].EqualTo({"Beta_beta word: 12/01=90 12/02=88"}))
-        Assert.That(Ctl(Of GroupBox)(_form, "FilterGroup").Controls, [Is].Empty)
+        Assert.That(Ctl(Of GroupBox)(_form, "KeywordChartChartGroup").Controls, [Is].Empty)
     End Sub
 
     <Test>
     Public Sub ChartAndPrintButtonsAskForWhatIsMissing()
         OpenWithHistory()
-        OpenTab("ReportsTab")
-        Click(Ctl(Of Button)(_form, "ThirdButton"))
-        Ctl(Of DataGridView)(_form, "DetailsGrid").ClearSelection()
-        Click(Ctl(Of Button)(_form, "StopButton"))
-        OpenTab("HistoryTab")
-        Click(Ctl(Of Button)(_form, "SearchButton"))
-        Click(Ctl(Of Button)(_form, "FourthButton"))
+        OpenTab("ChartTab")
+        Click(Ctl(Of Button)(_form, "PrintChartButton"))
+        Ctl(Of DataGridView)(_form, "ChartSiteGrid").ClearSelection()
+        Click(Ctl(Of Button)(_form, "ChartButton"))
+        OpenTab("KeywordChartTab")
+        Click(Ctl(Of Button)(_form, "KeywordChartButton"))
+        Click(Ctl(Of Button)(_form, "PrintKeywordChartButton"))
 
         Assert.That(Messages, [Is].EqualTo({"グラフが表示されていません。", "検索キーワードを選択してください。", "検索キーワードを選択してください。", "グラフが表示されていません。"}))
     End Sub
@@ -115,8 +115,8 @@ Public Class ChartTests
     ''' Mono with no printer stops in PrintDocument.Print before the page is drawn, so the page
     ''' handler that the print button registers is run here onto a bitmap.
     ''' </summary>
-    <TestCase("ThirdButton", "OnPrintChart1Page", "LogGroup")>
-    <TestCase("FourthButton", "OnPrintChart2Page", "FilterGroup")>
+    <TestCase("PrintChartButton", "OnPrintChart1Page", "ChartGroup")>
+    <TestCase("PrintKeywordChartButton", "OnPrintChart2Page", "KeywordChartChartGroup")>
     Public Sub PrintButtonPrintsTheChartShownInItsTab(ByVal button As String, ByVal pageHandler As String, ByVal group As String)
         OpenWithHistory()
         ShowRankChartOfBetaWord()

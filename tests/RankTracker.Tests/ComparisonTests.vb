@@ -18,7 +18,7 @@ Public Class ComparisonTests
     Private Sub OpenComparisonTab(ByVal ParamArray sites() As String)
         _server = StartSearchServer(True)
         _form = OpenMainForm(SiteXml(ProxySettings(), sites), WordXml("1", "温泉", "2", "SEO", "2", "SEO ツール"))
-        OpenOtherTab(_form, "DetailsTabPage")
+        OpenOtherTab(_form, "ComparisonTab")
     End Sub
 
     ''' <summary>
@@ -27,15 +27,15 @@ Public Class ComparisonTests
     ''' a page that never completes fails the test instead of hanging it.
     ''' </summary>
     Private Function AnalyseSite(ByVal row As Integer) As RankTracker.RankComparisonControl
-        Dim sites As DataGridView = Ctl(Of DataGridView)(_form, "SelectionGrid")
+        Dim sites As DataGridView = Ctl(Of DataGridView)(_form, "ComparisonSiteGrid")
         sites.CurrentCell = sites.Rows(row).Cells(1)
         Pump(50)
         Dim deadline As DateTime = DateTime.Now.AddSeconds(30)
         Using watchdog As New Timer With {.Interval = 100, .Enabled = True}
             AddHandler watchdog.Tick, Sub() If DateTime.Now > deadline Then GetType(RankTracker.MainForm).GetField("_isInitialized", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(_form, True)
-            Click(Ctl(Of Button)(_form, "FifthButton"))
+            Click(Ctl(Of Button)(_form, "AnalyzeComparisonButton"))
         End Using
-        Return CType(Ctl(Of TabControl)(_form, "CompareTabs").TabPages(0).Controls(0), RankTracker.RankComparisonControl)
+        Return CType(Ctl(Of TabControl)(_form, "ComparisonTabs").TabPages(0).Controls(0), RankTracker.RankComparisonControl)
     End Function
 
     Private Function Grid(ByVal result As RankTracker.RankComparisonControl) As DataGridView
@@ -64,9 +64,9 @@ Public Class ComparisonTests
     Public Sub AnalyseListsTheTopFivePagesOfTheSitesKeywordAndARowShowsItsDifferences()
         OpenComparisonTab("Travel", "http://travel-guide.example.net/", "SEO Tools", "http://www.seo-tools.example.com/")
         Dim result As RankTracker.RankComparisonControl = AnalyseSite(1)
-        Dim words As DataGridView = Ctl(Of DataGridView)(_form, "MainGrid")
+        Dim words As DataGridView = Ctl(Of DataGridView)(_form, "ComparisonKeywordGrid")
         Assert.That(words.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) r.Cells(2).Value), [Is].EqualTo({"SEO", "SEO ツール"}))
-        Assert.That(Ctl(Of TabControl)(_form, "CompareTabs").SelectedTab.Text, [Is].EqualTo("SEO Tools - SEO"))
+        Assert.That(Ctl(Of TabControl)(_form, "ComparisonTabs").SelectedTab.Text, [Is].EqualTo("SEO Tools - SEO"))
 
         Dim rows As DataGridView = Grid(result)
         Assert.That(Column(rows, 0)(0), [Is].EqualTo("SEO for food blogs | Cooking Lab"))
@@ -96,7 +96,7 @@ Public Class ComparisonTests
     <Test>
     Public Sub AnalyseOnYahooReadsYahoosResultsAndTheSitesYahooRank()
         OpenComparisonTab("Travel", "http://travel-guide.example.net/", "SEO Tools", "http://www.seo-tools.example.com/")
-        Ctl(Of RadioButton)(_form, "ThirdRadioButton").Checked = True
+        Ctl(Of RadioButton)(_form, "YahooCompareRadio").Checked = True
         Dim result As RankTracker.RankComparisonControl = AnalyseSite(1)
         Assert.That(Column(Grid(result), 1), [Is].EqualTo({"http://cooking-lab.example.com/seo-for-food-blogs/", "http://rank-check.example.jp/", "http://www.seo-tools.example.com/",
                                                            "http://rank-check.example.jp/blog/", "http://www.seo-tools.example.com/keyword/"}))
@@ -114,11 +114,11 @@ Public Class ComparisonTests
     <Test>
     Public Sub ASiteWithoutKeywordsIsAskedForOneAndAnUnknownSiteComparesAsUnrankedWithNoAgeNorListing()
         OpenComparisonTab("Travel", "http://travel-guide.example.net/", "Unknown", "http://www.unknown.example.com/", "Empty", "http://empty.example.jp/")
-        Dim sites As DataGridView = Ctl(Of DataGridView)(_form, "SelectionGrid")
+        Dim sites As DataGridView = Ctl(Of DataGridView)(_form, "ComparisonSiteGrid")
         sites.CurrentCell = sites.Rows(2).Cells(1)
-        Click(Ctl(Of Button)(_form, "FifthButton"))
+        Click(Ctl(Of Button)(_form, "AnalyzeComparisonButton"))
         Assert.That(Messages, [Is].EqualTo({"キーワードを選択してください。"}))
-        Assert.That(Ctl(Of TabControl)(_form, "CompareTabs").TabCount, [Is].EqualTo(0))
+        Assert.That(Ctl(Of TabControl)(_form, "ComparisonTabs").TabCount, [Is].EqualTo(0))
 
         ' The own page answers 404, WHOIS has no match and the directory no entry.
         Dim result As RankTracker.RankComparisonControl = AnalyseSite(1)
@@ -135,8 +135,8 @@ Public Class ComparisonTests
         _form = OpenMainForm(SiteXml("", "Alpha", "http://alpha.example.jp/", "Beta", "http://beta.example.jp/"),
                              "<WordConfig><Word><Item id=""1"" pid=""1"" sword=""a"" lastdate=""" & today & """ lastGoogleRank=""3"" lastYahooRank=""5"" />" &
                              "<Item id=""2"" pid=""2"" sword=""b"" lastdate=""" & today & """ lastGoogleRank=""4"" lastYahooRank=""6"" /></Word></WordConfig>")
-        Dim results As DataGridView = Ctl(Of DataGridView)(_form, "FilterGrid")
-        Ctl(Of DataGridView)(_form, "ResultsGrid2").Rows(0).Cells(1).Value = False
+        Dim results As DataGridView = Ctl(Of DataGridView)(_form, "ResultsGrid")
+        Ctl(Of DataGridView)(_form, "SiteGrid").Rows(0).Cells(1).Value = False
         Assert.That(results.Rows(0).Visible, [Is].False)
 
         Click(Ctl(Of Button)(_form, "ClearButton"))

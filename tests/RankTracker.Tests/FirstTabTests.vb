@@ -60,7 +60,7 @@ Public Class FirstTabTests
                           If o.Visible Then o.Close()
                       End Try
                   End Sub)
-        Click(Ctl(Of ToolStripMenuItem)(_form, "OpenMenuItem"))
+        Click(Ctl(Of ToolStripMenuItem)(_form, "OptionsMenuItem"))
         Return shown
     End Function
 
@@ -97,8 +97,8 @@ Public Class FirstTabTests
         Assert.That(String.Join(" ", {"SearchCnt", "SearchMobCnt", "s_google", "s_yahoo", "s_bing", "s_baidu", "s_googlemob", "wwwflg", "MecabFolder", "MecabMojiCode",
                                       "Proxyflg", "ProxyAddress", "ProxyPort", "SearchAuto", "SearchJi", "SearchHun", "KekkaCnt"}.Select(Function(n) config(n).InnerText)),
                     [Is].EqualTo("300 100 False True True True False True " & folder & " utf-8 2 10.0.0.1 8080 True 4 15 100"))
-        Assert.That(Ctl(Of Label)(_form, "PathLabel").Text, Does.StartWith("300（ﾓﾊﾞｲﾙ：100）"))
-        Assert.That({5, 9, 17, 21}.Select(Function(c) Grid("FilterGrid").Columns(c).Visible), [Is].EqualTo({False, True, True, False}))
+        Assert.That(Ctl(Of Label)(_form, "RankLimitLabel").Text, Does.StartWith("300（ﾓﾊﾞｲﾙ：100）"))
+        Assert.That({5, 9, 17, 21}.Select(Function(c) Grid("ResultsGrid").Columns(c).Visible), [Is].EqualTo({False, True, True, False}))
 
         Assert.That(UseOptions(Sub(o)
                                    C(o, "ResultCountCombo").SelectedItem = "500" : C(o, "GoogleCheck").Checked = True
@@ -115,39 +115,39 @@ Public Class FirstTabTests
     <Test>
     Public Sub SitesAreAddedChangedAndDeletedInTheGridAndSiteXml()
         _form = OpenMainForm(SiteXml("", "Alpha", "http://alpha.example.jp/"), WordXml("1", "alpha word"))
-        Dim name As TextBox = Ctl(Of TextBox)(_form, "PathTextBox"), url As TextBox = Ctl(Of TextBox)(_form, "NameTextBox")
+        Dim name As TextBox = Ctl(Of TextBox)(_form, "SiteNameTextBox"), url As TextBox = Ctl(Of TextBox)(_form, "UrlTextBox")
 
         name.Text = "" : url.Text = "http://beta.example.jp/"
-        Click(Ctl(Of Button)(_form, "ExportButton"))
+        Click(Ctl(Of Button)(_form, "AddSiteButton"))
         name.Text = "Beta" : url.Text = ""
-        Click(Ctl(Of Button)(_form, "ExportButton"))
+        Click(Ctl(Of Button)(_form, "AddSiteButton"))
         Assert.That(Messages, [Is].EqualTo({"サイト名を入力してください。", "URLを入力してください。"}))
 
         url.Text = "http://beta.example.jp/"
-        Click(Ctl(Of Button)(_form, "ExportButton"))
-        Assert.That(Column(Grid("ResultsGrid2"), 2), [Is].EqualTo({"Alpha", "Beta"}))
+        Click(Ctl(Of Button)(_form, "AddSiteButton"))
+        Assert.That(Column(Grid("SiteGrid"), 2), [Is].EqualTo({"Alpha", "Beta"}))
         Assert.That(Items("site.xml", "SiteConfig/Site/Item", "id"), [Is].EqualTo({"1", "2"}))
         Assert.That(Items("site.xml", "SiteConfig/Site/Item", "url"), [Is].EqualTo({"http://alpha.example.jp/", "http://beta.example.jp/"}))
         Assert.That(LoadXml("site.xml").SelectSingleNode("SiteConfig/MaxId"), [Is].Not.Null)
 
-        Assert.That(Grid("ResultsGrid2").SelectedRows(0).Index, [Is].EqualTo(1))
+        Assert.That(Grid("SiteGrid").SelectedRows(0).Index, [Is].EqualTo(1))
         name.Text = "Beta 2"
-        Click(Ctl(Of Button)(_form, "SearchButton2"))
-        Assert.That(Column(Grid("ResultsGrid2"), 2), [Is].EqualTo({"Alpha", "Beta 2"}))
+        Click(Ctl(Of Button)(_form, "UpdateSiteButton"))
+        Assert.That(Column(Grid("SiteGrid"), 2), [Is].EqualTo({"Alpha", "Beta 2"}))
         Assert.That(Items("site.xml", "SiteConfig/Site/Item", "name"), [Is].EqualTo({"Alpha", "Beta 2"}))
 
         ' With no site selected, 削除 deletes nothing.
-        Grid("ResultsGrid2").ClearSelection()
-        Click(Ctl(Of Button)(_form, "PrintButton2"))
-        Assert.That(Column(Grid("ResultsGrid2"), 2), [Is].EqualTo({"Alpha", "Beta 2"}))
+        Grid("SiteGrid").ClearSelection()
+        Click(Ctl(Of Button)(_form, "DeleteSiteButton"))
+        Assert.That(Column(Grid("SiteGrid"), 2), [Is].EqualTo({"Alpha", "Beta 2"}))
 
         ' Deleting Alpha takes its keyword with it.
-        Grid("ResultsGrid2").CurrentCell = Grid("ResultsGrid2").Rows(0).Cells(2)
-        Click(Ctl(Of Button)(_form, "PrintButton2"))
-        Assert.That(Column(Grid("ResultsGrid2"), 2), [Is].EqualTo({"Beta 2"}))
+        Grid("SiteGrid").CurrentCell = Grid("SiteGrid").Rows(0).Cells(2)
+        Click(Ctl(Of Button)(_form, "DeleteSiteButton"))
+        Assert.That(Column(Grid("SiteGrid"), 2), [Is].EqualTo({"Beta 2"}))
         Assert.That(Items("site.xml", "SiteConfig/Site/Item", "name"), [Is].EqualTo({"Beta 2"}))
-        Assert.That(Column(Grid("DetailGrid"), 2), [Is].Empty)
-        Assert.That(Column(Grid("FilterGrid"), 4), [Is].Empty)
+        Assert.That(Column(Grid("KeywordGrid"), 2), [Is].Empty)
+        Assert.That(Column(Grid("ResultsGrid"), 4), [Is].Empty)
         Assert.That(Items("word.xml", "WordConfig/Word/Item", "id"), [Is].Empty)
     End Sub
 
@@ -155,8 +155,8 @@ Public Class FirstTabTests
     Public Sub KeywordsOfTheSelectedSiteAreAddedEditedAndDeletedInTheGridsAndWordXml()
         _form = OpenMainForm(SiteXml("", "Alpha", "http://alpha.example.jp/", "Beta", "http://beta.example.jp/"),
                              WordXml("1", "alpha word", "2", "beta word"))
-        Dim sites As DataGridView = Grid("ResultsGrid2"), words As DataGridView = Grid("DetailGrid")
-        Dim word As TextBox = Ctl(Of TextBox)(_form, "QueryTextBox")
+        Dim sites As DataGridView = Grid("SiteGrid"), words As DataGridView = Grid("KeywordGrid")
+        Dim word As TextBox = Ctl(Of TextBox)(_form, "KeywordTextBox")
 
         sites.CurrentCell = sites.Rows(1).Cells(2)
         Pump(50)
@@ -164,23 +164,23 @@ Public Class FirstTabTests
         Assert.That(word.Text, [Is].EqualTo("beta word"))
 
         word.Text = "beta second"
-        Click(Ctl(Of Button)(_form, "BrowseButton2"))
+        Click(Ctl(Of Button)(_form, "AddKeywordButton"))
         Assert.That(Column(words, 2), [Is].EqualTo({"alpha word", "beta word", "beta second"}))
-        Assert.That(Column(Grid("FilterGrid"), 3), [Is].EqualTo({"Alpha", "Beta", "Beta"}))
+        Assert.That(Column(Grid("ResultsGrid"), 3), [Is].EqualTo({"Alpha", "Beta", "Beta"}))
         Assert.That(Items("word.xml", "WordConfig/Word/Item", "id"), [Is].EqualTo({"1", "2", "3"}))
         Assert.That(Items("word.xml", "WordConfig/Word/Item", "pid"), [Is].EqualTo({"1", "2", "2"}))
         Assert.That(Items("word.xml", "WordConfig/Word/Item", "lastGoogleRank"), [Is].EqualTo({"", "", ""}))
 
         words.CurrentCell = words.Rows(2).Cells(2)
         word.Text = "beta third"
-        Click(Ctl(Of Button)(_form, "CancelButton2"))
-        Assert.That(Column(Grid("FilterGrid"), 4), [Is].EqualTo({"alpha word", "beta word", "beta third"}))
+        Click(Ctl(Of Button)(_form, "EditKeywordButton"))
+        Assert.That(Column(Grid("ResultsGrid"), 4), [Is].EqualTo({"alpha word", "beta word", "beta third"}))
         Assert.That(Items("word.xml", "WordConfig/Word/Item", "sword"), [Is].EqualTo({"alpha word", "beta word", "beta third"}))
 
         words.CurrentCell = words.Rows(1).Cells(2)
-        Click(Ctl(Of Button)(_form, "SaveButton2"))
+        Click(Ctl(Of Button)(_form, "DeleteKeywordButton"))
         Assert.That(Column(words, 2), [Is].EqualTo({"alpha word", "beta third"}))
-        Assert.That(Column(Grid("FilterGrid"), 4), [Is].EqualTo({"alpha word", "beta third"}))
+        Assert.That(Column(Grid("ResultsGrid"), 4), [Is].EqualTo({"alpha word", "beta third"}))
         Assert.That(Items("word.xml", "WordConfig/Word/Item", "id"), [Is].EqualTo({"1", "3"}))
     End Sub
 
@@ -188,19 +188,19 @@ Public Class FirstTabTests
     Public Sub ShowAllHideAllAndTheFilterBoxSetTheCheckedAndShownKeywordRows()
         _form = OpenMainForm(SiteXml("", "Alpha", "http://alpha.example.jp/", "Beta", "http://beta.example.jp/"),
                              WordXml("1", "alpha word", "2", "beta word"))
-        Dim sites As DataGridView = Grid("ResultsGrid2"), results As DataGridView = Grid("FilterGrid")
+        Dim sites As DataGridView = Grid("SiteGrid"), results As DataGridView = Grid("ResultsGrid")
         Dim ticked As Func(Of Object()) = Function() sites.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).FormattedValue).ToArray()
         Dim shown As Func(Of String()) = Function() results.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) CStr(r.Cells(4).Value)).ToArray()
         Assert.That(ticked(), [Is].EqualTo({True, True}))
 
-        Click(Ctl(Of Button)(_form, "ApplyButton"))
+        Click(Ctl(Of Button)(_form, "UncheckAllSitesButton"))
         Assert.That(ticked(), [Is].EqualTo({False, False}))
         Assert.That(Column(results, 2), [Is].EqualTo({"0", "0"}))
         Assert.That(shown(), [Is].Empty)
 
-        Ctl(Of CheckBox)(_form, "EnableCheckBox").Checked = False
+        Ctl(Of CheckBox)(_form, "CheckedSitesOnlyCheckBox").Checked = False
         Assert.That(shown(), [Is].EqualTo({"alpha word", "beta word"}))
-        Ctl(Of CheckBox)(_form, "EnableCheckBox").Checked = True
+        Ctl(Of CheckBox)(_form, "CheckedSitesOnlyCheckBox").Checked = True
         Assert.That(shown(), [Is].Empty)
 
         ' Ticking Beta with the mouse ticks and shows its keywords once the cell is left.
@@ -210,7 +210,7 @@ Public Class FirstTabTests
         Assert.That(Column(results, 2), [Is].EqualTo({"0", "1"}))
         Assert.That(shown(), [Is].EqualTo({"beta word"}))
 
-        Click(Ctl(Of Button)(_form, "ResetButton"))
+        Click(Ctl(Of Button)(_form, "CheckAllSitesButton"))
         Assert.That(ticked(), [Is].EqualTo({True, True}))
         Assert.That(shown(), [Is].EqualTo({"alpha word", "beta word"}))
     End Sub
@@ -218,32 +218,32 @@ Public Class FirstTabTests
     <Test>
     Public Sub TheResultSiteAndCountBoxesHideTheirColumnsOfTheEnginesInUseAlsoAfterSavedOptions()
         _form = OpenMainForm(SiteXml("<wwwflg>True</wwwflg><s_google>True</s_google><s_yahoo>False</s_yahoo><s_bing>True</s_bing><s_baidu>True</s_baidu>", "Alpha", "http://alpha.example.jp/"), EmptyWord)
-        Dim visible As Func(Of Integer(), Boolean()) = Function(cols) cols.Select(Function(c) Grid("FilterGrid").Columns(c).Visible).ToArray()
+        Dim visible As Func(Of Integer(), Boolean()) = Function(cols) cols.Select(Function(c) Grid("ResultsGrid").Columns(c).Visible).ToArray()
         Assert.That(visible({5, 7, 8, 9, 11, 12, 13, 15, 16}), [Is].EqualTo({True, True, True, False, False, False, True, True, True}))
 
-        Ctl(Of CheckBox)(_form, "ArchiveCheckBox").Checked = False
+        Ctl(Of CheckBox)(_form, "ShowResultSitesCheckBox").Checked = False
         Assert.That(visible({5, 7, 8, 12, 16, 20}), [Is].EqualTo({True, True, False, False, False, False}))
-        Ctl(Of CheckBox)(_form, "NotifyCheckBox").Checked = False
+        Ctl(Of CheckBox)(_form, "ShowCountsCheckBox").Checked = False
         Assert.That(visible({5, 6, 7, 11, 15, 19}), [Is].EqualTo({True, True, False, False, False, False}))
         ' Saved options redraw the engines' columns and keep what the two boxes hide.
         UseOptions(Sub(o) Click(C(o, "SaveButton")))
         Assert.That(visible({5, 6, 7, 8, 13, 15, 16}), [Is].EqualTo({True, True, False, False, True, False, False}))
-        Ctl(Of CheckBox)(_form, "ArchiveCheckBox").Checked = True
-        Ctl(Of CheckBox)(_form, "NotifyCheckBox").Checked = True
+        Ctl(Of CheckBox)(_form, "ShowResultSitesCheckBox").Checked = True
+        Ctl(Of CheckBox)(_form, "ShowCountsCheckBox").Checked = True
         Assert.That(visible({7, 8, 11, 12, 15, 16, 19, 20}), [Is].EqualTo({True, True, False, False, True, True, True, True}))
     End Sub
 
     <Test>
     Public Sub ClosingSavesTheKeywordsRanksSoThatARestartShowsThem()
         _form = OpenMainForm(SiteXml("", "Alpha", "http://alpha.example.jp/"), WordXml("1", "alpha word"))
-        Dim row As DataGridViewRow = Grid("FilterGrid").Rows(0)
+        Dim row As DataGridViewRow = Grid("ResultsGrid").Rows(0)
         row.Cells(5).Value = "3" : row.Cells(9).Value = "5" : row.Cells(13).Value = "圏外" : row.Cells(17).Value = "8"
         CloseMainForm(_form)
         Assert.That(Items("word.xml", "WordConfig/Word/Item", "lastGoogleRank"), [Is].EqualTo({"3"}))
         Assert.That(Items("word.xml", "WordConfig/Word/Item", "lastdate"), [Is].EqualTo({Now.ToString("yyyyMMdd")}))
 
         _form = OpenMainForm(File.ReadAllText(Path.Combine(AppFolder, "site.xml")), File.ReadAllText(Path.Combine(AppFolder, "word.xml")))
-        row = Grid("FilterGrid").Rows(0)
+        row = Grid("ResultsGrid").Rows(0)
         Assert.That({row.Cells(5).Value, row.Cells(6).Value, row.Cells(9).Value, row.Cells(13).Value, row.Cells(17).Value}, [Is].EqualTo({"3", "3", "5", "圏外", "8"}))
         Assert.That(Messages, [Is].Empty)
     End Sub

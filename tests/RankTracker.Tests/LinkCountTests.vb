@@ -15,9 +15,9 @@ Public Class LinkCountTests
         _server = StartSearchServer()
         _form = OpenMainForm(SiteXml(ProxySettings(), "Tools", "http://www.seo-tools.example.com", "Check", "http://rank-check.example.jp",
                                      "Unknown", "http://unknown.example.org"), EmptyWord)
-        OpenOtherTab(_form, "LogTab")
-        Dim run As Button = Ctl(Of Button)(_form, "RunButton")
-        Dim grid As DataGridView = Ctl(Of DataGridView)(_form, "ToolsGrid")
+        OpenOtherTab(_form, "PageRankTab")
+        Dim run As Button = Ctl(Of Button)(_form, "PageRankCheckButton")
+        Dim grid As DataGridView = Ctl(Of DataGridView)(_form, "PageRankGrid")
 
         Click(run)
         Assert.That(run.Enabled, [Is].False)

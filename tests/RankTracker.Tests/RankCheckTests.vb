@@ -34,7 +34,7 @@ Public Class RankCheckTests
         _form = OpenMainForm(SiteXml(ProxySettings() & settings, "SEO Tools", "http://www.seo-tools.example.com", "Tabi", "http://www.tabi-navi.example.co.jp",
                                      "Unknown", "http://www.unknown.example.com", "Rank Check", "http://www.rank-check.example.jp"),
                              "<WordConfig><Word>" & String.Join("", items) & "</Word></WordConfig>")
-        Return Ctl(Of DataGridView)(_form, "FilterGrid")
+        Return Ctl(Of DataGridView)(_form, "ResultsGrid")
     End Function
 
     ''' <summary>A word.xml item whose last rank on every engine is last.</summary>
@@ -45,7 +45,7 @@ Public Class RankCheckTests
 
     ''' <summary>Pumps until the running check has ended and the search button is back.</summary>
     Private Sub WaitForCheckEnd()
-        Assert.That(WaitFor(Function() Ctl(Of Button)(_form, "ClearButton2").Enabled, 60), [Is].True)
+        Assert.That(WaitFor(Function() Ctl(Of Button)(_form, "SearchButton").Enabled, 60), [Is].True)
     End Sub
 
     ''' <summary>Accepts the program's save dialog, when it opens, with the given file; returns that file.</summary>
@@ -68,7 +68,7 @@ Public Class RankCheckTests
     Public Sub SearchButtonRanksEachCheckedKeywordOnEveryEngineAndKeepsTheRanks()
         Dim grid = Open("<KekkaCnt>10</KekkaCnt>" & Mobile, Word(1, 1, "おすすめ", "9"), Word(2, 1, "SEO", "5"), Word(3, 1, "温泉", "圏外"),
                         Word(4, 2, "温泉", ""), Word(5, 3, "おすすめ", "2"), Word(6, 1, "zzqx", ""))
-        Click(Ctl(Of Button)(_form, "ClearButton2"))
+        Click(Ctl(Of Button)(_form, "SearchButton"))
         WaitForCheckEnd()
 
         Dim ranks = {"11", "3", "圏外", "1", "圏外", "圏外"}
@@ -93,7 +93,7 @@ Public Class RankCheckTests
     Public Sub AFailedRankRequestIsShownAndLeavesTheRankUnsaved()
         Dim grid = Open("<s_google>False</s_google><s_yahoo>False</s_yahoo><s_bing>False</s_bing><s_baidu>False</s_baidu>" & Mobile, Word(1, 1, "SEO", ""))
         _form.ProxyPort = "1"
-        Click(Ctl(Of Button)(_form, "ClearButton2"))
+        Click(Ctl(Of Button)(_form, "SearchButton"))
 
         Assert.That(WaitFor(Function() Messages.Count = 1, 30), [Is].True)
         Assert.That(Column(grid, 21), [Is].EqualTo({""}))
@@ -103,25 +103,25 @@ Public Class RankCheckTests
     <Test>
     Public Sub StopButtonHaltsARunningCheck()
         Dim grid = Open("", Word(1, 1, "SEO", ""), Word(2, 2, "温泉", ""))
-        Click(Ctl(Of Button)(_form, "ClearButton2"))
+        Click(Ctl(Of Button)(_form, "SearchButton"))
         Assert.That(WaitFor(Function() CStr(grid.Rows(0).Cells(5).Value) <> "", 30), [Is].True)
-        Click(Ctl(Of Button)(_form, "_HelpButton"))
+        Click(Ctl(Of Button)(_form, "StopSearchButton"))
         Pump(1500)
 
         Assert.That(grid.Rows(1).Cells(5).Value, [Is].Null)
-        Assert.That(Ctl(Of Button)(_form, "ClearButton2").Enabled, [Is].True)
+        Assert.That(Ctl(Of Button)(_form, "SearchButton").Enabled, [Is].True)
         Assert.That(LoadXml("word.xml").SelectNodes("//Item/@lastGoogleRank").Cast(Of XmlNode).Select(Function(a) a.Value), [Is].EqualTo({"3", ""}))
     End Sub
 
     <Test>
     Public Sub SiteWithNoCheckedKeywordEndsTheCheckWithoutARank()
         Dim grid = Open("", Word(1, 1, "SEO", ""))
-        Ctl(Of DataGridView)(_form, "ResultsGrid2").Rows(0).Cells(1).Value = 0
-        Click(Ctl(Of Button)(_form, "ClearButton2"))
+        Ctl(Of DataGridView)(_form, "SiteGrid").Rows(0).Cells(1).Value = 0
+        Click(Ctl(Of Button)(_form, "SearchButton"))
         WaitForCheckEnd()
 
         Assert.That(grid.Rows(0).Cells(5).Value, [Is].Null)
-        Assert.That(Ctl(Of Button)(_form, "_HelpButton").Enabled, [Is].False)
+        Assert.That(Ctl(Of Button)(_form, "StopSearchButton").Enabled, [Is].False)
         Assert.That(Directory.Exists(Path.Combine(AppFolder, "Data")), [Is].False)
         Assert.That(Messages, [Is].Empty)
     End Sub
@@ -144,9 +144,9 @@ Public Class RankCheckTests
     <Test>
     Public Sub ResultsCsvHoldsTheResultGridInShiftJis()
         Open("", Word(1, 1, "SEO", "5"))
-        Click(Ctl(Of Button)(_form, "ClearButton2"))
+        Click(Ctl(Of Button)(_form, "SearchButton"))
         WaitForCheckEnd()
-        Dim export = Ctl(Of Button)(_form, "ApplyButton2")
+        Dim export = Ctl(Of Button)(_form, "ExportResultsButton")
         Click(export)
         Assert.That(Ctl(Of Timer)(_form, "RefreshTimer").Enabled, [Is].True)
         Tick(Ctl(Of Timer)(_form, "RefreshTimer"))
@@ -169,12 +169,12 @@ Public Class RankCheckTests
         Directory.CreateDirectory(Path.Combine(AppFolder, "Data"))
         IO.File.WriteAllText(Path.Combine(AppFolder, "Data", "1_1.xml"), "<ROOT>" & String.Concat({"02", "04", "07"}.Select(
             Function(d) "<ITEM D=""2024/01/" & d & """ G=""3"" Y=""4"" B=""5"" H=""6"" GM=""-1"" YM=""-1"" />")) & "</ROOT>")
-        OpenOtherTab(_form, "GeneralTab2")
-        Ctl(Of MonthCalendar)(_form, "EndCalendar").SetDate(New Date(2024, 1, startDay))
-        Ctl(Of MonthCalendar)(_form, "StartCalendar").SetDate(New Date(2024, 1, 5))
-        Ctl(Of CheckBox)(_form, "ActiveCheckBox").Checked = onlyDaysWithHistory
-        Ctl(Of DataGridView)(_form, "SummaryGrid2").Rows(keywordRow).Selected = True
-        Click(Ctl(Of Button)(_form, "CloseButton"))
+        OpenOtherTab(_form, "HistoryCsvTab")
+        Ctl(Of MonthCalendar)(_form, "StartDateCalendar").SetDate(New Date(2024, 1, startDay))
+        Ctl(Of MonthCalendar)(_form, "EndDateCalendar").SetDate(New Date(2024, 1, 5))
+        Ctl(Of CheckBox)(_form, "HistoryDaysOnlyCheckBox").Checked = onlyDaysWithHistory
+        Ctl(Of DataGridView)(_form, "CsvGrid").Rows(keywordRow).Selected = True
+        Click(Ctl(Of Button)(_form, "ExportHistoryButton"))
     End Sub
 
     <TestCase(False, "01 02 03 04 05"), TestCase(True, "02 04")>
@@ -202,7 +202,7 @@ Public Class RankCheckTests
     <TestCase("20", "11"), TestCase("10", "圏外")>
     Public Sub GoogleMobileReadsPagesOfTenUpToTheMobileLimit(ByVal mobileLimit As String, ByVal rank As String)
         Dim grid = Open(Mobile.Replace(">20<", ">" & mobileLimit & "<"), Word(1, 1, "おすすめ", ""))
-        Click(Ctl(Of Button)(_form, "ClearButton2"))
+        Click(Ctl(Of Button)(_form, "SearchButton"))
         WaitForCheckEnd()
 
         Assert.That(Column(grid, 21), [Is].EqualTo({rank}))
@@ -212,7 +212,7 @@ Public Class RankCheckTests
     Public Sub WwwIsIgnoredOrToldApartAsSet(ByVal tellApart As String, ByVal rank As String)
         Dim grid = Open("<wwwflg>" & tellApart & "</wwwflg><s_google>True</s_google><s_yahoo>True</s_yahoo><s_bing>True</s_bing><s_baidu>True</s_baidu>",
                         Word(1, 4, "SEO", ""))
-        Click(Ctl(Of Button)(_form, "ClearButton2"))
+        Click(Ctl(Of Button)(_form, "SearchButton"))
         WaitForCheckEnd()
 
         For Each rankColumn In {5, 9, 13, 17}

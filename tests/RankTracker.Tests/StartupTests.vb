@@ -13,10 +13,10 @@ Public Class StartupTests
         _form = OpenMainForm(SiteXml("", "Alpha", "http://alpha.example.jp/", "Beta", "http://beta.example.jp/"),
                              WordXml("1", "alpha word", "2", "beta word"))
 
-        Assert.That(Column(Ctl(Of DataGridView)(_form, "ResultsGrid2"), 2), [Is].EqualTo({"Alpha", "Beta"}))
-        Assert.That(Column(Ctl(Of DataGridView)(_form, "DetailGrid"), 2), [Is].EqualTo({"alpha word", "beta word"}))
-        Assert.That(Column(Ctl(Of DataGridView)(_form, "FilterGrid"), 4), [Is].EqualTo({"alpha word", "beta word"}))
-        Assert.That(Ctl(Of Label)(_form, "PathLabel").Text, Does.StartWith("100"))
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "SiteGrid"), 2), [Is].EqualTo({"Alpha", "Beta"}))
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "KeywordGrid"), 2), [Is].EqualTo({"alpha word", "beta word"}))
+        Assert.That(Column(Ctl(Of DataGridView)(_form, "ResultsGrid"), 4), [Is].EqualTo({"alpha word", "beta word"}))
+        Assert.That(Ctl(Of Label)(_form, "RankLimitLabel").Text, Does.StartWith("100"))
         Assert.That(Messages, [Is].Empty)
     End Sub
 
@@ -33,7 +33,7 @@ Public Class StartupTests
                                     about.Close()
                                 End Sub
         reader.Start()
-        Click(Ctl(Of ToolStripMenuItem)(_form, "ExitMenuItem"))
+        Click(Ctl(Of ToolStripMenuItem)(_form, "AboutMenuItem"))
         Assert.That(shown, [Is].EqualTo("RankTracker|RankTracker " & GetType(RankTracker.MainForm).Assembly.GetName().Version.ToString()))
     End Sub
 
@@ -46,12 +46,12 @@ Public Class StartupTests
         Assert.That(wait.Enabled, [Is].True)
         Assert.That(wait.Interval, [Is].EqualTo(600000))
 
-        other.SelectedTab = Ctl(Of TabPage)(_form, "ReportsTab")
+        other.SelectedTab = Ctl(Of TabPage)(_form, "ChartTab")
         Assert.That(other.SelectedTab, [Is].SameAs(Ctl(Of TabPage)(_form, "ArchiveTab")))
 
         Tick(wait)
-        other.SelectedTab = Ctl(Of TabPage)(_form, "ReportsTab")
-        Assert.That(other.SelectedTab, [Is].SameAs(Ctl(Of TabPage)(_form, "ReportsTab")))
+        other.SelectedTab = Ctl(Of TabPage)(_form, "ChartTab")
+        Assert.That(other.SelectedTab, [Is].SameAs(Ctl(Of TabPage)(_form, "ChartTab")))
         Assert.That(wait.Enabled, [Is].False)
     End Sub
 
