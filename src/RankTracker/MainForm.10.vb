@@ -12,7 +12,7 @@ Partial Public Class MainForm
 
     Private Sub OnBrowserDocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles DensityBrowser.DocumentCompleted
         Dim lineData As String()
-        Dim dictAtapyn As New Collections.Hashtable
+        Dim wordStats As New Collections.Hashtable
 
         Try
             ' The analysis runs only while AnalyzeButton is disabled, and the Finally block
@@ -24,7 +24,7 @@ Partial Public Class MainForm
 
             Dim tempFilename As String
             Dim titleStr As String
-            Dim buyoulist As New List(Of String)
+            Dim titleWords As New List(Of String)
 
             Dim strJ As String
             tempFilename = Me._mecabFolder & "\title.txt"
@@ -42,8 +42,8 @@ Partial Public Class MainForm
             For Each line In lineData
                 If line.IndexOf(vbTab) > -1 Then
                     titleStr = line.Substring(0, line.IndexOf(vbTab)).Trim
-                    If Not buyoulist.Contains(titleStr) Then
-                        buyoulist.Add(titleStr)
+                    If Not titleWords.Contains(titleStr) Then
+                        titleWords.Add(titleStr)
                     End If
                 End If
             Next
@@ -68,23 +68,22 @@ Partial Public Class MainForm
                     ' tokens, is the denominator for every percentage.
                     If Me._extractedWords.Contains(bumonStr) Then
                         wordN += 1
-                        If Not dictAtapyn.Contains(wordStr) Then
+                        If Not wordStats.Contains(wordStr) Then
                             ' This takes f2, the second feature, which is shown in brackets after
                             ' the part of speech.
-                            Dim kaisu As String = line.Substring(line.IndexOf(vbTab))
-                            kaisu = kaisu.Substring(kaisu.IndexOf(",") + 1).Trim
-                            kaisu = kaisu.Substring(0, kaisu.IndexOf(",")).Trim
-                            Dim singleAtapyn As New RowInfo
-                            singleAtapyn.Caption = wordStr
-                            ' Position holds the occurrence count and starts at 1 on the first
-                            ' sighting.
-                            singleAtapyn.Position = 1
-                            singleAtapyn.Note = bumonStr & "(" & kaisu & ")"
-                            dictAtapyn.Add(wordStr, singleAtapyn)
+                            Dim subCategory As String = line.Substring(line.IndexOf(vbTab))
+                            subCategory = subCategory.Substring(subCategory.IndexOf(",") + 1).Trim
+                            subCategory = subCategory.Substring(0, subCategory.IndexOf(",")).Trim
+                            Dim stat As New WordStat
+                            stat.Word = wordStr
+                            ' Count starts at 1 on the first sighting.
+                            stat.Count = 1
+                            stat.PartOfSpeech = bumonStr & "(" & subCategory & ")"
+                            wordStats.Add(wordStr, stat)
                         Else
-                            Dim singleAtapyn As RowInfo
-                            singleAtapyn = dictAtapyn.Item(wordStr)
-                            singleAtapyn.Position += 1
+                            Dim stat As WordStat
+                            stat = wordStats.Item(wordStr)
+                            stat.Count += 1
                         End If
                     End If
                 End If
@@ -123,16 +122,16 @@ Partial Public Class MainForm
             dgvWordList.RowHeadersVisible = False
             dgvWordList.SelectionMode = DataGridViewSelectionMode.CellSelect
 
-            For Each strKey As String In dictAtapyn.Keys
+            For Each strKey As String In wordStats.Keys
                 Dim nRowY As DataGridViewRow
                 nRowY = dgvWordList.Rows.Item(dgvWordList.Rows.Add())
-                nRowY.Cells.Item(0).Value = CType(dictAtapyn.Item(strKey), RowInfo).Caption
-                nRowY.Cells.Item(1).Value = CType(dictAtapyn.Item(strKey), RowInfo).Note
-                nRowY.Cells.Item(2).Value = CType(dictAtapyn.Item(strKey), RowInfo).Position
+                nRowY.Cells.Item(0).Value = CType(wordStats.Item(strKey), WordStat).Word
+                nRowY.Cells.Item(1).Value = CType(wordStats.Item(strKey), WordStat).PartOfSpeech
+                nRowY.Cells.Item(2).Value = CType(wordStats.Item(strKey), WordStat).Count
                 ' The share is this word's count over all counted tokens, for example 3 of 200
                 ' gives "1.50%".
-                nRowY.Cells.Item(3).Value = Format((CType(dictAtapyn.Item(strKey), RowInfo).Position / wordN) * 100, "0.00").ToString & "%"
-                If buyoulist.Contains(strKey) Then
+                nRowY.Cells.Item(3).Value = Format((CType(wordStats.Item(strKey), WordStat).Count / wordN) * 100, "0.00").ToString & "%"
+                If titleWords.Contains(strKey) Then
                     nRowY.Cells.Item(0).Style.ForeColor = Color.Blue
                     nRowY.Cells.Item(1).Style.ForeColor = Color.Blue
                     nRowY.Cells.Item(2).Style.ForeColor = Color.Blue
@@ -272,16 +271,16 @@ Partial Public Class MainForm
 
             ' Words are split on spaces, URL-encoded and joined with "+", so "a b" becomes "a+b".
             ' The trailing "+" is removed below.
-            datasp = Split(_currentQuery.Detail3)
+            datasp = Split(_currentQuery.Keyword)
             For Each data As String In datasp
                 keywordstr = keywordstr & System.Web.HttpUtility.UrlEncode(data) & "+"
             Next
             keywordstr = Mid(keywordstr, 1, keywordstr.Length - 1)
-            collobj = EngineUrls.Item(_currentQuery.Detail2)
-            ' Element 1 of the engine entry is the site address looked for inside each result
+            collobj = _siteTable.Item(_currentQuery.SiteId)
+            ' Element 1 of the site entry is the site address looked for inside each result
             ' heading.
             codestr = collobj(1)
-            If Me.IgnoreWww = False Then
+            If Me.DistinguishWww = False Then
                 codestr = codestr.Replace("http://www.", "")
                 codestr = codestr.Replace("http://", "")
             Else
@@ -329,7 +328,7 @@ Partial Public Class MainForm
                         strnumP = datasp(0)
                         ichi = strnumP.IndexOf(">約")
                         If ichi < 0 Then
-                            _currentQuery.Detail22 = "該当なし"
+                            _currentQuery.GoogleMobileCount = "該当なし"
                             kensuustr = CStr(Me._resultCount)
                         Else
                             kensuustr = strnumP.Substring(ichi)
@@ -337,10 +336,10 @@ Partial Public Class MainForm
                             kensuustr = kensuustr.Substring(kensuustr.IndexOf(">") + 1)
                             kensuustr = kensuustr.Replace("約", "")
                             kensuustr = StripTags(kensuustr)
-                            _currentQuery.Detail22 = kensuustr
+                            _currentQuery.GoogleMobileCount = kensuustr
                         End If
                     Catch ex As Exception
-                        _currentQuery.Detail22 = "件数取得エラー"
+                        _currentQuery.GoogleMobileCount = "件数取得エラー"
                         kensuustr = CStr(Me._resultCount)
                     End Try
 
@@ -366,8 +365,8 @@ Partial Public Class MainForm
                     ' pages fetched.
                     iiten = iiten + 1
                     If strnumP.IndexOf(codestr) > -1 Then
-                        _currentQuery.Detail20 = CStr(iiten)
-                        _currentQuery.Detail23 = StripTags(strnumP)
+                        _currentQuery.GoogleMobileRank = CStr(iiten)
+                        _currentQuery.GoogleMobileResultPage = StripTags(strnumP)
                         Return True
 
                     End If
@@ -385,15 +384,15 @@ Partial Public Class MainForm
                             ' for example 27 gives 20.
                             iiten = (Int(iiten / 10)) * 10
                         Else
-                            _currentQuery.Detail20 = "圏外"
+                            _currentQuery.GoogleMobileRank = "圏外"
                             Return True
                         End If
                     Else
-                        _currentQuery.Detail20 = "圏外"
+                        _currentQuery.GoogleMobileRank = "圏外"
                         Return True
                     End If
                 Else
-                    _currentQuery.Detail20 = "圏外"
+                    _currentQuery.GoogleMobileRank = "圏外"
                     Return True
                 End If
                 pagout = pagout + 1
@@ -403,8 +402,8 @@ Partial Public Class MainForm
             ' Every failure, whether network or parsing, is shown and returns False with the rank
             ' left empty.
             MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
-            _currentQuery.Detail20 = ""
-            _currentQuery.Detail23 = ""
+            _currentQuery.GoogleMobileRank = ""
+            _currentQuery.GoogleMobileResultPage = ""
             Return False
         End Try
 
@@ -493,11 +492,11 @@ Partial Public Class MainForm
             End If
             Application.DoEvents()
 
-            ' These fields are filled before the rank check, and FetchRank reads Detail2 and
-            ' Detail3 from here.
-            _currentQuery.Detail1 = ComparisonKeywordGrid.Rows(i).Cells(0).Value.ToString
-            _currentQuery.Detail2 = ComparisonKeywordGrid.Rows(i).Cells(1).Value.ToString
-            _currentQuery.Detail3 = ComparisonKeywordGrid.Rows(i).Cells(2).Value.ToString
+            ' These fields are filled before the rank check, and FetchRank reads SiteId and
+            ' Keyword from here.
+            _currentQuery.WordId = ComparisonKeywordGrid.Rows(i).Cells(0).Value.ToString
+            _currentQuery.SiteId = ComparisonKeywordGrid.Rows(i).Cells(1).Value.ToString
+            _currentQuery.Keyword = ComparisonKeywordGrid.Rows(i).Cells(2).Value.ToString
 
             wbDetG = New PageResult
 
@@ -512,12 +511,12 @@ Partial Public Class MainForm
             End If
 
             '検索実行
-            wbDetG.Url = EngineUrls.Item(_currentQuery.Detail2)(1)
+            wbDetG.Url = _siteTable.Item(_currentQuery.SiteId)(1)
 
             FetchPageDetails(wbDetG)
 
-            wbDetG.Summary = _currentQuery.Detail4
-            wbDetG.Snippet = _currentQuery.Detail8
+            wbDetG.Summary = _currentQuery.GoogleRank
+            wbDetG.Snippet = _currentQuery.YahooRank
 
             wbDetG.Domain = GetGoogleRank(wbDetG.Url)
             wbDetG.Breadcrumb = GetGoogleResultCount(wbDetG.Url)

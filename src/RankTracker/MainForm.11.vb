@@ -222,34 +222,34 @@ Partial Public Class MainForm
         Next
     End Sub
 
-    Private Class ItemDetails
-        Public Detail1 As String
-        Public Detail2 As String
-        Public Detail3 As String
-        Public Detail4 As String
-        Public Detail5 As String
-        Public Detail6 As String
-        Public Detail7 As String
-        Public Detail8 As String
-        Public Detail9 As String
-        Public Detail10 As String
-        Public Detail11 As String
-        Public Detail12 As String
-        Public Detail13 As String
-        Public Detail14 As String
-        Public Detail15 As String
-        Public Detail16 As String
-        Public Detail17 As String
-        Public Detail18 As String
-        Public Detail19 As String
-        Public Detail20 As String
-        Public Detail21 As String
-        Public Detail22 As String
-        Public Detail23 As String
-        Public Detail24 As String
-        Public Detail25 As String
-        Public Detail26 As String
-        Public Detail27 As String
+    Private Class RankQuery
+        Public WordId As String
+        Public SiteId As String
+        Public Keyword As String
+        Public GoogleRank As String
+        Public GooglePrevious As String
+        Public GoogleCount As String
+        Public GoogleResultPage As String
+        Public YahooRank As String
+        Public YahooPrevious As String
+        Public YahooCount As String
+        Public YahooResultPage As String
+        Public BingRank As String
+        Public BingPrevious As String
+        Public BingCount As String
+        Public BingResultPage As String
+        Public BaiduRank As String
+        Public BaiduPrevious As String
+        Public BaiduCount As String
+        Public BaiduResultPage As String
+        Public GoogleMobileRank As String
+        Public GoogleMobilePrevious As String
+        Public GoogleMobileCount As String
+        Public GoogleMobileResultPage As String
+        Public YahooMobileRank As String
+        Public YahooMobilePrevious As String
+        Public YahooMobileCount As String
+        Public YahooMobileResultPage As String
     End Class
 
     Private Class PageResult
@@ -266,10 +266,10 @@ Partial Public Class MainForm
         Public Notes As String
     End Class
 
-    Private Class RowInfo
-        Public Caption As String
-        Public Position As Integer
-        Public Note As String
+    Private Class WordStat
+        Public Word As String
+        Public Count As Integer
+        Public PartOfSpeech As String
     End Class
 End Class
 End Namespace

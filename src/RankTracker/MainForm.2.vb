@@ -35,13 +35,12 @@ Partial Public Class MainForm
 
     Dim _isBusy As Boolean = True
     Dim _isBusy2 As Boolean = False
-    Dim _pendingCount As Integer = 0
+    Dim _linkCheckRow As Integer = 0
     Dim _currentRowIndex As Integer = 0
     Dim _checkStage As Integer = 0
-    Dim _isChecking As Boolean = False
+    Dim _isEditing As Boolean = False
     Dim _maxWordId As Integer = 0
-    Dim _lastIndex As Integer = 0
-    Dim _currentUrl As String = ""
+    Dim _maxSiteId As Integer = 0
     Dim _isPaused As Boolean = False
     Dim _isAutoSearch As Boolean = False
     Dim _currentKeyword As String = ""
@@ -49,10 +48,10 @@ Partial Public Class MainForm
     Public _searchCount As Integer = 100
     Public RankLimit As Integer = 20
     Dim _currentMode As Integer = 0
-    Dim _itemTable As New Collections.Hashtable
-    Dim _hasChanges As Boolean = False
+    Dim _suggestionCache As New Collections.Hashtable
+    Dim _suggestionPending As Boolean = False
     Dim _collectedLinks As New Generic.List(Of String)
-    Public IgnoreWww As Boolean = True
+    Public DistinguishWww As Boolean = True
     Public _useGoogle As Boolean = True
     Public _useYahoo As Boolean = True
     Public _useBing As Boolean = True
@@ -63,10 +62,8 @@ Partial Public Class MainForm
     Public _resultCount As Integer = 100
 
     Dim _clickCount As Integer = 0
-    Dim _retryCount As Integer = 0
-    Dim _rankStep As Integer = 0
 
-    Dim _currentQuery As New ItemDetails
+    Dim _currentQuery As New RankQuery
     Dim _isFetchingRank As Boolean = False
 
     Public Sub New()

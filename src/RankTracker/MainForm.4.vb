@@ -43,37 +43,37 @@ Partial Public Class MainForm
             If _currentRow.Cells(17).Value = Nothing Then _currentRow.Cells(17).Value = ""
             If _currentRow.Cells(21).Value = Nothing Then _currentRow.Cells(21).Value = ""
             If _currentRow.Cells(25).Value = Nothing Then _currentRow.Cells(25).Value = ""
-            ' Each DetailN is read from cell N+1. Detail1-3 call ToString directly, so cells 0, 1
-            ' and 4 must hold a value.
-            _currentQuery.Detail1 = ResultsGrid.Rows(_currentRowIndex).Cells(0).Value.ToString
-            _currentQuery.Detail2 = ResultsGrid.Rows(_currentRowIndex).Cells(1).Value.ToString
-            _currentQuery.Detail3 = ResultsGrid.Rows(_currentRowIndex).Cells(4).Value.ToString
+            ' Each field is read from its column of the row. WordId, SiteId and Keyword call
+            ' ToString directly, so cells 0, 1 and 4 must hold a value.
+            _currentQuery.WordId = ResultsGrid.Rows(_currentRowIndex).Cells(0).Value.ToString
+            _currentQuery.SiteId = ResultsGrid.Rows(_currentRowIndex).Cells(1).Value.ToString
+            _currentQuery.Keyword = ResultsGrid.Rows(_currentRowIndex).Cells(4).Value.ToString
             ' IIf evaluates both branches. Here that is harmless because neither branch has side
             ' effects.
-            _currentQuery.Detail5 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(6).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(6).Value)
-            _currentQuery.Detail4 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(5).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(5).Value)
-            _currentQuery.Detail6 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(7).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(7).Value)
-            _currentQuery.Detail7 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(8).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(8).Value)
-            _currentQuery.Detail9 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(10).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(10).Value)
-            _currentQuery.Detail8 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(9).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(9).Value)
-            _currentQuery.Detail10 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(11).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(11).Value)
-            _currentQuery.Detail11 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(12).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(12).Value)
-            _currentQuery.Detail13 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(14).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(14).Value)
-            _currentQuery.Detail12 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(13).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(13).Value)
-            _currentQuery.Detail14 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(15).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(15).Value)
-            _currentQuery.Detail15 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(16).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(16).Value)
-            _currentQuery.Detail17 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(18).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(18).Value)
-            _currentQuery.Detail16 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(17).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(17).Value)
-            _currentQuery.Detail18 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(19).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(19).Value)
-            _currentQuery.Detail19 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(20).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(20).Value)
-            _currentQuery.Detail21 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(22).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(22).Value)
-            _currentQuery.Detail20 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(21).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(21).Value)
-            _currentQuery.Detail22 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(23).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(23).Value)
-            _currentQuery.Detail23 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(24).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(24).Value)
-            _currentQuery.Detail25 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(26).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(26).Value)
-            _currentQuery.Detail24 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(25).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(25).Value)
-            _currentQuery.Detail26 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(27).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(27).Value)
-            _currentQuery.Detail27 = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(28).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(28).Value)
+            _currentQuery.GooglePrevious = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(6).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(6).Value)
+            _currentQuery.GoogleRank = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(5).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(5).Value)
+            _currentQuery.GoogleCount = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(7).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(7).Value)
+            _currentQuery.GoogleResultPage = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(8).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(8).Value)
+            _currentQuery.YahooPrevious = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(10).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(10).Value)
+            _currentQuery.YahooRank = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(9).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(9).Value)
+            _currentQuery.YahooCount = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(11).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(11).Value)
+            _currentQuery.YahooResultPage = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(12).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(12).Value)
+            _currentQuery.BingPrevious = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(14).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(14).Value)
+            _currentQuery.BingRank = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(13).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(13).Value)
+            _currentQuery.BingCount = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(15).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(15).Value)
+            _currentQuery.BingResultPage = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(16).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(16).Value)
+            _currentQuery.BaiduPrevious = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(18).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(18).Value)
+            _currentQuery.BaiduRank = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(17).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(17).Value)
+            _currentQuery.BaiduCount = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(19).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(19).Value)
+            _currentQuery.BaiduResultPage = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(20).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(20).Value)
+            _currentQuery.GoogleMobilePrevious = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(22).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(22).Value)
+            _currentQuery.GoogleMobileRank = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(21).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(21).Value)
+            _currentQuery.GoogleMobileCount = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(23).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(23).Value)
+            _currentQuery.GoogleMobileResultPage = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(24).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(24).Value)
+            _currentQuery.YahooMobilePrevious = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(26).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(26).Value)
+            _currentQuery.YahooMobileRank = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(25).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(25).Value)
+            _currentQuery.YahooMobileCount = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(27).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(27).Value)
+            _currentQuery.YahooMobileResultPage = IIf(ResultsGrid.Rows(_currentRowIndex).Cells(28).Value = Nothing, "", ResultsGrid.Rows(_currentRowIndex).Cells(28).Value)
             _isFetchingRank = True
             If FetchAllEngines() = False Then Exit Sub
             ' In a custom format "/" is the culture's date separator, so the stored text can
@@ -206,16 +206,16 @@ Partial Public Class MainForm
 
     Private Sub OnSiteSelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SiteGrid.SelectionChanged
         Try
-            ' _isChecking is set while Add/Update change rows and selection, so the text boxes are
+            ' _isEditing is set while Add/Update change rows and selection, so the text boxes are
             ' not overwritten mid-edit.
-            If _isChecking = True Then Exit Sub
+            If _isEditing = True Then Exit Sub
             If SiteGrid.SelectedRows.Count > 0 Then
                 SiteNameTextBox.Text = SiteGrid.SelectedRows(0).Cells(2).Value
                 UrlTextBox.Text = SiteGrid.SelectedRows(0).Cells(3).Value
                 KeywordTextBox.Text = ""
                 FilterWordsBySite(CInt(SiteGrid.SelectedRows(0).Cells(0).Value))
                 ' The selected row's URL is kept so Update can refuse a changed URL.
-                _activeEngine = UrlTextBox.Text
+                _selectedSiteUrl = UrlTextBox.Text
             Else
                 SiteNameTextBox.Text = ""
                 UrlTextBox.Text = ""
@@ -254,12 +254,12 @@ Partial Public Class MainForm
                 MsgBox("これ以上追加できません。削除するか修正してください。")
                 Exit Sub
             End If
-            _isChecking = True
+            _isEditing = True
             Dim dv As DataGridViewRow = SiteGrid.Rows(SiteGrid.Rows.Add(New DataGridViewRow))
             ' Ids come from an increasing counter, so a deleted site's id is not given out again
             ' by this method.
-            _lastIndex = _lastIndex + 1
-            dv.Cells(0).Value = _lastIndex
+            _maxSiteId = _maxSiteId + 1
+            dv.Cells(0).Value = _maxSiteId
             ' A new site starts enabled.
             dv.Cells(1).Value = True
             dv.Cells(2).Value = SiteNameTextBox.Text.Trim
@@ -267,12 +267,12 @@ Partial Public Class MainForm
             Dim tmp(1) As String
             tmp(0) = SiteNameTextBox.Text.Trim 'サイト名
             tmp(1) = UrlTextBox.Text.Trim 'url
-            ' EngineUrls maps the id text to {site name, URL}. Hashtable.Add throws if the key
+            ' _siteTable maps the id text to {site name, URL}. Hashtable.Add throws if the key
             ' already exists.
-            EngineUrls.Add(_lastIndex.ToString, tmp)
+            _siteTable.Add(_maxSiteId.ToString, tmp)
             Call AppendSiteItem(dv)
-            _isChecking = False
-            ' Selecting after _isChecking is cleared lets the selection handler fill the boxes and
+            _isEditing = False
+            ' Selecting after _isEditing is cleared lets the selection handler fill the boxes and
             ' filter the words for the new site.
             dv.Selected = True
         Catch ex As Exception
@@ -296,7 +296,7 @@ Partial Public Class MainForm
                 Exit Sub
             End If
             ' The URL cannot be edited. Only the site name may change.
-            If _activeEngine <> UrlTextBox.Text.Trim Then
+            If _selectedSiteUrl <> UrlTextBox.Text.Trim Then
                 MsgBox("URLは修正できません。")
                 Exit Sub
             End If
@@ -315,21 +315,21 @@ Partial Public Class MainForm
                     End If
                 End If
             Next
-            _isChecking = True
+            _isEditing = True
             Dim dr As DataGridViewRow = SiteGrid.Rows(SiteGrid.SelectedRows(0).Index)
             dr.Cells(2).Value = SiteNameTextBox.Text.Trim
             dr.Cells(3).Value = UrlTextBox.Text.Trim
             Call UpdateSiteItem(dr)
             dr.Selected = True
-            _isChecking = False
+            _isEditing = False
             ' The stored array is changed in place through the same key, so the id-to-site mapping
             ' stays the same.
-            EngineUrls(dr.Cells(0).Value.ToString)(0) = SiteNameTextBox.Text.Trim
-            EngineUrls(dr.Cells(0).Value.ToString)(1) = UrlTextBox.Text.Trim
+            _siteTable(dr.Cells(0).Value.ToString)(0) = SiteNameTextBox.Text.Trim
+            _siteTable(dr.Cells(0).Value.ToString)(1) = UrlTextBox.Text.Trim
             ' The new name is copied to cell 3 of every keyword row that belongs to this site.
             For Each i As DataGridViewRow In ResultsGrid.Rows
                 If i.Cells(1).Value = dr.Cells(0).Value Then
-                    i.Cells(3).Value = EngineUrls(dr.Cells(0).Value.ToString)(0)
+                    i.Cells(3).Value = _siteTable(dr.Cells(0).Value.ToString)(0)
                 End If
             Next
         Catch ex As Exception

@@ -27,7 +27,7 @@ Partial Public Class MainForm
             End If
             ' Held True for the whole removal and set back to False before the two refresh calls
             ' below run.
-            _isChecking = True
+            _isEditing = True
             ' When the last row is deleted, selection first moves to the row above so a selected
             ' row remains after removal. With a single row nothing is moved.
             If SiteGrid.SelectedRows(0).Index = SiteGrid.RowCount - 1 AndAlso SiteGrid.RowCount > 1 Then
@@ -51,7 +51,7 @@ Partial Public Class MainForm
                 End If
                 i -= 1
             End While
-            _isChecking = False
+            _isEditing = False
             OnSiteSelectionChanged(SiteGrid, EventArgs.Empty)
             SyncSearchBox(KeywordGrid, EventArgs.Empty)
         Catch ex As Exception
@@ -105,7 +105,7 @@ Partial Public Class MainForm
         End If
 
         If _siteDocument.SelectSingleNode("SiteConfig/wwwflg") Is Nothing Then
-            IgnoreWww = True : _useGoogle = True : _useYahoo = True : _useBing = True : _useBaidu = True
+            DistinguishWww = True : _useGoogle = True : _useYahoo = True : _useBing = True : _useBaidu = True
             Dim p As XmlElement = CType(_siteDocument.SelectSingleNode("SiteConfig"), XmlElement)
             Dim r As XmlElement = _siteDocument.CreateElement("wwwflg")
             Dim q As XmlElement = _siteDocument.CreateElement("s_google")
@@ -114,7 +114,7 @@ Partial Public Class MainForm
             Dim t As XmlElement = _siteDocument.CreateElement("s_baidu")
             ' A Boolean assigned to InnerText is stored as "True" or "False", the form CBool reads
             ' back in the Else branch.
-            r.InnerText = IgnoreWww : q.InnerText = _useGoogle : u.InnerText = _useYahoo : v.InnerText = _useBing : t.InnerText = _useBaidu
+            r.InnerText = DistinguishWww : q.InnerText = _useGoogle : u.InnerText = _useYahoo : v.InnerText = _useBing : t.InnerText = _useBaidu
             p.AppendChild(r)
             p.AppendChild(q)
             p.AppendChild(u)
@@ -122,7 +122,7 @@ Partial Public Class MainForm
             p.AppendChild(t)
             _siteDocument.Save(My.Application.Info.DirectoryPath & "\site.xml")
         Else
-            IgnoreWww = CBool(_siteDocument.SelectSingleNode("SiteConfig/wwwflg").InnerText)
+            DistinguishWww = CBool(_siteDocument.SelectSingleNode("SiteConfig/wwwflg").InnerText)
             _useGoogle = CBool(_siteDocument.SelectSingleNode("SiteConfig/s_google").InnerText)
             _useYahoo = CBool(_siteDocument.SelectSingleNode("SiteConfig/s_yahoo").InnerText)
             _useBing = CBool(_siteDocument.SelectSingleNode("SiteConfig/s_bing").InnerText)
@@ -247,15 +247,15 @@ Partial Public Class MainForm
             If ht.Contains(id) = False Then
                 ht.Add(id, New String() {name, xe.Attributes("url").Value})
             End If
-            ' _lastIndex ends as the highest site id. A non-numeric id throws here.
-            If Int(id) > _lastIndex Then
-                _lastIndex = Int(id)
+            ' _maxSiteId ends as the highest site id. A non-numeric id throws here.
+            If Int(id) > _maxSiteId Then
+                _maxSiteId = Int(id)
             End If
         Next xe
         ' Maps site id (as a string) to {name, url}. LoadWordConfig looks up each keyword's pid
         ' here, so this method must run first. A keyword whose pid has no site gets Nothing back,
         ' the indexing throws, and the rest of word.xml is not loaded.
-        EngineUrls = ht
+        _siteTable = ht
 
     End Sub
 
@@ -279,7 +279,7 @@ Partial Public Class MainForm
                 qzdr.Cells(0).Value = xe.Attributes("id").Value
                 qzdr.Cells(1).Value = xe.Attributes("pid").Value
                 qzdr.Cells(2).Value = 1
-                qzdr.Cells(3).Value = EngineUrls.Item(xe.Attributes("pid").Value.ToString)(0)
+                qzdr.Cells(3).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
                 qzdr.Cells(4).Value = xe.Attributes("sword").Value
 
                 ' Items without these four attributes get them added empty, so the reads below
@@ -345,13 +345,13 @@ Partial Public Class MainForm
                 q1dr.Cells(0).Value = xe.Attributes("id").Value
                 q1dr.Cells(1).Value = xe.Attributes("pid").Value
                 q1dr.Cells(2).Value = 0
-                q1dr.Cells(3).Value = EngineUrls.Item(xe.Attributes("pid").Value.ToString)(0)
+                q1dr.Cells(3).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
                 q1dr.Cells(4).Value = xe.Attributes("sword").Value
 
                 w1dr = CsvGrid.Rows(CsvGrid.Rows.Add(New DataGridViewRow))
                 w1dr.Cells(0).Value = xe.Attributes("id").Value
                 w1dr.Cells(1).Value = xe.Attributes("pid").Value
-                w1dr.Cells(2).Value = EngineUrls.Item(xe.Attributes("pid").Value.ToString)(0)
+                w1dr.Cells(2).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
                 w1dr.Cells(3).Value = xe.Attributes("sword").Value
 
                 If Int(xe.Attributes("id").Value) > _maxWordId Then
@@ -505,11 +505,11 @@ Partial Public Class MainForm
             If MsgBox("検索キーワードを削除すると検索順位履歴がクリアされます。よろしいですか？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
             End If
-            _isChecking = True
+            _isEditing = True
             RemoveWordRow(ri)
             RemoveWordItem(gid)
 
-            _isChecking = False
+            _isEditing = False
             SyncSearchBox(KeywordGrid, EventArgs.Empty)
         Catch ex As Exception
             MsgBox(System.Reflection.MethodInfo.GetCurrentMethod.ToString & ":" & ex.Message)

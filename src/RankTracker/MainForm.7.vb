@@ -319,7 +319,7 @@ Partial Public Class MainForm
         Else
 
             _checkStage = 3
-            _pendingCount = 0
+            _linkCheckRow = 0
             _isBusy2 = True
             LinkCheckTimer.Enabled = True
             PageRankCheckButton.Enabled = False
@@ -339,14 +339,14 @@ Partial Public Class MainForm
             ' success; on failure it returns "ERROR" and leaves the stage as it was. A failed rank
             ' fetch leaves stage 0, which moves on to the next row as stage 3 does.
             If _checkStage = 3 Or _checkStage = 0 Then
-                If PageRankGrid.Rows.Count > _pendingCount Then
+                If PageRankGrid.Rows.Count > _linkCheckRow Then
                     _checkStage = 0
                     _currentMode = 1
-                    PageRankGrid.Rows(_pendingCount).Selected = True
-                    _currentRow = PageRankGrid.Rows(_pendingCount)
+                    PageRankGrid.Rows(_linkCheckRow).Selected = True
+                    _currentRow = PageRankGrid.Rows(_linkCheckRow)
                     Dim strGoogleResult As String = GetGoogleRank(CStr(_currentRow.Cells(1).Value))
                     _currentRow.Cells(2).Value = strGoogleResult
-                    _pendingCount = _pendingCount + 1
+                    _linkCheckRow = _linkCheckRow + 1
                 Else
                     _isBusy2 = False
                     PageRankCheckButton.Enabled = True

@@ -276,7 +276,7 @@ Partial Public Class MainForm
         _add_flg = True
 
         ' Only requests actually sent count toward the 50. Keywords already in HistoryGrid are
-        ' served from _itemTable and are not counted.
+        ' served from _suggestionCache and are not counted.
         If Me._clickCount >= 50 Then
             MsgBox("この機能には使用回数制限があります。")
             Exit Sub
@@ -288,9 +288,9 @@ Partial Public Class MainForm
         End If
 
 
-        ' _hasChanges stays True until ParseSearchResults finishes. While the request is pending
+        ' _suggestionPending stays True until ParseSearchResults finishes. While the request is pending
         ' and the new row is added, ShowSelectedKeyword ignores selection changes.
-        Me._hasChanges = True
+        Me._suggestionPending = True
 
         For Each _row In Me.HistoryGrid.Rows
             If _row.Cells(0).Value = Me.SuggestKeywordTextBox.Text.Trim Then
@@ -301,7 +301,7 @@ Partial Public Class MainForm
 
         If _add_flg = False Then
             Me.ShowCachedKeyword(Me.SuggestKeywordTextBox.Text.Trim)
-            Me._hasChanges = False
+            Me._suggestionPending = False
             Exit Sub
         End If
 
@@ -361,10 +361,10 @@ Partial Public Class MainForm
         ' text not yet in HistoryGrid, which keeps one table entry per grid row. The key is the
         ' text box's trimmed text at the moment the page completes. An empty suggestion list is
         ' still stored and listed.
-        Me._itemTable.Add(Me.SuggestKeywordTextBox.Text.Trim, _keywords)
+        Me._suggestionCache.Add(Me.SuggestKeywordTextBox.Text.Trim, _keywords)
         _row = Me.HistoryGrid.Rows(Me.HistoryGrid.Rows.Add(New DataGridViewRow))
         _row.Cells(0).Value = Me.SuggestKeywordTextBox.Text.Trim
-        Me._hasChanges = False
+        Me._suggestionPending = False
     End Sub
 
 
@@ -375,8 +375,8 @@ Partial Public Class MainForm
         Me.SuggestionGrid.Rows.Clear()
 
 
-        ' p_keyword must already be a key in _itemTable. Rows are numbered from 1 on every call.
-        For Each _keyword_str In Me._itemTable.Item(p_keyword)
+        ' p_keyword must already be a key in _suggestionCache. Rows are numbered from 1 on every call.
+        For Each _keyword_str In Me._suggestionCache.Item(p_keyword)
             _keyword_str = _keyword_str.Trim
             If _keyword_str <> "" Then
                 _row = Me.SuggestionGrid.Rows(Me.SuggestionGrid.Rows.Add(New DataGridViewRow))
@@ -390,12 +390,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ShowSelectedKeyword(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HistoryGrid.SelectionChanged
-        If Me._hasChanges = True Then
+        If Me._suggestionPending = True Then
             Exit Sub
         End If
 
 
-        ' The selected row's first cell is used as the _itemTable key. Under Mono the selection
+        ' The selected row's first cell is used as the _suggestionCache key. Under Mono the selection
         ' is emptied first at each click on another row, and then there is nothing to show.
         If Me.HistoryGrid.SelectedRows.Count = 0 Then Exit Sub
         Me.ShowCachedKeyword(Me.HistoryGrid.SelectedRows(0).Cells(0).Value)
@@ -777,7 +777,7 @@ Partial Public Class MainForm
         Try
 
             If Me._useGoogle = True Then
-                If Me._currentQuery.Detail4 = "" Then
+                If Me._currentQuery.GoogleRank = "" Then
                     If Me.CheckGoogleRank = False Then
                         Return False
                     Else
@@ -789,7 +789,7 @@ Partial Public Class MainForm
             Application.DoEvents()
 
             If Me._useYahoo = True Then
-                If Me._currentQuery.Detail8 = "" Then
+                If Me._currentQuery.YahooRank = "" Then
                     If Me.CheckYahooRank = False Then
                         Return False
                     Else
@@ -800,7 +800,7 @@ Partial Public Class MainForm
             Application.DoEvents()
 
             If Me._useBing = True Then
-                If Me._currentQuery.Detail12 = "" Then
+                If Me._currentQuery.BingRank = "" Then
                     If Me.CheckBingRank = False Then
                         Return False
                     Else
@@ -812,7 +812,7 @@ Partial Public Class MainForm
 
 
             If Me._useBaidu = True Then
-                If Me._currentQuery.Detail16 = "" Then
+                If Me._currentQuery.BaiduRank = "" Then
                     If Me.CheckBaiduRank = False Then
                         Return False
                     Else
@@ -823,7 +823,7 @@ Partial Public Class MainForm
             Application.DoEvents()
 
             If Me._useGoogleMobile = True Then
-                If Me._currentQuery.Detail20 = "" Then
+                If Me._currentQuery.GoogleMobileRank = "" Then
                     If Me.FetchRank = False Then
                         Return False
                     Else
@@ -834,7 +834,7 @@ Partial Public Class MainForm
             Application.DoEvents()
 
             If Me._useYahooMobile = True Then
-                If Me._currentQuery.Detail24 = "" Then
+                If Me._currentQuery.YahooMobileRank = "" Then
                     If Me.IsReserved = False Then
                         Return False
                     Else
@@ -854,45 +854,45 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' p_flg 1 to 6 selects the engine in the same order as FetchAllEngines. For engine k the
-    ''' column group starts at 4k+1, and each cell gets the Detail numbered one lower. For Google
-    ''' (k=1), Detail4 goes to cell 5, Detail6 to cell 7 and Detail7 to cell 8. Detail5 only feeds
+    ''' column group starts at 4k+1 and each cell gets that engine's field. For Google
+    ''' (k=1), GoogleRank goes to cell 5, GoogleCount to cell 7 and GoogleResultPage to cell 8. GooglePrevious only feeds
     ''' the rank color. The group's second column is not written here.
     ''' </summary>
     Private Sub UpdateEngineCells(ByVal p_flg As Integer)
         If p_flg = 1 Then 'Google
-            Me._currentRow.Cells(7).Value = Me._currentQuery.Detail6
-            Me._currentRow.Cells(5).Value = Me._currentQuery.Detail4
-            Me._currentRow.Cells(5).Style.ForeColor = Me.RankColor(Me._currentQuery.Detail5, Me._currentQuery.Detail4)
-            Me._currentRow.Cells(8).Value = Me._currentQuery.Detail7
+            Me._currentRow.Cells(7).Value = Me._currentQuery.GoogleCount
+            Me._currentRow.Cells(5).Value = Me._currentQuery.GoogleRank
+            Me._currentRow.Cells(5).Style.ForeColor = Me.RankColor(Me._currentQuery.GooglePrevious, Me._currentQuery.GoogleRank)
+            Me._currentRow.Cells(8).Value = Me._currentQuery.GoogleResultPage
         ElseIf p_flg = 2 Then 'Yahoo
-            Me._currentRow.Cells(11).Value = Me._currentQuery.Detail10
-            Me._currentRow.Cells(9).Value = Me._currentQuery.Detail8
-            Me._currentRow.Cells(9).Style.ForeColor = Me.RankColor(Me._currentQuery.Detail9, Me._currentQuery.Detail8)
-            Me._currentRow.Cells(12).Value = Me._currentQuery.Detail11
+            Me._currentRow.Cells(11).Value = Me._currentQuery.YahooCount
+            Me._currentRow.Cells(9).Value = Me._currentQuery.YahooRank
+            Me._currentRow.Cells(9).Style.ForeColor = Me.RankColor(Me._currentQuery.YahooPrevious, Me._currentQuery.YahooRank)
+            Me._currentRow.Cells(12).Value = Me._currentQuery.YahooResultPage
 
         ElseIf p_flg = 3 Then 'Bing
-            Me._currentRow.Cells(15).Value = Me._currentQuery.Detail14
-            Me._currentRow.Cells(13).Value = Me._currentQuery.Detail12
-            Me._currentRow.Cells(13).Style.ForeColor = Me.RankColor(Me._currentQuery.Detail13, Me._currentQuery.Detail12)
-            Me._currentRow.Cells(16).Value = Me._currentQuery.Detail15
+            Me._currentRow.Cells(15).Value = Me._currentQuery.BingCount
+            Me._currentRow.Cells(13).Value = Me._currentQuery.BingRank
+            Me._currentRow.Cells(13).Style.ForeColor = Me.RankColor(Me._currentQuery.BingPrevious, Me._currentQuery.BingRank)
+            Me._currentRow.Cells(16).Value = Me._currentQuery.BingResultPage
 
         ElseIf p_flg = 4 Then 'Baidu
-            Me._currentRow.Cells(19).Value = Me._currentQuery.Detail18
-            Me._currentRow.Cells(17).Value = Me._currentQuery.Detail16
-            Me._currentRow.Cells(17).Style.ForeColor = Me.RankColor(Me._currentQuery.Detail17, Me._currentQuery.Detail16)
-            Me._currentRow.Cells(20).Value = Me._currentQuery.Detail19
+            Me._currentRow.Cells(19).Value = Me._currentQuery.BaiduCount
+            Me._currentRow.Cells(17).Value = Me._currentQuery.BaiduRank
+            Me._currentRow.Cells(17).Style.ForeColor = Me.RankColor(Me._currentQuery.BaiduPrevious, Me._currentQuery.BaiduRank)
+            Me._currentRow.Cells(20).Value = Me._currentQuery.BaiduResultPage
 
         ElseIf p_flg = 5 Then 'Googleモバイル
-            Me._currentRow.Cells(23).Value = Me._currentQuery.Detail22
-            Me._currentRow.Cells(21).Value = Me._currentQuery.Detail20
-            Me._currentRow.Cells(21).Style.ForeColor = Me.RankColor(Me._currentQuery.Detail21, Me._currentQuery.Detail20)
-            Me._currentRow.Cells(24).Value = Me._currentQuery.Detail23
+            Me._currentRow.Cells(23).Value = Me._currentQuery.GoogleMobileCount
+            Me._currentRow.Cells(21).Value = Me._currentQuery.GoogleMobileRank
+            Me._currentRow.Cells(21).Style.ForeColor = Me.RankColor(Me._currentQuery.GoogleMobilePrevious, Me._currentQuery.GoogleMobileRank)
+            Me._currentRow.Cells(24).Value = Me._currentQuery.GoogleMobileResultPage
 
         ElseIf p_flg = 6 Then 'Yahooモバイル
-            Me._currentRow.Cells(27).Value = Me._currentQuery.Detail26
-            Me._currentRow.Cells(25).Value = Me._currentQuery.Detail24
-            Me._currentRow.Cells(25).Style.ForeColor = Me.RankColor(Me._currentQuery.Detail25, Me._currentQuery.Detail24)
-            Me._currentRow.Cells(28).Value = Me._currentQuery.Detail27
+            Me._currentRow.Cells(27).Value = Me._currentQuery.YahooMobileCount
+            Me._currentRow.Cells(25).Value = Me._currentQuery.YahooMobileRank
+            Me._currentRow.Cells(25).Style.ForeColor = Me.RankColor(Me._currentQuery.YahooMobilePrevious, Me._currentQuery.YahooMobileRank)
+            Me._currentRow.Cells(28).Value = Me._currentQuery.YahooMobileResultPage
 
         Else
             ' Any value other than 1 to 6 runs StopSearch instead.

@@ -42,7 +42,7 @@ Partial Public Class MainForm
 
 
         Try
-            Dim ktAryResult() As String = Split(_currentQuery.Detail3, " ")
+            Dim ktAryResult() As String = Split(_currentQuery.Keyword, " ")
 
             For Each kw As String In ktAryResult
 
@@ -53,12 +53,12 @@ Partial Public Class MainForm
             Next
 
             strSearch = Mid(strSearch, 1, strSearch.Length - 1)
-            ' The second element of the EngineUrls entry for Detail2 is the site address searched
+            ' The second element of the _siteTable entry for SiteId is the site address searched
             ' for in result titles.
-            Dim subDomain As String = EngineUrls(_currentQuery.Detail2)(1)
+            Dim subDomain As String = _siteTable(_currentQuery.SiteId)(1)
 
 
-            If IgnoreWww = False Then
+            If DistinguishWww = False Then
                 subDomain = subDomain.Replace("http://www.", "")
                 subDomain = subDomain.Replace("http://", "")
 
@@ -119,7 +119,7 @@ Partial Public Class MainForm
                         searchBef = strBufBef.IndexOf(">約")
                         If searchBef < 0 Then
 
-                            _currentQuery.Detail6 = "該当なし"
+                            _currentQuery.GoogleCount = "該当なし"
                             件数 = _resultCount
                             Exit Try
                         End If
@@ -129,9 +129,9 @@ Partial Public Class MainForm
                         件数 = 件数.Replace("約", "")
                         件数 = StripTags(件数)
 
-                        _currentQuery.Detail6 = 件数
+                        _currentQuery.GoogleCount = 件数
                     Catch ex As Exception
-                        _currentQuery.Detail6 = "件数取得エラー"
+                        _currentQuery.GoogleCount = "件数取得エラー"
                         件数 = CType(_resultCount, String)
 
                     End Try
@@ -161,8 +161,8 @@ Partial Public Class MainForm
                     If strBufBef.IndexOf(subDomain) > -1 Then
 
 
-                        _currentQuery.Detail4 = CType(searchAft, String)
-                        _currentQuery.Detail7 = StripTags(strBufBef)
+                        _currentQuery.GoogleRank = CType(searchAft, String)
+                        _currentQuery.GoogleResultPage = StripTags(strBufBef)
                         fl = True
                         Return fl
                     End If
@@ -184,7 +184,7 @@ Partial Public Class MainForm
 
                 Else
 
-                    _currentQuery.Detail4 = "圏外"
+                    _currentQuery.GoogleRank = "圏外"
                     fl = True
                     Return fl
                 End If
@@ -197,10 +197,10 @@ Partial Public Class MainForm
         Catch ex As Exception
             ' Any network or parsing exception is shown and returns False with the rank left empty.
             ' Every other exit of this function returns True, so the result is read only from the
-            ' Detail fields.
+            ' _currentQuery fields.
             MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
-            _currentQuery.Detail4 = ""
-            _currentQuery.Detail7 = ""
+            _currentQuery.GoogleRank = ""
+            _currentQuery.GoogleResultPage = ""
             fl = False
             Return fl
 
@@ -244,7 +244,7 @@ Partial Public Class MainForm
         Dim 表示件数 As String = CType(_resultCount, String)
 
         Try
-            Dim ktAryResultBef() As String = Split(_currentQuery.Detail3, " ")
+            Dim ktAryResultBef() As String = Split(_currentQuery.Keyword, " ")
 
             For Each kw As String In ktAryResultBef
 
@@ -254,9 +254,9 @@ Partial Public Class MainForm
             Next
 
             strSearch = Mid(strSearch, 1, strSearch.Length - 1)
-            Dim subDomain As String = EngineUrls(_currentQuery.Detail2)(1)
+            Dim subDomain As String = _siteTable(_currentQuery.SiteId)(1)
 
-            If IgnoreWww = False Then
+            If DistinguishWww = False Then
                 subDomain = subDomain.Replace("http://www.", "")
                 subDomain = subDomain.Replace("http://", "")
 
@@ -315,20 +315,20 @@ Partial Public Class MainForm
                         ' With no count, Yahoo stops at once as 圏外 instead of going on to rank.
                         If searchBef < 0 Then
 
-                            _currentQuery.Detail10 = "該当なし"
-                            _currentQuery.Detail8 = "圏外"
-                            _currentQuery.Detail11 = ""
+                            _currentQuery.YahooCount = "該当なし"
+                            _currentQuery.YahooRank = "圏外"
+                            _currentQuery.YahooResultPage = ""
                             fl = True
                             Return fl
                         End If
                         件数 = strBuf.Substring(searchBef + 6)
                         件数 = 件数.Substring(0, 件数.IndexOf("件"))
                         件数 = StripTags(件数)
-                        _currentQuery.Detail10 = 件数
+                        _currentQuery.YahooCount = 件数
 
                     Catch ex As Exception
                         件数 = "件数取得エラー"
-                        _currentQuery.Detail10 = 件数
+                        _currentQuery.YahooCount = 件数
 
 
                     End Try
@@ -349,8 +349,8 @@ Partial Public Class MainForm
                         ' The title is cut at the first "<div>" after the match. If "<div>" is
                         ' missing, the Catch reports the error.
                         strBuf = strBuf.Substring(0, strBuf.IndexOf("<div>"))
-                        _currentQuery.Detail8 = CType(searchAft, String)
-                        _currentQuery.Detail11 = StripTags(strBuf)
+                        _currentQuery.YahooRank = CType(searchAft, String)
+                        _currentQuery.YahooResultPage = StripTags(strBuf)
                         fl = True
 
                         Return fl
@@ -363,7 +363,7 @@ Partial Public Class MainForm
                     searchmax = searchAft
                     searchAft = Int(searchAft / _resultCount) * _resultCount
                 Else
-                    _currentQuery.Detail8 = "圏外"
+                    _currentQuery.YahooRank = "圏外"
                     fl = True
                     Return fl
                 End If
@@ -373,8 +373,8 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
-            _currentQuery.Detail8 = ""
-            _currentQuery.Detail11 = ""
+            _currentQuery.YahooRank = ""
+            _currentQuery.YahooResultPage = ""
             fl = False
             Return fl
 
@@ -419,7 +419,7 @@ Partial Public Class MainForm
         Dim strSearch As String = ""
 
         Try
-            Dim ktAryResultBef() As String = Split(_currentQuery.Detail3, " ")
+            Dim ktAryResultBef() As String = Split(_currentQuery.Keyword, " ")
 
             For Each kw As String In ktAryResultBef
 
@@ -429,9 +429,9 @@ Partial Public Class MainForm
             Next
 
             strSearch = Mid(strSearch, 1, strSearch.Length - 1)
-            Dim subDomain As String = EngineUrls(_currentQuery.Detail2)(1)
+            Dim subDomain As String = _siteTable(_currentQuery.SiteId)(1)
 
-            If IgnoreWww = False Then
+            If DistinguishWww = False Then
                 subDomain = subDomain.Replace("http://www.", "")
                 subDomain = subDomain.Replace("http://", "")
 
@@ -483,10 +483,10 @@ Partial Public Class MainForm
                         searchBef = strBuf.IndexOf("<span class=""sb_count"" id=""count"">")
                         If searchBef < 0 Then
 
-                            _currentQuery.Detail14 = "該当なし"
+                            _currentQuery.BingCount = "該当なし"
 
-                            _currentQuery.Detail12 = "圏外"
-                            _currentQuery.Detail15 = ""
+                            _currentQuery.BingRank = "圏外"
+                            _currentQuery.BingResultPage = ""
 
                             fl = True
 
@@ -500,11 +500,11 @@ Partial Public Class MainForm
                         件数 = 件数.Substring(件数.IndexOf("(") + 1)
                         件数 = StripTags(件数)
 
-                        _currentQuery.Detail14 = 件数
+                        _currentQuery.BingCount = 件数
 
                     Catch ex As Exception
                         件数 = "件数取得エラー"
-                        _currentQuery.Detail14 = 件数
+                        _currentQuery.BingCount = 件数
 
                     End Try
 
@@ -523,8 +523,8 @@ Partial Public Class MainForm
                     searchAft += 1
 
                     If strBuf.IndexOf(subDomain) > -1 Then
-                        _currentQuery.Detail12 = CType(searchAft, String)
-                        _currentQuery.Detail15 = StripTags(strBuf)
+                        _currentQuery.BingRank = CType(searchAft, String)
+                        _currentQuery.BingResultPage = StripTags(strBuf)
                         fl = True
                         Return fl
                     End If
@@ -537,7 +537,7 @@ Partial Public Class MainForm
                 If (searchAft < _searchCount) AndAlso (searchAft < max) AndAlso (searchAft <> searchmax) Then
                     searchmax = searchAft
                 Else
-                    _currentQuery.Detail12 = "圏外"
+                    _currentQuery.BingRank = "圏外"
 
                     fl = True
                     Return fl
@@ -548,8 +548,8 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
-            _currentQuery.Detail12 = ""
-            _currentQuery.Detail15 = ""
+            _currentQuery.BingRank = ""
+            _currentQuery.BingResultPage = ""
             fl = False
             Return fl
 
@@ -597,7 +597,7 @@ Partial Public Class MainForm
 
         Try
             Dim ktAryResultBef() As String
-            ktAryResultBef = Split(_currentQuery.Detail3, " ")
+            ktAryResultBef = Split(_currentQuery.Keyword, " ")
 
             For Each kw As String In ktAryResultBef
 
@@ -607,9 +607,9 @@ Partial Public Class MainForm
             Next
 
             strSearch = Mid(strSearch, 1, strSearch.Length - 1)
-            Dim subDomain As String = EngineUrls(_currentQuery.Detail2)(1)
+            Dim subDomain As String = _siteTable(_currentQuery.SiteId)(1)
 
-            If IgnoreWww = False Then
+            If DistinguishWww = False Then
                 subDomain = subDomain.Replace("http://www.", "")
                 subDomain = subDomain.Replace("http://", "")
 
@@ -662,10 +662,10 @@ Partial Public Class MainForm
                         searchBef = strResultBef.IndexOf("/ <strong>")
                         If searchBef < 0 Then
 
-                            _currentQuery.Detail18 = "該当なし"
+                            _currentQuery.BaiduCount = "該当なし"
 
-                            _currentQuery.Detail16 = "圏外"
-                            _currentQuery.Detail19 = ""
+                            _currentQuery.BaiduRank = "圏外"
+                            _currentQuery.BaiduResultPage = ""
 
                             fl = True
                             Return fl
@@ -676,10 +676,10 @@ Partial Public Class MainForm
                         件数 = 件数.Substring(0, 件数.IndexOf("件中"))
                         件数 = StripTags(件数)
 
-                        _currentQuery.Detail18 = 件数
+                        _currentQuery.BaiduCount = 件数
                     Catch ex As Exception
                         件数 = "件数取得エラー"
-                        _currentQuery.Detail18 = 件数
+                        _currentQuery.BaiduCount = 件数
 
                     End Try
 
@@ -701,8 +701,8 @@ Partial Public Class MainForm
                     If strResultBef.IndexOf(subDomain) > -1 Then
 
 
-                        _currentQuery.Detail16 = CType(searchAft, String)
-                        _currentQuery.Detail19 = StripTags(strResultBef)
+                        _currentQuery.BaiduRank = CType(searchAft, String)
+                        _currentQuery.BaiduResultPage = StripTags(strResultBef)
 
                         fl = True
                         Return fl
@@ -715,7 +715,7 @@ Partial Public Class MainForm
                     searchmax = searchAft
                     searchAft = Int(searchAft / _resultCount) * _resultCount
                 Else
-                    _currentQuery.Detail16 = "圏外"
+                    _currentQuery.BaiduRank = "圏外"
                     fl = True
                     Return fl
                 End If
@@ -725,8 +725,8 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString & ":" & ex.Message)
-            _currentQuery.Detail16 = ""
-            _currentQuery.Detail19 = ""
+            _currentQuery.BaiduRank = ""
+            _currentQuery.BaiduResultPage = ""
             fl = False
             Return fl
 

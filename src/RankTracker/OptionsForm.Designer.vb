@@ -35,7 +35,7 @@ Partial Class OptionsForm
         Me.WwwHintTextBox = New System.Windows.Forms.TextBox
         Me.MaxCountHintTextBox = New System.Windows.Forms.TextBox
         Me.NoDistinctRadio = New System.Windows.Forms.RadioButton
-        Me.CaseSensitiveRadio = New System.Windows.Forms.RadioButton
+        Me.DistinctRadio = New System.Windows.Forms.RadioButton
         Me.WwwLabel = New System.Windows.Forms.Label
         Me.ResultCountCombo = New System.Windows.Forms.ComboBox
         Me.ResultCountLabel = New System.Windows.Forms.Label
@@ -93,7 +93,7 @@ Partial Class OptionsForm
         Me.SearchSettingsGroup.Controls.Add(Me.WwwHintTextBox)
         Me.SearchSettingsGroup.Controls.Add(Me.MaxCountHintTextBox)
         Me.SearchSettingsGroup.Controls.Add(Me.NoDistinctRadio)
-        Me.SearchSettingsGroup.Controls.Add(Me.CaseSensitiveRadio)
+        Me.SearchSettingsGroup.Controls.Add(Me.DistinctRadio)
         Me.SearchSettingsGroup.Controls.Add(Me.WwwLabel)
         Me.SearchSettingsGroup.Controls.Add(Me.ResultCountCombo)
         Me.SearchSettingsGroup.Controls.Add(Me.ResultCountLabel)
@@ -247,16 +247,16 @@ Partial Class OptionsForm
         Me.NoDistinctRadio.Text = "区別しない"
         Me.NoDistinctRadio.UseVisualStyleBackColor = True
         '
-        'CaseSensitiveRadio
+        'DistinctRadio
         '
-        Me.CaseSensitiveRadio.AutoSize = True
-        Me.CaseSensitiveRadio.Location = New System.Drawing.Point(536, 21)
-        Me.CaseSensitiveRadio.Name = "rbAri"
-        Me.CaseSensitiveRadio.Size = New System.Drawing.Size(66, 16)
-        Me.CaseSensitiveRadio.TabIndex = 5
-        Me.CaseSensitiveRadio.TabStop = True
-        Me.CaseSensitiveRadio.Text = "区別する"
-        Me.CaseSensitiveRadio.UseVisualStyleBackColor = True
+        Me.DistinctRadio.AutoSize = True
+        Me.DistinctRadio.Location = New System.Drawing.Point(536, 21)
+        Me.DistinctRadio.Name = "rbAri"
+        Me.DistinctRadio.Size = New System.Drawing.Size(66, 16)
+        Me.DistinctRadio.TabIndex = 5
+        Me.DistinctRadio.TabStop = True
+        Me.DistinctRadio.Text = "区別する"
+        Me.DistinctRadio.UseVisualStyleBackColor = True
         '
         'WwwLabel
         '
@@ -648,7 +648,7 @@ Partial Class OptionsForm
     Friend WithEvents WwwHintTextBox As System.Windows.Forms.TextBox
     Friend WithEvents MaxCountHintTextBox As System.Windows.Forms.TextBox
     Friend WithEvents NoDistinctRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents CaseSensitiveRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents DistinctRadio As System.Windows.Forms.RadioButton
     Friend WithEvents WwwLabel As System.Windows.Forms.Label
     Friend WithEvents EngineHintTextBox As System.Windows.Forms.TextBox
     Friend WithEvents BaiduCheck As System.Windows.Forms.CheckBox

@@ -24,9 +24,9 @@ Public Class OptionsForm
         Me.YahooMobileCheck.Checked = CurrentSettings._useYahooMobile
         Me.ResultDisplayCountCombo.Text = CStr(CurrentSettings._resultCount)
         ' The two radios are always set as opposites, so exactly one is checked, and
-        ' CaseSensitiveRadio follows IgnoreWww directly.
-        Me.CaseSensitiveRadio.Checked = CurrentSettings.IgnoreWww
-        Me.NoDistinctRadio.Checked = Not (CurrentSettings.IgnoreWww)
+        ' DistinctRadio follows DistinguishWww directly.
+        Me.DistinctRadio.Checked = CurrentSettings.DistinguishWww
+        Me.NoDistinctRadio.Checked = Not (CurrentSettings.DistinguishWww)
         Me.MecabPathTextBox.Text = CurrentSettings._mecabFolder
 
         Me.CharsetCombo.Text = CurrentSettings._mecabMojiCode

@@ -44,7 +44,7 @@ Partial Public Class MainForm
       End If
 
       ' Stops SyncSearchBox from overwriting the text box while rows are added and selected.
-      _isChecking = True
+      _isEditing = True
 
       Dim dt As DataGridViewRow
       ' Each keyword adds one row to KeywordGrid and one to ResultsGrid at the same moment, keeping
@@ -67,14 +67,14 @@ Partial Public Class MainForm
       cknow.Cells.Item(1).Value = SiteGrid.SelectedRows(0).Cells.Item(0).Value
       ' New keywords start with filter flag 1, so ApplyRowFilter keeps them visible.
       cknow.Cells.Item(2).Value = 1
-      ' EngineUrls is keyed by the site value as a string; the first element of that entry is
+      ' _siteTable is keyed by the site value as a string; the first element of that entry is
       ' stored.
-      cknow.Cells.Item(3).Value = EngineUrls.Item(SiteGrid.SelectedRows(0).Cells.Item(0).Value.ToString)(0)
+      cknow.Cells.Item(3).Value = _siteTable.Item(SiteGrid.SelectedRows(0).Cells.Item(0).Value.ToString)(0)
       cknow.Cells.Item(4).Value = wkWord
 
       Call AppendWordItem(dt)
 
-      _isChecking = False
+      _isEditing = False
       dt.Selected = True
     Catch ex As Exception
       MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString + ":" + ex.Message)
@@ -116,7 +116,7 @@ Partial Public Class MainForm
         Return
       End If
 
-      _isChecking = True
+      _isEditing = True
 
       Dim dt As DataGridViewRow
       Dim wkrow As DataGridViewRow
@@ -156,7 +156,7 @@ Partial Public Class MainForm
       wkrow.Cells(28).Value = ""
       UpdateWordItem(dt)
       dt.Selected = True
-      _isChecking = False
+      _isEditing = False
 
     Catch ex As Exception
       MsgBox(System.Reflection.MethodBase.GetCurrentMethod.ToString + ":" + ex.Message)
@@ -167,7 +167,7 @@ Partial Public Class MainForm
     Try
       ' Skipped during add or edit and while busy, so programmatic selection changes leave
       ' KeywordTextBox alone.
-      If Not _isBusy AndAlso Not _isChecking Then
+      If Not _isBusy AndAlso Not _isEditing Then
 
         '検索キーワード登録クリア
         If KeywordGrid.SelectedRows.Count > 0 Then
@@ -186,7 +186,7 @@ Partial Public Class MainForm
     Try
       _searchCount = win.ResultCountCombo.SelectedItem
       RankLimit = win.MobileCountCombo.SelectedItem
-      IgnoreWww = win.CaseSensitiveRadio.Checked
+      DistinguishWww = win.DistinctRadio.Checked
       _useGoogle = win.GoogleCheck.Checked
       _useYahoo = win.YahooCheck.Checked
       _useBing = win.BingCheck.Checked
@@ -215,7 +215,7 @@ Partial Public Class MainForm
       _siteDocument.SelectSingleNode("SiteConfig/SearchCnt").InnerText = _searchCount
       _siteDocument.SelectSingleNode("SiteConfig/SearchMobCnt").InnerText = RankLimit
       ' Booleans are written as "True" or "False" by implicit string conversion.
-      _siteDocument.SelectSingleNode("SiteConfig/wwwflg").InnerText = IgnoreWww
+      _siteDocument.SelectSingleNode("SiteConfig/wwwflg").InnerText = DistinguishWww
       _siteDocument.SelectSingleNode("SiteConfig/s_google").InnerText = _useGoogle
       _siteDocument.SelectSingleNode("SiteConfig/s_yahoo").InnerText = _useYahoo
       _siteDocument.SelectSingleNode("SiteConfig/s_bing").InnerText = _useBing
@@ -384,7 +384,7 @@ Partial Public Class MainForm
   End Sub
 
   Private Sub OpenAboutDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
-    My.Forms.SiteForm.ShowDialog()
+    My.Forms.AboutForm.ShowDialog()
   End Sub
 
   ''' <summary>

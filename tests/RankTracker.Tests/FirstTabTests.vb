@@ -51,7 +51,7 @@ Public Class FirstTabTests
                   Sub(f)
                       Dim o As RankTracker.OptionsForm = CType(f, RankTracker.OptionsForm)
                       shown = String.Join(" ", C(o, "ResultCountCombo").Text, C(o, "MobileCountCombo").Text, C(o, "GoogleCheck").Checked, C(o, "YahooCheck").Checked, C(o, "BingCheck").Checked,
-                                          C(o, "BaiduCheck").Checked, C(o, "GoogleMobileCheck").Checked, C(o, "CaseSensitiveRadio").Checked, C(o, "NoDistinctRadio").Checked, C(o, "MecabPathTextBox").Text,
+                                          C(o, "BaiduCheck").Checked, C(o, "GoogleMobileCheck").Checked, C(o, "DistinctRadio").Checked, C(o, "NoDistinctRadio").Checked, C(o, "MecabPathTextBox").Text,
                                           C(o, "CharsetCombo").Text, C(o, "ProxyIeRadio").Checked, C(o, "ProxyNoneRadio").Checked, C(o, "ProxyManualRadio").Checked, C(o, "ProxyAddressTextBox").Text,
                                           C(o, "ProxyPortTextBox").Text, C(o, "AutoSearchCheck").Checked, C(o, "HourTextBox").Text, C(o, "MinuteTextBox").Text, C(o, "ResultDisplayCountCombo").Text)
                       Try
@@ -77,7 +77,7 @@ Public Class FirstTabTests
             Sub(o)
                 C(o, "ResultCountCombo").SelectedItem = "300" : C(o, "MobileCountCombo").SelectedItem = "100"
                 C(o, "GoogleCheck").Checked = False : C(o, "YahooCheck").Checked = True : C(o, "BaiduCheck").Checked = True : C(o, "GoogleMobileCheck").Checked = False
-                C(o, "CaseSensitiveRadio").Checked = True
+                C(o, "DistinctRadio").Checked = True
                 WhenShown(Function(f) f.GetType().Name = "DialogForm",
                           Sub(f)
                               C(o, "FolderDialog").SelectedPath = folder

@@ -26,7 +26,7 @@ Public Class StartupTests
         Dim shown As String = Nothing
         Dim reader As New Timer With {.Interval = 20}
         AddHandler reader.Tick, Sub()
-                                    Dim about As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso TypeOf f Is RankTracker.SiteForm)
+                                    Dim about As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso TypeOf f Is RankTracker.AboutForm)
                                     If about Is Nothing Then Return
                                     reader.Dispose()
                                     shown = about.Text & "|" & about.Controls(0).Text

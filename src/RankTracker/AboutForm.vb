@@ -2,7 +2,7 @@ Namespace RankTracker
 ''' <summary>
 ''' The about dialog: the program's name and version.
 ''' </summary>
-Public Class SiteForm
+Public Class AboutForm
     Inherits System.Windows.Forms.Form
 
     Public Sub New()
