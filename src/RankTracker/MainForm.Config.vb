@@ -162,14 +162,14 @@ Partial Public Class MainForm
         End If
         ' s_googlemob is the marker for the mobile block. SearchMobCnt defaults to 20.
         If _siteDocument.SelectSingleNode("SiteConfig/s_googlemob") Is Nothing Then
-            _useGoogleMobile = False : _useYahooMobile = False : RankLimit = 20
+            _useGoogleMobile = False : _useYahooMobile = False : MobileRankLimit = 20
             Dim s As XmlElement = CType(_siteDocument.SelectSingleNode("SiteConfig"), XmlElement)
             Dim t As XmlElement = _siteDocument.CreateElement("s_googlemob")
             Dim u As XmlElement = _siteDocument.CreateElement("s_yahoomob")
             Dim v As XmlElement = _siteDocument.CreateElement("SearchMobCnt")
             t.InnerText = _useGoogleMobile
             u.InnerText = _useYahooMobile
-            v.InnerText = RankLimit
+            v.InnerText = MobileRankLimit
             s.AppendChild(t)
             s.AppendChild(u)
             s.AppendChild(v)
@@ -177,7 +177,7 @@ Partial Public Class MainForm
         Else
             _useGoogleMobile = CBool(_siteDocument.SelectSingleNode("SiteConfig/s_googlemob").InnerText)
             _useYahooMobile = False
-            RankLimit = CInt(_siteDocument.SelectSingleNode("SiteConfig/SearchMobCnt").InnerText)
+            MobileRankLimit = CInt(_siteDocument.SelectSingleNode("SiteConfig/SearchMobCnt").InnerText)
         End If
 
 
@@ -217,31 +217,31 @@ Partial Public Class MainForm
 
 
         ' With SearchCnt 100 and SearchMobCnt 20 the label reads "100（ﾓﾊﾞｲﾙ：20）位まで検索".
-        RankLimitLabel.Text = _searchCount.ToString & "（ﾓﾊﾞｲﾙ：" & RankLimit.ToString & "）位まで検索"
+        RankLimitLabel.Text = _searchCount.ToString & "（ﾓﾊﾞｲﾙ：" & MobileRankLimit.ToString & "）位まで検索"
 
         Dim xn As XmlElement = CType(_siteDocument.SelectSingleNode("SiteConfig/Site"), XmlElement)
         Dim xnList As XmlNodeList = xn.GetElementsByTagName("Item")
         For Each xe As XmlNode In xnList
-            Dim dr1 As DataGridViewRow
-            Dim dr2 As DataGridViewRow
-            Dim dr3 As DataGridViewRow
-            Dim dr4 As DataGridViewRow
-            dr1 = SiteGrid.Rows(SiteGrid.Rows.Add(New DataGridViewRow))
+            Dim siteRow As DataGridViewRow
+            Dim chartSiteRow As DataGridViewRow
+            Dim pageRankRow As DataGridViewRow
+            Dim comparisonSiteRow As DataGridViewRow
+            siteRow = SiteGrid.Rows(SiteGrid.Rows.Add(New DataGridViewRow))
             Dim id As String = xe.Attributes("id").Value.ToString
             Dim name As String = xe.Attributes("name").Value.ToString
-            dr1.Cells(0).Value = id
-            dr1.Cells(1).Value = True
-            dr1.Cells(2).Value = name
-            dr1.Cells(3).Value = xe.Attributes("url").Value
-            dr2 = ChartSiteGrid.Rows(ChartSiteGrid.Rows.Add(New DataGridViewRow))
-            dr2.Cells(0).Value = id
-            dr2.Cells(1).Value = name
-            dr3 = PageRankGrid.Rows(PageRankGrid.Rows.Add(New DataGridViewRow))
-            dr3.Cells(0).Value = name
-            dr3.Cells(1).Value = xe.Attributes("url").Value
-            dr4 = ComparisonSiteGrid.Rows(ComparisonSiteGrid.Rows.Add(New DataGridViewRow))
-            dr4.Cells(0).Value = id
-            dr4.Cells(1).Value = name
+            siteRow.Cells(0).Value = id
+            siteRow.Cells(1).Value = True
+            siteRow.Cells(2).Value = name
+            siteRow.Cells(3).Value = xe.Attributes("url").Value
+            chartSiteRow = ChartSiteGrid.Rows(ChartSiteGrid.Rows.Add(New DataGridViewRow))
+            chartSiteRow.Cells(0).Value = id
+            chartSiteRow.Cells(1).Value = name
+            pageRankRow = PageRankGrid.Rows(PageRankGrid.Rows.Add(New DataGridViewRow))
+            pageRankRow.Cells(0).Value = name
+            pageRankRow.Cells(1).Value = xe.Attributes("url").Value
+            comparisonSiteRow = ComparisonSiteGrid.Rows(ComparisonSiteGrid.Rows.Add(New DataGridViewRow))
+            comparisonSiteRow.Cells(0).Value = id
+            comparisonSiteRow.Cells(1).Value = name
             ' A repeated id still adds grid rows, but the table keeps the name and url of the
             ' first item with that id.
             If ht.Contains(id) = False Then
@@ -260,60 +260,60 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub LoadWordConfig()
-        Dim zdr As DataGridViewRow
-        Dim zdra As DataGridViewRow
-        Dim qzdr As DataGridViewRow
-        Dim qzdr2 As DataGridViewRow
-        Dim q1dr As DataGridViewRow
-        Dim w1dr As DataGridViewRow
+        Dim keywordRow As DataGridViewRow
+        Dim comparisonRow As DataGridViewRow
+        Dim resultRow As DataGridViewRow
+        Dim chartRow As DataGridViewRow
+        Dim keywordChartRow As DataGridViewRow
+        Dim csvRow As DataGridViewRow
         Try
             _wordDocument.Load(My.Application.Info.DirectoryPath & "\word.xml")
             Dim xn As XmlElement = CType(_wordDocument.SelectSingleNode("WordConfig/Word"), XmlElement)
             Dim xnList As XmlNodeList = xn.GetElementsByTagName("Item")
             For Each xe As XmlNode In xnList
-                zdr = KeywordGrid.Rows(KeywordGrid.Rows.Add(New DataGridViewRow))
-                zdr.Cells(0).Value = xe.Attributes("id").Value
-                zdr.Cells(1).Value = xe.Attributes("pid").Value
-                zdr.Cells(2).Value = xe.Attributes("sword").Value
-                qzdr = ResultsGrid.Rows(ResultsGrid.Rows.Add(New DataGridViewRow))
-                qzdr.Cells(0).Value = xe.Attributes("id").Value
-                qzdr.Cells(1).Value = xe.Attributes("pid").Value
-                qzdr.Cells(2).Value = 1
-                qzdr.Cells(3).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
-                qzdr.Cells(4).Value = xe.Attributes("sword").Value
+                keywordRow = KeywordGrid.Rows(KeywordGrid.Rows.Add(New DataGridViewRow))
+                keywordRow.Cells(0).Value = xe.Attributes("id").Value
+                keywordRow.Cells(1).Value = xe.Attributes("pid").Value
+                keywordRow.Cells(2).Value = xe.Attributes("sword").Value
+                resultRow = ResultsGrid.Rows(ResultsGrid.Rows.Add(New DataGridViewRow))
+                resultRow.Cells(0).Value = xe.Attributes("id").Value
+                resultRow.Cells(1).Value = xe.Attributes("pid").Value
+                resultRow.Cells(2).Value = 1
+                resultRow.Cells(3).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
+                resultRow.Cells(4).Value = xe.Attributes("sword").Value
 
                 ' Items without these four attributes get them added empty, so the reads below
                 ' never hit Nothing. lastGoogleRank, lastYahooRank and lastdate get no such
                 ' default and must be present.
                 If xe.Attributes("lastBingRank") Is Nothing Then
-                    Dim qzd As XmlAttribute = _wordDocument.CreateAttribute("lastBingRank")
-                    qzd.Value = ""
-                    xe.Attributes.Append(qzd)
+                    Dim attribute As XmlAttribute = _wordDocument.CreateAttribute("lastBingRank")
+                    attribute.Value = ""
+                    xe.Attributes.Append(attribute)
                 End If
                 If xe.Attributes("lastBaiduRank") Is Nothing Then
-                    Dim qzd As XmlAttribute = _wordDocument.CreateAttribute("lastBaiduRank")
-                    qzd.Value = ""
-                    xe.Attributes.Append(qzd)
+                    Dim attribute As XmlAttribute = _wordDocument.CreateAttribute("lastBaiduRank")
+                    attribute.Value = ""
+                    xe.Attributes.Append(attribute)
                 End If
                 If xe.Attributes("lastGoogleMobRank") Is Nothing Then
-                    Dim qzd As XmlAttribute = _wordDocument.CreateAttribute("lastGoogleMobRank")
-                    qzd.Value = ""
-                    xe.Attributes.Append(qzd)
+                    Dim attribute As XmlAttribute = _wordDocument.CreateAttribute("lastGoogleMobRank")
+                    attribute.Value = ""
+                    xe.Attributes.Append(attribute)
                 End If
                 If xe.Attributes("lastYahooMobRank") Is Nothing Then
-                    Dim qzd As XmlAttribute = _wordDocument.CreateAttribute("lastYahooMobRank")
-                    qzd.Value = ""
-                    xe.Attributes.Append(qzd)
+                    Dim attribute As XmlAttribute = _wordDocument.CreateAttribute("lastYahooMobRank")
+                    attribute.Value = ""
+                    xe.Attributes.Append(attribute)
                 End If
 
                 ' Engine columns are four apart. The last known rank sits in 6, 10, 14, 18, 22 and
                 ' 26 for Google, Yahoo, Bing, Baidu, Google mobile and Yahoo mobile.
-                qzdr.Cells(6).Value = xe.Attributes("lastGoogleRank").Value
-                qzdr.Cells(10).Value = xe.Attributes("lastYahooRank").Value
-                qzdr.Cells(14).Value = xe.Attributes("lastBingRank").Value
-                qzdr.Cells(18).Value = xe.Attributes("lastBaiduRank").Value
-                qzdr.Cells(22).Value = xe.Attributes("lastGoogleMobRank").Value
-                qzdr.Cells(26).Value = xe.Attributes("lastYahooMobRank").Value
+                resultRow.Cells(6).Value = xe.Attributes("lastGoogleRank").Value
+                resultRow.Cells(10).Value = xe.Attributes("lastYahooRank").Value
+                resultRow.Cells(14).Value = xe.Attributes("lastBingRank").Value
+                resultRow.Cells(18).Value = xe.Attributes("lastBaiduRank").Value
+                resultRow.Cells(22).Value = xe.Attributes("lastGoogleMobRank").Value
+                resultRow.Cells(26).Value = xe.Attributes("lastYahooMobRank").Value
 
                 Dim datestr As String = xe.Attributes("lastdate").Value
 
@@ -322,37 +322,37 @@ Partial Public Class MainForm
                 ' current local date as eight digits yyyyMMdd. An empty or older lastdate leaves
                 ' them blank.
                 If datestr <> "" AndAlso Now.ToString("yyyyMMdd") = datestr Then
-                    qzdr.Cells(5).Value = xe.Attributes("lastGoogleRank").Value
-                    qzdr.Cells(9).Value = xe.Attributes("lastYahooRank").Value
-                    qzdr.Cells(13).Value = xe.Attributes("lastBingRank").Value
-                    qzdr.Cells(17).Value = xe.Attributes("lastBaiduRank").Value
-                    qzdr.Cells(21).Value = xe.Attributes("lastGoogleMobRank").Value
-                    qzdr.Cells(25).Value = xe.Attributes("lastYahooMobRank").Value
+                    resultRow.Cells(5).Value = xe.Attributes("lastGoogleRank").Value
+                    resultRow.Cells(9).Value = xe.Attributes("lastYahooRank").Value
+                    resultRow.Cells(13).Value = xe.Attributes("lastBingRank").Value
+                    resultRow.Cells(17).Value = xe.Attributes("lastBaiduRank").Value
+                    resultRow.Cells(21).Value = xe.Attributes("lastGoogleMobRank").Value
+                    resultRow.Cells(25).Value = xe.Attributes("lastYahooMobRank").Value
                 End If
 
 
-                qzdr2 = ChartKeywordGrid.Rows(ChartKeywordGrid.Rows.Add(New DataGridViewRow))
-                qzdr2.Cells(0).Value = xe.Attributes("id").Value
-                qzdr2.Cells(1).Value = xe.Attributes("pid").Value
-                qzdr2.Cells(2).Value = xe.Attributes("sword").Value
+                chartRow = ChartKeywordGrid.Rows(ChartKeywordGrid.Rows.Add(New DataGridViewRow))
+                chartRow.Cells(0).Value = xe.Attributes("id").Value
+                chartRow.Cells(1).Value = xe.Attributes("pid").Value
+                chartRow.Cells(2).Value = xe.Attributes("sword").Value
 
-                zdra = ComparisonKeywordGrid.Rows(ComparisonKeywordGrid.Rows.Add(New DataGridViewRow))
-                zdra.Cells(0).Value = xe.Attributes("id").Value
-                zdra.Cells(1).Value = xe.Attributes("pid").Value
-                zdra.Cells(2).Value = xe.Attributes("sword").Value
+                comparisonRow = ComparisonKeywordGrid.Rows(ComparisonKeywordGrid.Rows.Add(New DataGridViewRow))
+                comparisonRow.Cells(0).Value = xe.Attributes("id").Value
+                comparisonRow.Cells(1).Value = xe.Attributes("pid").Value
+                comparisonRow.Cells(2).Value = xe.Attributes("sword").Value
 
-                q1dr = KeywordChartGrid.Rows(KeywordChartGrid.Rows.Add(New DataGridViewRow))
-                q1dr.Cells(0).Value = xe.Attributes("id").Value
-                q1dr.Cells(1).Value = xe.Attributes("pid").Value
-                q1dr.Cells(2).Value = 0
-                q1dr.Cells(3).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
-                q1dr.Cells(4).Value = xe.Attributes("sword").Value
+                keywordChartRow = KeywordChartGrid.Rows(KeywordChartGrid.Rows.Add(New DataGridViewRow))
+                keywordChartRow.Cells(0).Value = xe.Attributes("id").Value
+                keywordChartRow.Cells(1).Value = xe.Attributes("pid").Value
+                keywordChartRow.Cells(2).Value = 0
+                keywordChartRow.Cells(3).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
+                keywordChartRow.Cells(4).Value = xe.Attributes("sword").Value
 
-                w1dr = CsvGrid.Rows(CsvGrid.Rows.Add(New DataGridViewRow))
-                w1dr.Cells(0).Value = xe.Attributes("id").Value
-                w1dr.Cells(1).Value = xe.Attributes("pid").Value
-                w1dr.Cells(2).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
-                w1dr.Cells(3).Value = xe.Attributes("sword").Value
+                csvRow = CsvGrid.Rows(CsvGrid.Rows.Add(New DataGridViewRow))
+                csvRow.Cells(0).Value = xe.Attributes("id").Value
+                csvRow.Cells(1).Value = xe.Attributes("pid").Value
+                csvRow.Cells(2).Value = _siteTable.Item(xe.Attributes("pid").Value.ToString)(0)
+                csvRow.Cells(3).Value = xe.Attributes("sword").Value
 
                 If Int(xe.Attributes("id").Value) > _maxWordId Then
                     _maxWordId = Int(xe.Attributes("id").Value)

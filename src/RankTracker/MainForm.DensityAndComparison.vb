@@ -257,14 +257,14 @@ Partial Public Class MainForm
         Dim myStream As Stream
         Dim strSJIS As String
         Dim strURL As String = ""
-        Dim pagout As Integer = 0
+        Dim pageIndex As Integer = 0
         Dim kaisuu As Integer = 0
-        Dim iiten As Integer = 0
+        Dim rank As Integer = 0
         Dim ichi As Integer = 0
         Dim chkkensuu As Integer = 0
         Dim codestr As String
         Dim keywordstr As String = ""
-        Dim strnumP As String
+        Dim resultHtml As String
         Dim kensuustr As String = ""
 
         Try
@@ -289,11 +289,11 @@ Partial Public Class MainForm
             End If
 
             Do
-                If pagout = 0 Then
+                If pageIndex = 0 Then
                     strURL = "http://www.google.co.jp/m?q=" & keywordstr
                 Else
                     ' Each page holds ten results, so page 2 requests start=20.
-                    strURL = "http://www.google.co.jp/m?q=" & keywordstr & "&start=" & (pagout * 10)
+                    strURL = "http://www.google.co.jp/m?q=" & keywordstr & "&start=" & (pageIndex * 10)
                 End If
 
                 Dim sjisEncoding As Encoding = Encoding.GetEncoding("Shift_JIS")
@@ -323,15 +323,15 @@ Partial Public Class MainForm
                 datasp = Split(strSJIS, "<h3 class=""r")
 
                 '初回をチェック。該当件数が10円台であればfor処理をする
-                If pagout = 0 Then
+                If pageIndex = 0 Then
                     Try
-                        strnumP = datasp(0)
-                        ichi = strnumP.IndexOf(">約")
+                        resultHtml = datasp(0)
+                        ichi = resultHtml.IndexOf(">約")
                         If ichi < 0 Then
                             _currentQuery.GoogleMobileCount = "該当なし"
                             kensuustr = CStr(Me._resultCount)
                         Else
-                            kensuustr = strnumP.Substring(ichi)
+                            kensuustr = resultHtml.Substring(ichi)
                             kensuustr = kensuustr.Substring(0, kensuustr.IndexOf("件"))
                             kensuustr = kensuustr.Substring(kensuustr.IndexOf(">") + 1)
                             kensuustr = kensuustr.Replace("約", "")
@@ -358,31 +358,31 @@ Partial Public Class MainForm
                 End If
 
                 For j = 1 To UBound(datasp)
-                    strnumP = datasp(j)
+                    resultHtml = datasp(j)
                     ' A chunk without "</h3>" throws, and the outer handler then reports the error.
-                    strnumP = strnumP.Substring(0, strnumP.IndexOf("</h3>"))
-                    ' iiten is never reset between pages, so it is the absolute rank across all
+                    resultHtml = resultHtml.Substring(0, resultHtml.IndexOf("</h3>"))
+                    ' rank is never reset between pages, so it is the absolute rank across all
                     ' pages fetched.
-                    iiten = iiten + 1
-                    If strnumP.IndexOf(codestr) > -1 Then
-                        _currentQuery.GoogleMobileRank = CStr(iiten)
-                        _currentQuery.GoogleMobileResultPage = StripTags(strnumP)
+                    rank = rank + 1
+                    If resultHtml.IndexOf(codestr) > -1 Then
+                        _currentQuery.GoogleMobileRank = CStr(rank)
+                        _currentQuery.GoogleMobileResultPage = StripTags(resultHtml)
                         Return True
 
                     End If
                 Next
                 ' This rounds to the nearest ten, for example 17 becomes 20. CInt rounds halves to
                 ' even, so 25 becomes 20.
-                iiten = CInt(iiten / 10) * 10
-                If iiten < Me.RankLimit Then
-                    If iiten < chkkensuu Then
+                rank = CInt(rank / 10) * 10
+                If rank < Me.MobileRankLimit Then
+                    If rank < chkkensuu Then
                         ' If the count has not changed since the previous page, that page added no
                         ' results and the search stops as 圏外.
-                        If iiten <> kaisuu Then
-                            kaisuu = iiten
+                        If rank <> kaisuu Then
+                            kaisuu = rank
                             ' Mobile pages hold ten results, so this floors to a multiple of ten,
                             ' for example 27 gives 20.
-                            iiten = (Int(iiten / 10)) * 10
+                            rank = (Int(rank / 10)) * 10
                         Else
                             _currentQuery.GoogleMobileRank = "圏外"
                             Return True
@@ -395,7 +395,7 @@ Partial Public Class MainForm
                     _currentQuery.GoogleMobileRank = "圏外"
                     Return True
                 End If
-                pagout = pagout + 1
+                pageIndex = pageIndex + 1
             Loop
 
         Catch ex As Exception
@@ -459,7 +459,7 @@ Partial Public Class MainForm
         Dim tPage As New TabPage
         Dim gui As New RankComparisonControl
         Dim i As Integer
-        Dim wbDetG As PageResult
+        Dim pageResult As PageResult
         Dim dictG As Dictionary(Of Integer, PageResult)
 
         Try
@@ -498,7 +498,7 @@ Partial Public Class MainForm
             _currentQuery.SiteId = ComparisonKeywordGrid.Rows(i).Cells(1).Value.ToString
             _currentQuery.Keyword = ComparisonKeywordGrid.Rows(i).Cells(2).Value.ToString
 
-            wbDetG = New PageResult
+            pageResult = New PageResult
 
             If GoogleCompareRadio.Checked = True Then
                 If CheckGoogleRank() = False Then
@@ -511,27 +511,27 @@ Partial Public Class MainForm
             End If
 
             '検索実行
-            wbDetG.Url = _siteTable.Item(_currentQuery.SiteId)(1)
+            pageResult.Url = _siteTable.Item(_currentQuery.SiteId)(1)
 
-            FetchPageDetails(wbDetG)
+            FetchPageDetails(pageResult)
 
-            wbDetG.Summary = _currentQuery.GoogleRank
-            wbDetG.Snippet = _currentQuery.YahooRank
+            pageResult.Summary = _currentQuery.GoogleRank
+            pageResult.Snippet = _currentQuery.YahooRank
 
-            wbDetG.Domain = GetGoogleRank(wbDetG.Url)
-            wbDetG.Breadcrumb = GetGoogleResultCount(wbDetG.Url)
-            wbDetG.Language = GetYahooResultCount(wbDetG.Url)
-            wbDetG.CachedCopyUrl = CheckYahooListing(wbDetG.Url)
-            wbDetG.Rank = GetDomainAge(wbDetG.Url)
+            pageResult.Domain = GetGoogleRank(pageResult.Url)
+            pageResult.Breadcrumb = GetGoogleResultCount(pageResult.Url)
+            pageResult.Language = GetYahooResultCount(pageResult.Url)
+            pageResult.CachedCopyUrl = CheckYahooListing(pageResult.Url)
+            pageResult.Rank = GetDomainAge(pageResult.Url)
 
-            gui.OwnRankValue.Text = IIf(GoogleCompareRadio.Checked, wbDetG.Summary, wbDetG.Snippet)
-            gui.OwnPageRankValue.Text = wbDetG.Domain
-            gui.OwnGoogleLinksValue.Text = wbDetG.Breadcrumb
-            gui.OwnYahooLinksValue.Text = wbDetG.Language
-            gui.OwnDomainAgeValue.Text = wbDetG.Rank
-            gui.OwnYahooCategoryValue.Text = wbDetG.CachedCopyUrl
-            gui.OwnKeywordValue.Text = wbDetG.Notes
-            gui.OwnLastUpdatedValue.Text = wbDetG.LastModified
+            gui.OwnRankValue.Text = IIf(GoogleCompareRadio.Checked, pageResult.Summary, pageResult.Snippet)
+            gui.OwnPageRankValue.Text = pageResult.Domain
+            gui.OwnGoogleLinksValue.Text = pageResult.Breadcrumb
+            gui.OwnYahooLinksValue.Text = pageResult.Language
+            gui.OwnDomainAgeValue.Text = pageResult.Rank
+            gui.OwnYahooCategoryValue.Text = pageResult.CachedCopyUrl
+            gui.OwnKeywordValue.Text = pageResult.Notes
+            gui.OwnLastUpdatedValue.Text = pageResult.LastModified
 
             Application.DoEvents()
 
@@ -698,7 +698,7 @@ Partial Public Class MainForm
 
         Dim urlString As String = strUrl.ToLower
         Dim rtnDate As String = "-"
-        Dim chperd As String
+        Dim whoisReply As String
         Dim regLastDate As Integer
         Dim ts As TimeSpan
         Dim keika As Integer
@@ -713,31 +713,31 @@ Partial Public Class MainForm
             urlString = urlString.Replace("/", "")
 
             '2.Whoisで登録年月日を取得
-            chperd = WhoisClient.Query(urlString)
+            whoisReply = WhoisClient.Query(urlString)
             ' A reply containing "No match" gives "-".
-            If chperd.IndexOf("No match") = -1 Then
+            If whoisReply.IndexOf("No match") = -1 Then
                 '1) Creation Date:     1997.01.23
-                regLastDate = chperd.IndexOf("Creation Date:")
+                regLastDate = whoisReply.IndexOf("Creation Date:")
                 ' Each label found later overrides the date from an earlier one. A label found at
                 ' position 0 or 1 is ignored.
                 If regLastDate > 1 Then
                     ' This skips the label and following spaces, then takes 13 characters, which
                     ' DateTime.Parse trims.
-                    rtnDate = chperd.Substring(regLastDate + 15, 13)
+                    rtnDate = whoisReply.Substring(regLastDate + 15, 13)
                     rtnDate = DateTime.Parse(rtnDate).ToString("yyyy/MM/dd")
                 End If
 
                 '[2) Created:          18/08/2001
-                regLastDate = chperd.IndexOf("Created:")
+                regLastDate = whoisReply.IndexOf("Created:")
                 If regLastDate > 1 Then
-                    rtnDate = chperd.Substring(regLastDate + 8, 13)
+                    rtnDate = whoisReply.Substring(regLastDate + 8, 13)
                     rtnDate = DateTime.Parse(rtnDate).ToString("yyyy/MM/dd")
                 End If
 
                 '2) ［登録年月日]           2007/06/26
-                regLastDate = chperd.IndexOf("[" & ChrW(27) & "$BEPO?G/7nF|" & ChrW(27) & "(B]")
+                regLastDate = whoisReply.IndexOf("[" & ChrW(27) & "$BEPO?G/7nF|" & ChrW(27) & "(B]")
                 If regLastDate > 1 Then
-                    rtnDate = chperd.Substring(regLastDate + 18).Trim
+                    rtnDate = whoisReply.Substring(regLastDate + 18).Trim
                     rtnDate = rtnDate.Substring(0, 10)
                     ' Text that is not digits once the slashes are removed gives "-" instead of a
                     ' date.
@@ -768,21 +768,21 @@ Partial Public Class MainForm
 
     Private Function CheckYahooListing(ByVal urlString As String) As String
 
-        Dim sjisThml As String
+        Dim html As String
         Dim rtnStr As String
 
-        Dim ynhooSearchURL As String = ""
+        Dim yahooSearchUrl As String = ""
 
         Try
 
             ' The URL is put into the query unencoded.
-            ynhooSearchURL = "http://search.yahoo.co.jp/search/dir?ei=EUC-JP&p=" & urlString & "&fr=dir"
+            yahooSearchUrl = "http://search.yahoo.co.jp/search/dir?ei=EUC-JP&p=" & urlString & "&fr=dir"
 
             'エンコードを設定
             Dim utf8Encoding As Encoding = Encoding.GetEncoding("UTF-8")
 
             'URLからデータをDLする
-            Dim MyWebReq As WebRequest = WebRequest.Create(ynhooSearchURL)
+            Dim MyWebReq As WebRequest = WebRequest.Create(yahooSearchUrl)
 
             'プロキシが設定されてたらプロキシ設定して動作
             Select Case Me.ProxyMode
@@ -797,12 +797,12 @@ Partial Public Class MainForm
             Dim MyWebRes As WebResponse = MyWebReq.GetResponse()
             Dim myStream As Stream = MyWebRes.GetResponseStream()
             Dim sr As New StreamReader(myStream, utf8Encoding)
-            sjisThml = sr.ReadToEnd()
+            html = sr.ReadToEnd()
             sr.Close()
             myStream.Close()
             'ページの内容をStringに
 
-            If sjisThml.IndexOf("約") < 0 Then
+            If html.IndexOf("約") < 0 Then
                 rtnStr = "登録なし"
             Else
                 rtnStr = "登録済み"

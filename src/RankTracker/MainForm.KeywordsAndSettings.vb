@@ -52,8 +52,8 @@ Partial Public Class MainForm
       ' KeywordGrid index.
       dt = KeywordGrid.Rows(KeywordGrid.Rows.Add(New DataGridViewRow))
 
-      Dim cknow As DataGridViewRow
-      cknow = ResultsGrid.Rows(ResultsGrid.Rows.Add(New DataGridViewRow))
+      Dim resultRow As DataGridViewRow
+      resultRow = ResultsGrid.Rows(ResultsGrid.Rows.Add(New DataGridViewRow))
 
       ' Word ids here only grow, so a new row never reuses the id of a deleted one in this
       ' session.
@@ -63,14 +63,14 @@ Partial Public Class MainForm
       dt.Cells.Item(1).Value = SiteGrid.SelectedRows(0).Cells.Item(0).Value
       dt.Cells.Item(2).Value = wkWord
 
-      cknow.Cells.Item(0).Value = _maxWordId
-      cknow.Cells.Item(1).Value = SiteGrid.SelectedRows(0).Cells.Item(0).Value
+      resultRow.Cells.Item(0).Value = _maxWordId
+      resultRow.Cells.Item(1).Value = SiteGrid.SelectedRows(0).Cells.Item(0).Value
       ' New keywords start with filter flag 1, so ApplyRowFilter keeps them visible.
-      cknow.Cells.Item(2).Value = 1
+      resultRow.Cells.Item(2).Value = 1
       ' _siteTable is keyed by the site value as a string; the first element of that entry is
       ' stored.
-      cknow.Cells.Item(3).Value = _siteTable.Item(SiteGrid.SelectedRows(0).Cells.Item(0).Value.ToString)(0)
-      cknow.Cells.Item(4).Value = wkWord
+      resultRow.Cells.Item(3).Value = _siteTable.Item(SiteGrid.SelectedRows(0).Cells.Item(0).Value.ToString)(0)
+      resultRow.Cells.Item(4).Value = wkWord
 
       Call AppendWordItem(dt)
 
@@ -185,7 +185,7 @@ Partial Public Class MainForm
   Public Sub SaveSettings(ByVal win As OptionsForm)
     Try
       _searchCount = win.ResultCountCombo.SelectedItem
-      RankLimit = win.MobileCountCombo.SelectedItem
+      MobileRankLimit = win.MobileCountCombo.SelectedItem
       DistinguishWww = win.DistinctRadio.Checked
       _useGoogle = win.GoogleCheck.Checked
       _useYahoo = win.YahooCheck.Checked
@@ -213,7 +213,7 @@ Partial Public Class MainForm
       AutoSearchMinute = win.MinuteTextBox.Text
       'xmlに書き込み
       _siteDocument.SelectSingleNode("SiteConfig/SearchCnt").InnerText = _searchCount
-      _siteDocument.SelectSingleNode("SiteConfig/SearchMobCnt").InnerText = RankLimit
+      _siteDocument.SelectSingleNode("SiteConfig/SearchMobCnt").InnerText = MobileRankLimit
       ' Booleans are written as "True" or "False" by implicit string conversion.
       _siteDocument.SelectSingleNode("SiteConfig/wwwflg").InnerText = DistinguishWww
       _siteDocument.SelectSingleNode("SiteConfig/s_google").InnerText = _useGoogle
@@ -235,7 +235,7 @@ Partial Public Class MainForm
       _siteDocument.Save(My.Application.Info.DirectoryPath + "\site.xml")
 
       ' E.g. 50 and 30 give "50（ﾓﾊﾞｲﾙ：30）位まで検索".
-      RankLimitLabel.Text = _searchCount.ToString + "（ﾓﾊﾞｲﾙ：" + RankLimit.ToString + "）位まで検索"
+      RankLimitLabel.Text = _searchCount.ToString + "（ﾓﾊﾞｲﾙ：" + MobileRankLimit.ToString + "）位まで検索"
 
       '再描画
       ApplyColumnVisibility()
@@ -432,7 +432,7 @@ Partial Public Class MainForm
     Dim pathpath As String = Application.StartupPath + "\Data"
     'キーワード毎にxmlデータファイル作成
     Dim knowpath As String = Application.StartupPath + "\Data\" + knowid + ".xml"
-    Dim xmlDocneo As Xml.XmlDocument = New Xml.XmlDocument()
+    Dim historyDocument As Xml.XmlDocument = New Xml.XmlDocument()
     Dim xmlE As Xml.XmlElement
 
     '無ければフォルダ作成
@@ -446,9 +446,9 @@ Partial Public Class MainForm
       CreateHistoryFile(knowpath)
     End If
     ' No resolver, so Load does not fetch external DTDs or entities.
-    xmlDocneo.XmlResolver = Nothing
-    xmlDocneo.Load(knowpath)
-    xmlE = xmlDocneo.DocumentElement
+    historyDocument.XmlResolver = Nothing
+    historyDocument.Load(knowpath)
+    xmlE = historyDocument.DocumentElement
 
     '追加しようとしている最後のデータの時間と既存の最後の時間とを比較する
     '配下のエレメントがある場合で、既存の最後の時間と書き込む時間が同じ場合には書き込み行わない
@@ -460,14 +460,14 @@ Partial Public Class MainForm
       xmlE.RemoveChild(xmlE.FirstChild)
     End If
     Dim item As Xml.XmlElement
-    item = xmlDocneo.CreateElement("ITEM")
-    Dim timeA As Xml.XmlAttribute = xmlDocneo.CreateAttribute("D")
-    Dim googleA As Xml.XmlAttribute = xmlDocneo.CreateAttribute("G")
-    Dim yahooA As Xml.XmlAttribute = xmlDocneo.CreateAttribute("Y")
-    Dim bingA As Xml.XmlAttribute = xmlDocneo.CreateAttribute("B")
-    Dim baiduA As Xml.XmlAttribute = xmlDocneo.CreateAttribute("H")
-    Dim googlemobA As Xml.XmlAttribute = xmlDocneo.CreateAttribute("GM")
-    Dim yahoomobA As Xml.XmlAttribute = xmlDocneo.CreateAttribute("YM")
+    item = historyDocument.CreateElement("ITEM")
+    Dim timeA As Xml.XmlAttribute = historyDocument.CreateAttribute("D")
+    Dim googleA As Xml.XmlAttribute = historyDocument.CreateAttribute("G")
+    Dim yahooA As Xml.XmlAttribute = historyDocument.CreateAttribute("Y")
+    Dim bingA As Xml.XmlAttribute = historyDocument.CreateAttribute("B")
+    Dim baiduA As Xml.XmlAttribute = historyDocument.CreateAttribute("H")
+    Dim googlemobA As Xml.XmlAttribute = historyDocument.CreateAttribute("GM")
+    Dim yahoomobA As Xml.XmlAttribute = historyDocument.CreateAttribute("YM")
     timeA.Value = time
     googleA.Value = google
     yahooA.Value = yahoo
@@ -483,7 +483,7 @@ Partial Public Class MainForm
     item.Attributes.Append(googlemobA)
     item.Attributes.Append(yahoomobA)
     xmlE.AppendChild(item)
-    xmlDocneo.Save(knowpath)
+    historyDocument.Save(knowpath)
   End Sub
 
   '順位保存xml作成
@@ -589,10 +589,10 @@ Partial Public Class MainForm
     'ロケーションスワップ
     If ChartNewWindowCheckBox.Checked Then
       '別ウィンドウ表示
-      Dim asd As ChartForm = New ChartForm
-      asd.Text = Chart1.Title
-      asd.ChartGroup.Controls.Add(Chart1)
-      asd.Show(Me)
+      Dim chartWindow As ChartForm = New ChartForm
+      chartWindow.Text = Chart1.Title
+      chartWindow.ChartGroup.Controls.Add(Chart1)
+      chartWindow.Show(Me)
     Else
       '普通にウィンドウに表示
       If _chartPrimary IsNot Nothing Then _chartPrimary.Dispose()

@@ -46,7 +46,7 @@ Partial Public Class MainForm
     Dim _currentKeyword As String = ""
     Dim _lastKeyword As String = ""
     Public _searchCount As Integer = 100
-    Public RankLimit As Integer = 20
+    Public MobileRankLimit As Integer = 20
     Dim _currentMode As Integer = 0
     Dim _suggestionCache As New Collections.Hashtable
     Dim _suggestionPending As Boolean = False

@@ -15,7 +15,7 @@ Public Class OptionsForm
 
     Private Sub OptionsForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ResultCountCombo.Text = CStr(CurrentSettings._searchCount)
-        Me.MobileCountCombo.Text = CStr(CurrentSettings.RankLimit)
+        Me.MobileCountCombo.Text = CStr(CurrentSettings.MobileRankLimit)
         Me.GoogleCheck.Checked = CurrentSettings._useGoogle
         Me.YahooCheck.Checked = CurrentSettings._useYahoo
         Me.BingCheck.Checked = CurrentSettings._useBing

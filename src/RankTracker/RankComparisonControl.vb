@@ -62,7 +62,7 @@ Public Class RankComparisonControl
         Me.SelectedKeywordValue.Text = oRow.Cells(9).Value
         Me.SelectedLastUpdatedValue.Text = oRow.Cells(10).Value
 
-        Dim teibunshiVal As Integer
+        Dim difference As Integer
 
         ' The differences of the row shown before are cleared first, so none is left beside this row.
         Me.DifferenceRankValue.Text = ""
@@ -88,10 +88,10 @@ Public Class RankComparisonControl
                 ' Rank is selected minus own, so a smaller own rank gives a positive value:
                 ' selected 5, own 3 shows 2 in blue. The metrics below are own minus selected,
                 ' where larger is better.
-                teibunshiVal = Int(Me.SelectedRankValue.Text) - Int(Me.OwnRankValue.Text)
-                Me.DifferenceRankValue.Text = teibunshiVal
+                difference = Int(Me.SelectedRankValue.Text) - Int(Me.OwnRankValue.Text)
+                Me.DifferenceRankValue.Text = difference
 
-                If teibunshiVal >= 0 Then
+                If difference >= 0 Then
                     Me.DifferenceRankValue.ForeColor = Drawing.Color.Blue
                 Else
                     Me.DifferenceRankValue.ForeColor = Drawing.Color.Red
@@ -109,9 +109,9 @@ Public Class RankComparisonControl
                     Me.DifferencePageRankValue.Text = Me.OwnPageRankValue.Text
                     Me.DifferencePageRankValue.ForeColor = Drawing.Color.Blue
                 Else
-                    teibunshiVal = Int(Me.OwnPageRankValue.Text) - Int(Me.SelectedPageRankValue.Text)
-                    Me.DifferencePageRankValue.Text = teibunshiVal
-                    If teibunshiVal >= 0 Then
+                    difference = Int(Me.OwnPageRankValue.Text) - Int(Me.SelectedPageRankValue.Text)
+                    Me.DifferencePageRankValue.Text = difference
+                    If difference >= 0 Then
                         Me.DifferencePageRankValue.ForeColor = Drawing.Color.Blue
                     Else
                         Me.DifferencePageRankValue.ForeColor = Drawing.Color.Red
@@ -128,9 +128,9 @@ Public Class RankComparisonControl
                     Me.DifferenceGoogleLinksValue.Text = Me.OwnGoogleLinksValue.Text
                     Me.DifferenceGoogleLinksValue.ForeColor = Drawing.Color.Blue
                 Else
-                    teibunshiVal = Int(Me.OwnGoogleLinksValue.Text) - Int(Me.SelectedGoogleLinksValue.Text)
-                    Me.DifferenceGoogleLinksValue.Text = teibunshiVal
-                    If teibunshiVal >= 0 Then
+                    difference = Int(Me.OwnGoogleLinksValue.Text) - Int(Me.SelectedGoogleLinksValue.Text)
+                    Me.DifferenceGoogleLinksValue.Text = difference
+                    If difference >= 0 Then
                         Me.DifferenceGoogleLinksValue.ForeColor = Drawing.Color.Blue
                     Else
                         Me.DifferenceGoogleLinksValue.ForeColor = Drawing.Color.Red
@@ -147,9 +147,9 @@ Public Class RankComparisonControl
                     Me.DifferenceYahooLinksValue.Text = Me.OwnYahooLinksValue.Text
                     Me.DifferenceYahooLinksValue.ForeColor = Drawing.Color.Blue
                 Else
-                    teibunshiVal = Int(Me.OwnYahooLinksValue.Text) - Int(Me.SelectedYahooLinksValue.Text)
-                    Me.DifferenceYahooLinksValue.Text = teibunshiVal
-                    If teibunshiVal >= 0 Then
+                    difference = Int(Me.OwnYahooLinksValue.Text) - Int(Me.SelectedYahooLinksValue.Text)
+                    Me.DifferenceYahooLinksValue.Text = difference
+                    If difference >= 0 Then
                         Me.DifferenceYahooLinksValue.ForeColor = Drawing.Color.Blue
                     Else
                         Me.DifferenceYahooLinksValue.ForeColor = Drawing.Color.Red
@@ -165,25 +165,25 @@ Public Class RankComparisonControl
             Dim nen2 As String = ""
             Dim gatsu2 As String = ""
 
-            Dim ageQwork As String = Me.OwnDomainAgeValue.Text
+            Dim ageText As String = Me.OwnDomainAgeValue.Text
             ' Greater than zero requires digits before 年. Text that starts with 年 counts as having
             ' no years.
-            If ageQwork.IndexOf("年") > 0 Then '年がある
-                nen1 = ageQwork.Substring(0, ageQwork.IndexOf("年"))
-                ageQwork = ageQwork.Substring(ageQwork.IndexOf("年") + 1)
+            If ageText.IndexOf("年") > 0 Then '年がある
+                nen1 = ageText.Substring(0, ageText.IndexOf("年"))
+                ageText = ageText.Substring(ageText.IndexOf("年") + 1)
             End If
-            If ageQwork.IndexOf("ヶ月") > 0 Then 'ヶ月がある
-                gatsu1 = ageQwork.Substring(0, ageQwork.IndexOf("ヶ月"))
+            If ageText.IndexOf("ヶ月") > 0 Then 'ヶ月がある
+                gatsu1 = ageText.Substring(0, ageText.IndexOf("ヶ月"))
             End If
 
-            ageQwork = Me.SelectedDomainAgeValue.Text
-            If ageQwork.IndexOf("年") > 0 Then '年がある
-                nen2 = ageQwork.Substring(0, ageQwork.IndexOf("年"))
-                ageQwork = ageQwork.Substring(ageQwork.IndexOf("年") + 1)
+            ageText = Me.SelectedDomainAgeValue.Text
+            If ageText.IndexOf("年") > 0 Then '年がある
+                nen2 = ageText.Substring(0, ageText.IndexOf("年"))
+                ageText = ageText.Substring(ageText.IndexOf("年") + 1)
 
             End If
-            If ageQwork.IndexOf("ヶ月") > 0 Then 'ヶ月がある
-                gatsu2 = ageQwork.Substring(0, ageQwork.IndexOf("ヶ月"))
+            If ageText.IndexOf("ヶ月") > 0 Then 'ヶ月がある
+                gatsu2 = ageText.Substring(0, ageText.IndexOf("ヶ月"))
             End If
 
             If nen1 = "" And gatsu1 = "" Then
@@ -197,15 +197,15 @@ Public Class RankComparisonControl
                 ' Int("") fail, and the Catch skips the rest.
                 Dim month As Integer = Int(nen1) * 12 + Int(gatsu1)
                 Dim month2 As Integer = Int(nen2) * 12 + Int(gatsu2)
-                Dim sa As Integer = month - month2
-                If sa >= 0 Then
-                    Me.DifferenceDomainAgeValue.Text = "+ " & Int(sa / 12) & "年" & sa Mod 12 & "ヶ月"
+                Dim monthDiff As Integer = month - month2
+                If monthDiff >= 0 Then
+                    Me.DifferenceDomainAgeValue.Text = "+ " & Int(monthDiff / 12) & "年" & monthDiff Mod 12 & "ヶ月"
                     Me.DifferenceDomainAgeValue.ForeColor = Drawing.Color.Blue
                 Else
                     ' Negated before splitting so that Int and Mod work on a positive count: -18
                     ' months shows "- 1年6ヶ月".
-                    sa = sa * -1
-                    Me.DifferenceDomainAgeValue.Text = "- " & Int(sa / 12) & "年" & sa Mod 12 & "ヶ月"
+                    monthDiff = monthDiff * -1
+                    Me.DifferenceDomainAgeValue.Text = "- " & Int(monthDiff / 12) & "年" & monthDiff Mod 12 & "ヶ月"
                     Me.DifferenceDomainAgeValue.ForeColor = Drawing.Color.Red
                 End If
             End If
@@ -244,32 +244,32 @@ Public Class RankComparisonControl
             End If
 
 
-            Dim fua3 As String = ""
+            Dim rateDiffs As String = ""
             ' ChrW(12288) is the full-width space that separates "word:rate%" entries, the same
             ' one appended below.
-            Dim hoge3 As String() = Me.OwnKeywordValue.Text.Split(ChrW(12288))
-            Dim fuga3 As String() = Me.SelectedKeywordValue.Text.Split(ChrW(12288))
-            Dim fuga4, hoge4 As String
-            Dim tyukanSa3 As Double
+            Dim ownRates As String() = Me.OwnKeywordValue.Text.Split(ChrW(12288))
+            Dim selectedRates As String() = Me.SelectedKeywordValue.Text.Split(ChrW(12288))
+            Dim ownRate, selectedRate As String
+            Dim rateDiff As Double
 
-            For intW001 As Integer = 0 To hoge3.Length - 2
+            For index As Integer = 0 To ownRates.Length - 2
 
-                fuga4 = hoge3(intW001) 'こっち表示 
+                ownRate = ownRates(index) 'こっち表示 
                 ' Entries are matched by position, not by word. The selected list needs at least
                 ' as many entries as the own list.
-                hoge4 = fuga3(intW001)
+                selectedRate = selectedRates(index)
 
-                fua3 = fua3 & fuga4.Split(":")(0) & ":"
+                rateDiffs = rateDiffs & ownRate.Split(":")(0) & ":"
 
 
                 ' Own "3.50%" minus selected "1.25%" gives 2.25, shown as "2.25%".
-                tyukanSa3 = CDbl(fuga4.Split(":")(1).Replace("%", "")) - CDbl(hoge4.Split(":")(1).Replace("%", ""))
+                rateDiff = CDbl(ownRate.Split(":")(1).Replace("%", "")) - CDbl(selectedRate.Split(":")(1).Replace("%", ""))
 
-                fua3 = fua3 & tyukanSa3.ToString("0.00") & "%　"
+                rateDiffs = rateDiffs & rateDiff.ToString("0.00") & "%　"
 
             Next
 
-            Me.DifferenceKeywordValue.Text = fua3
+            Me.DifferenceKeywordValue.Text = rateDiffs
 
         Catch ex As Exception
 
